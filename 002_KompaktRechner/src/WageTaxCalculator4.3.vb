@@ -1,0 +1,2 @@
+Partial Public Class WageTaxCalculator4
+End Class

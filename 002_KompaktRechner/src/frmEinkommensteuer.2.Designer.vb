@@ -1,0 +1,4 @@
+Partial Class frmEinkommensteuer
+    Inherits Standartformular
+
+End Class

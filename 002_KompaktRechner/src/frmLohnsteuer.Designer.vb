@@ -1,0 +1,54 @@
+Partial Class frmLohnsteuer
+    Inherits KompaktRechner.Standartformular
+
+    Friend WithEvents txtKiSt5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKiSt4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKiSt3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKiSt2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtKiSt1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSolZ6 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSolZ5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSolZ4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSolZ3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSolZ2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSolZ1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtLohnsteuer6 As System.Windows.Forms.TextBox
+    Friend WithEvents txtLohnsteuer5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtLohnsteuer4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtLohnsteuer3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtLohnsteuer2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtLohnsteuer1 As System.Windows.Forms.TextBox
+    Friend WithEvents lblTabellenStufen As System.Windows.Forms.Label
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents lblWährung6 As System.Windows.Forms.Label
+    Friend WithEvents txtVorsorge As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents lblBeiträgeKrankenversicherung As System.Windows.Forms.Label
+    Friend WithEvents lblKrankenversicherung As System.Windows.Forms.Label
+    Friend WithEvents lblBundesländer As System.Windows.Forms.Label
+    Friend WithEvents lblRentenversicherung As System.Windows.Forms.Label
+    Friend WithEvents cbKrankenversicherung As System.Windows.Forms.ComboBox
+    Friend WithEvents itxtKV As IntelliText.IntelliText
+    Friend WithEvents lblEuroKV As System.Windows.Forms.Label
+    Friend WithEvents cbBundesländer As System.Windows.Forms.ComboBox
+    Friend WithEvents Panel12 As System.Windows.Forms.Panel
+    Friend WithEvents rbRVPrivat As System.Windows.Forms.RadioButton
+    Friend WithEvents rbRVGesetzlich As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents rbKiSt9 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbKiSt8 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents chkPvZuschlag As System.Windows.Forms.CheckBox
+    Friend WithEvents chkVorsorge As System.Windows.Forms.CheckBox
+    Friend WithEvents lblTarif As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents rbBesondere As System.Windows.Forms.RadioButton
+    Friend WithEvents rbAllgemeine As System.Windows.Forms.RadioButton
+    Friend WithEvents lblFaktor As System.Windows.Forms.Label
+    Friend WithEvents txtFaktor As System.Windows.Forms.TextBox
+    Friend WithEvents lbl0 As System.Windows.Forms.Label
+    Friend WithEvents chkDezember As System.Windows.Forms.CheckBox
+    Friend WithEvents itxtKVZ As IntelliText.IntelliText
+    Friend WithEvents lblKVZProzent As System.Windows.Forms.Label
+    Friend WithEvents lblKVZ As System.Windows.Forms.Label
+End Class

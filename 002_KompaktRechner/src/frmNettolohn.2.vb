@@ -1,0 +1,5 @@
+Imports IntelliText
+Partial Public Class frmNettolohn
+    Inherits Standartformular
+
+End Class
