@@ -1,4 +1,4 @@
-Partial Class LohnsteuerClassSelectionForm
+Partial Class frmLStKlassenwahl
     Inherits KompaktRechner.Standartformular
 
     Friend WithEvents gbAusgabe As System.Windows.Forms.GroupBox

@@ -1,7 +1,7 @@
 Imports System.Math
 Imports System.Convert
 
-Partial Class LohnsteuerClassSelectionForm
+Partial Class frmLStKlassenwahl
     Inherits KompaktRechner.Standartformular
 
     'Erste Ausgabe

@@ -1,6 +1,6 @@
 Imports System.IO
 Imports System.Xml
-Partial Public Class LohnsteuerClassSelectionForm
+Partial Public Class frmLStKlassenwahl
     Inherits Standartformular
 
 #Region " Methoden-Überschreibungen "

@@ -1,4 +1,4 @@
-Partial Public Class LohnsteuerClassSelectionForm
+Partial Public Class frmLStKlassenwahl
     Inherits Standartformular
 
     ''' <summary>

@@ -1,4 +1,4 @@
-Partial Class LohnsteuerClassSelectionForm
+Partial Class frmLStKlassenwahl
     Inherits KompaktRechner.Standartformular
 
     'Hinweis: Die folgende Prozedur ist für den Windows Form-Designer erforderlich.
@@ -6,7 +6,7 @@ Partial Class LohnsteuerClassSelectionForm
     'Das Bearbeiten mit dem Code-Editor ist nicht möglich.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(LohnsteuerClassSelectionForm))
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmLStKlassenwahl))
         Me.gbAusgabe = New System.Windows.Forms.GroupBox()
         Me.lblFaktor = New System.Windows.Forms.Label()
         Me.txtFaktor = New System.Windows.Forms.TextBox()
@@ -1318,7 +1318,7 @@ Partial Class LohnsteuerClassSelectionForm
         Me.PictureBox1.TabIndex = 306
         Me.PictureBox1.TabStop = False
         '
-        'LohnsteuerClassSelectionForm
+        'frmLStKlassenwahl
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -1326,7 +1326,7 @@ Partial Class LohnsteuerClassSelectionForm
         Me.Controls.Add(Me.PictureBox1)
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.gbAusgabe)
-        Me.Name = "LohnsteuerClassSelectionForm"
+        Me.Name = "frmLStKlassenwahl"
         Me.Text = "LSt_Klassenwahl"
         Me.Controls.SetChildIndex(Me.gbAusgabe, 0)
         Me.Controls.SetChildIndex(Me.GroupBox1, 0)

@@ -2,7 +2,7 @@ Imports System.Windows.Forms.Clipboard
 Imports IntelliText
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Public Class LohnsteuerClassSelectionForm
+Partial Public Class frmLStKlassenwahl
     Inherits KompaktRechner.Standartformular
 
     'Wird vom Windows Form-Designer benötigt.

@@ -193,8 +193,8 @@ Public Class Standartformular
   End Sub
 
   Private Sub mnuLStKlassenwahl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLStKlassenwahl.Click
-    LohnsteuerClassSelectionForm.Show()
-    LohnsteuerClassSelectionForm.Activate()
+    frmLStKlassenwahl.Show()
+    frmLStKlassenwahl.Activate()
   End Sub
 
   Private Sub mnuKindergeld_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFamilienleistungsausgleich.Click

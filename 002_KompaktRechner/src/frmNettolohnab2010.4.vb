@@ -163,11 +163,11 @@ Partial Public Class frmNettolohnab2010
         Call NettoAusgabe()
     End Sub
 
-    Private Sub rbKiSt8_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles rbKiSt8.CheckedChanged
+    Private Sub rbKiSt8_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles ChurchTaxRadio8.CheckedChanged
         Call NettoAusgabe()
     End Sub
 
-    Private Sub rbKiSt9_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles rbKiSt9.CheckedChanged
+    Private Sub rbKiSt9_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles ChurchTaxRadio9.CheckedChanged
         Call NettoAusgabe()
     End Sub
 

@@ -1,5 +1,10 @@
 Partial Public Class frmNettolohnab2010
     Inherits Standartformular
+    Private Land As Byte
+    Private Tage, Bruttolohn, Entgelt, EntgeltAndDV, MinijobEntgelt As Object
+    Private BeitragssatzPVlok, BeitragssatzPV2lok As Double
+    Private Ziel, ZielPlus, ZielMinus As Object
+    Private components As System.ComponentModel.IContainer
 
     ''' <summary>
     ''' Rebuilds every result field on the form from the current inputs. clMain holds the
