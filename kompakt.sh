@@ -9,8 +9,9 @@ if [ -z "$DISPLAY" ]; then
   export DISPLAY=:99
   Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 &
   sleep 2
+  openbox >/dev/null 2>&1 &
+  sleep 1
 fi
-pgrep -x openbox >/dev/null || { openbox >/dev/null 2>&1 & sleep 1; }
 pgrep -x cupsd >/dev/null || { cupsd; sleep 2; }
 if ! LANG=C lpstat -d 2>/dev/null | grep -q "system default destination"; then
   lpadmin -p PDF -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_noopt.ppd -E && lpadmin -d PDF

@@ -1,7 +1,10 @@
+Imports System.Reflection
+
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Test helper: runs the start-up steps that clMain.Main runs after the licence check, once.
+''' Test helpers: the start-up steps that clMain.Main runs after the licence check, the program's
+''' default form instances, and the steps that follow a file dialog's OK.
 ''' </summary>
 Friend Module Programmstart
     Private gestartet As Boolean
@@ -20,5 +23,28 @@ Friend Module Programmstart
         clMain.Parameter()
         clMain.ParameterSV()
         clMain.upPAP2006_TABBelegungen()
+    End Sub
+
+    ''' <summary>Speichern as after the save dialog's OK for the given file.</summary>
+    Friend Sub Speichern(fenster As Standartformular, datei As String)
+        fenster.dSpeichern.FileName = datei
+        Dialogende(fenster, "dSpeichern_FileOk")
+    End Sub
+
+    ''' <summary>Öffnen as after the open dialog's OK for the given file.</summary>
+    Friend Sub Oeffnen(fenster As Standartformular, datei As String)
+        fenster.dÖffnen.FileName = datei
+        Dialogende(fenster, "dÖffnen_FileOk")
+    End Sub
+
+    Private Sub Dialogende(fenster As Standartformular, handler As String)
+        GetType(Standartformular).GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).
+            Invoke(fenster, {fenster, New System.ComponentModel.CancelEventArgs()})
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Calls a Private Shared routine of clMain that Main calls, such as upLesenXml.</summary>
+    Friend Sub Startroutine(name As String)
+        GetType(clMain).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, Nothing)
     End Sub
 End Module
