@@ -184,7 +184,7 @@ Partial Public Class frmPfändung
             End If
         End If
 
-        If Jahr = 2013 And cbPersonen.SelectedIndex = 1 And Einkommen >= 332.5 Then
+        If Jahr = 2013 And cbPersonen.SelectedIndex = 1 And Einkommen >= 332.5 And cbZeitraum.SelectedIndex = 1 Then
             txtFreibetrag2.Text = Format(txtFreibetrag2.Text - 0.01, "0.00")
         End If
 
@@ -372,21 +372,20 @@ Partial Public Class frmPfändung
         Catch ex As System.IO.DirectoryNotFoundException
             System.IO.Directory.CreateDirectory(dÖffnen.FileName)
 
-            ' The fallback selects the second validity period, not index 4 as on load and reset.
             cbPersonen.Text = cbPersonen.Items(0)
             cbZeitraum.Text = cbZeitraum.Items(0)
-            cbGültigkeit.Text = cbGültigkeit.Items(1)
+            cbGültigkeit.Text = cbGültigkeit.Items(4)
 
         Catch ex As System.IO.FileNotFoundException
 
             cbPersonen.Text = cbPersonen.Items(0)
             cbZeitraum.Text = cbZeitraum.Items(0)
-            cbGültigkeit.Text = cbGültigkeit.Items(1)
+            cbGültigkeit.Text = cbGültigkeit.Items(4)
         Catch ex As Exception
 
             cbPersonen.Text = cbPersonen.Items(0)
             cbZeitraum.Text = cbZeitraum.Items(0)
-            cbGültigkeit.Text = cbGültigkeit.Items(1)
+            cbGültigkeit.Text = cbGültigkeit.Items(4)
         End Try
 
     End Sub
