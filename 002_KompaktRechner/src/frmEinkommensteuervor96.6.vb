@@ -149,7 +149,7 @@ Partial Public Class frmEinkommensteuervor96
         StartzvEK(2016) = 8652
         StartzvEK(2015) = 8472
         StartzvEK(2014) = 8354
-        StartzvEK(2013) = 8004
+        StartzvEK(2013) = 8130
         StartzvEK(2012) = 8004
         StartzvEK(2011) = 8004
         StartzvEK(2010) = 8004
@@ -161,7 +161,7 @@ Partial Public Class frmEinkommensteuervor96
         StartzvEK(2004) = 7664
         StartzvEK(2003) = 7236
         StartzvEK(2002) = 7236
-        StartzvEK(2001) = 13500
+        StartzvEK(2001) = 14094
         StartzvEK(2000) = 13500
         StartzvEK(1999) = 13068
         StartzvEK(1998) = 12366
