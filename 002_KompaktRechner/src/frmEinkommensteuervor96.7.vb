@@ -56,7 +56,12 @@ Partial Public Class frmEinkommensteuervor96
         e.Graphics.DrawString(Space(68) & "Grundtarif" & Space(25) & "Splittingtarif" & Space(24) & "Differenz", Fett, Brushes.Black, Rechteck, Style2)
         Rechteck.Y = Rechteck.Y + Zeilenlänge * 2
         e.Graphics.DrawString("Einkommensteuer:", Normal, Brushes.Black, Rechteck, Style2)
-        e.Graphics.DrawString(Space(55) & pEuro(txtESt.Text) & Space(15) & pEuro(txtEinkommensteuerSplitting.Text) & Space(8) & pEuro(txtEinkommensteuerDifferenz.Text), Normal, Brushes.Black, Rechteck, Style2)
+        If sbJahr.Value >= 2002 Then
+            e.Graphics.DrawString(Space(55) & pEuro(txtESt.Text) & Space(15) & pEuro(txtEinkommensteuerSplitting.Text) & Space(8) & pEuro(txtEinkommensteuerDifferenz.Text), Normal, Brushes.Black, Rechteck, Style2)
+        End If
+        If sbJahr.Value < 2002 Then
+            e.Graphics.DrawString(Space(55) & FormatDeutschmark(txtESt.Text) & Space(15) & FormatDeutschmark(txtEinkommensteuerSplitting.Text) & Space(8) & FormatDeutschmark(txtEinkommensteuerDifferenz.Text), Normal, Brushes.Black, Rechteck, Style2)
+        End If
         Rechteck.Y = Rechteck.Y + Zeilenlänge * 2
         ' Padding follows the width of the marginal difference: zero or at least 10 uses 7 spaces
         ' before the difference, anything else 8, and the splitting column gets 16 spaces from 10
