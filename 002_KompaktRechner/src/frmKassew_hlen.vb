@@ -65,6 +65,7 @@ Public Class frmKassewählen
     Private Sub cmdAbbrechen_Click(sender As System.Object, e As System.EventArgs) Handles cmdAbbrechen.Click
 
         Me.Close()
+        changed = False
 
     End Sub
 
