@@ -61,6 +61,8 @@ Partial Public Class frmNettolohn
         Dim pfad As String
         Dim file As XmlDocument
 
+        ' Setting itxtZielbetrag below must not start a gross search that blanks itxtBrutto.
+        starter = True
         pfad = PfadMerker
         file = New XmlDocument
 
@@ -222,7 +224,7 @@ Partial Public Class frmNettolohn
 
             Directory.CreateDirectory(dÖffnen.FileName)
 
-            Me.sbJahr.Value = 2016
+            Me.sbJahr.Value = 2009
 
             cbStKl.SelectedItem = "I"
             cbZeitraum.SelectedItem = "Monat"
@@ -233,7 +235,7 @@ Partial Public Class frmNettolohn
         Catch vError As FileNotFoundException
 
 
-            Me.sbJahr.Value = 2016
+            Me.sbJahr.Value = 2009
 
             cbStKl.SelectedItem = "I"
             cbZeitraum.SelectedItem = "Monat"
@@ -244,7 +246,7 @@ Partial Public Class frmNettolohn
         Catch vError As Exception
 
 
-            Me.sbJahr.Value = 2016
+            Me.sbJahr.Value = 2009
 
             cbStKl.SelectedItem = "I"
             cbZeitraum.SelectedItem = "Monat"
