@@ -246,12 +246,12 @@ Partial Public Class frmNettolohn
         If chkKrankenV.Checked Then
             e.Graphics.DrawString(Space(55) & Drucken.pEuro(txtKrankenV.Text) & Space(15) & Drucken.pEuro(txtKrankenVAGA.Text) & Space(8) & Drucken.pEuro(txtKrankenVGesamt.Text), Drucken.Normal, Brushes.Black, Rand, Drucken.Style2)
             Rand.Y = Rand.Y + Zb
-            e.Graphics.DrawString("KV-Sonderbeitrag 0,9 %:", Drucken.Normal, Brushes.Black, Rand, Drucken.Style2)
+            e.Graphics.DrawString("KV-Sonderbeitrag " & txtKVSonderbeitragSatz.Text & " %:", Drucken.Normal, Brushes.Black, Rand, Drucken.Style2)
             e.Graphics.DrawString(Space(55) & Drucken.pEuro(txtKVSonderbeitrag.Text) & Space(54) & Drucken.pEuro(txtKVSonderbeitrag.Text), Drucken.Normal, Brushes.Black, Rand, Drucken.Style2)
         Else
             e.Graphics.DrawString(Space(70) & "deaktiviert", Drucken.Normal, Brushes.Black, Rand, Drucken.Style2)
             Rand.Y = Rand.Y + Zb
-            e.Graphics.DrawString("KV-Sonderbeitrag 0,9 %:", Drucken.Normal, Brushes.Black, Rand, Drucken.Style2)
+            e.Graphics.DrawString("KV-Sonderbeitrag " & txtKVSonderbeitragSatz.Text & " %:", Drucken.Normal, Brushes.Black, Rand, Drucken.Style2)
             e.Graphics.DrawString(Space(70) & "deaktiviert", Drucken.Normal, Brushes.Black, Rand, Drucken.Style2)
 
         End If
