@@ -19,6 +19,7 @@ Partial Class frmHauptmenü
     Private Sub InitializeComponent()
         Me.gbAuswahl = New System.Windows.Forms.GroupBox()
         Me.cmdMGeld = New System.Windows.Forms.Button()
+        Me.cmdLStSonstigeBezüge = New System.Windows.Forms.Button()
         Me.cmgMLohn = New System.Windows.Forms.Button()
         Me.cmdMFristen = New System.Windows.Forms.Button()
         Me.cmgGratifikationab2010 = New System.Windows.Forms.Button()
@@ -45,6 +46,7 @@ Partial Class frmHauptmenü
         'gbAuswahl
         '
         Me.gbAuswahl.Controls.Add(Me.cmdMGeld)
+        Me.gbAuswahl.Controls.Add(Me.cmdLStSonstigeBezüge)
         Me.gbAuswahl.Controls.Add(Me.cmgMLohn)
         Me.gbAuswahl.Controls.Add(Me.cmdMFristen)
         Me.gbAuswahl.Controls.Add(Me.cmgGratifikationab2010)
@@ -75,6 +77,16 @@ Partial Class frmHauptmenü
         Me.cmdMGeld.Size = New System.Drawing.Size(190, 25)
         Me.cmdMGeld.TabIndex = 13
         Me.cmdMGeld.Text = "Mutte&rschaftsgeld"
+        '
+        'cmdLStSonstigeBezüge
+        '
+        Me.cmdLStSonstigeBezüge.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdLStSonstigeBezüge.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.cmdLStSonstigeBezüge.Location = New System.Drawing.Point(417, 138)
+        Me.cmdLStSonstigeBezüge.Name = "cmdLStSonstigeBezüge"
+        Me.cmdLStSonstigeBezüge.Size = New System.Drawing.Size(190, 25)
+        Me.cmdLStSonstigeBezüge.TabIndex = 14
+        Me.cmdLStSonstigeBezüge.Text = "Gratifikation 2008/2009"
         '
         'cmgMLohn
         '
@@ -306,6 +318,7 @@ Partial Class frmHauptmenü
     Friend WithEvents cmdNettolohnab2010 As System.Windows.Forms.Button
     Friend WithEvents cmgGratifikationab2010 As System.Windows.Forms.Button
     Friend WithEvents cmdMGeld As System.Windows.Forms.Button
+    Friend WithEvents cmdLStSonstigeBezüge As System.Windows.Forms.Button
     Friend WithEvents cmgMLohn As System.Windows.Forms.Button
     Friend WithEvents cmdMFristen As System.Windows.Forms.Button
     Friend WithEvents cmdBeenden As System.Windows.Forms.Button

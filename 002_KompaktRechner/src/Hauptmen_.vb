@@ -118,7 +118,8 @@ Public Class frmHauptmenü
     End Sub
 
     Private Sub cmdLStSonstigeBezüge_Click(ByVal sender As System.Object, _
-                                           ByVal e As System.EventArgs)
+                                           ByVal e As System.EventArgs) _
+                                           Handles cmdLStSonstigeBezüge.Click
         frmGratifikation0809.Show()
         frmGratifikation0809.Activate()
     End Sub

@@ -142,6 +142,7 @@ Partial Public Class frmGratifikation
     ''' </summary>
     Public Overrides Sub upLesenXml()
 
+        starter = True
         Dim Pfad = PfadMerker
         Dim Dokument As Xml.XmlDocument = New Xml.XmlDocument
         ' Without a resolver, the document cannot pull in external DTDs or entities while loading.

@@ -134,6 +134,7 @@ Partial Public Class frmGratifikation
     End Sub
 
     Private Sub cmdBerechnen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBerechnen.Click
+        starter = False
         BruttoAusgabe()
     End Sub
 

@@ -15,6 +15,7 @@ Partial Public Class frmGratifikation0809
     ''' defaults are applied on top.
     ''' </summary>
     Public Overrides Sub upLesenXml()
+        starter = True
         Dim strPfad As String
         Dim objXmlDocument As XmlDocument
         strPfad = PfadMerker
@@ -656,6 +657,7 @@ Partial Public Class frmGratifikation0809
     Private Sub cmdBerechnen_Click(
             ByVal eventSender As System.Object,
             ByVal eventArgs As System.EventArgs) Handles cmdBerechnen.Click
+        starter = False
         BruttoAusgabe()
     End Sub
 
