@@ -70,10 +70,9 @@ Partial Public Class frmLohnsteuer
 
                 Dim nodeTabelle As XmlElement
                 nodeTabelle = xmlDat.CreateElement("Tabelle")
-                ' Values other than 0, 1 or 2 leave Tabelle empty.
-                If clMain.PensionInsuranceStatus = 0 Then nodeTabelle.InnerText = "Allgemeine"
-                If clMain.PensionInsuranceStatus = 1 Then nodeTabelle.InnerText = "Besondere"
-                If clMain.PensionInsuranceStatus = 2 Then nodeTabelle.InnerText = "Günstigerprüfung"
+                If rbAllgemeine.Checked Then nodeTabelle.InnerText = "Allgemeine"
+                If rbBesondere.Checked Then nodeTabelle.InnerText = "Besondere"
+                If rbBesondere.Checked And chkVorsorge.Checked Then nodeTabelle.InnerText = "Günstigerprüfung"
                 myNode.AppendChild(nodeTabelle)
 
                 Dim nodeStKl As XmlElement
