@@ -286,6 +286,7 @@ Partial Public Class frmLohnsteuer
             End If
 
             LStWeiche()
+            Dim Vorsorge = InsuranceLumpSum, StufeVon = LZALUG, StufeBis = LZALOG 'Werte zum eingegebenen Lohn, vor dem Lauf mit erhöhtem Lohn
 
             LStKirchensteuer()
 
@@ -383,13 +384,13 @@ Partial Public Class frmLohnsteuer
             txtGrenz.Text = Format(((DIFF) * 10000) / (STTX), "0.0000")
 
 
-            txtVorsorge.Text = Format(InsuranceLumpSum, "0.00")
+            txtVorsorge.Text = Format(Vorsorge, "0.00")
             ' Checks the entered text rather than GrossWage, which was raised above.
             If BETRAG(itxtBrutto.Text) = 0 Then txtVorsorge.Text = Format(0, "0.00")
 
             lblTabellenStufen.Text = "" 'fehler abfangen
             ' A table step range is only shown up to 2003; for later years the label stays empty.
-            If JAHR <= 2003 Then lblTabellenStufen.Text = "Tabellenstufe: " & Format(LZALUG, "0.00") & " bis " & Format(LZALOG, "0.00") & Währung
+            If JAHR <= 2003 Then lblTabellenStufen.Text = "Tabellenstufe: " & Format(StufeVon, "0.00") & " bis " & Format(StufeBis, "0.00") & Währung
         Catch e As Exception
 
         End Try
