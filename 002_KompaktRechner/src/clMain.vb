@@ -814,7 +814,7 @@ Public Class clMain
         BeitragssatzRV(2012) = 19.6 : BeitragssatzAV(2012) = 3.0 : BeitragssatzKV(2012) = 14.6 : BeitragssatzPV(2012) = 1.95 : BeitragssatzPV2(2012) = 2.2 : KVSonderbeitragSatz(2012) = 0.9 : Faktor(2012) = 0.7491
         BeitragssatzRV(2013) = 18.9 : BeitragssatzAV(2013) = 3.0 : BeitragssatzKV(2013) = 14.6 : BeitragssatzPV(2013) = 2.05 : BeitragssatzPV2(2013) = 2.3 : KVSonderbeitragSatz(2013) = 0.9 : Faktor(2013) = 0.7605
         BeitragssatzRV(2014) = 18.9 : BeitragssatzAV(2014) = 3.0 : BeitragssatzKV(2014) = 14.6 : BeitragssatzPV(2014) = 2.05 : BeitragssatzPV2(2014) = 2.3 : KVSonderbeitragSatz(2014) = 0.9 : Faktor(2014) = 0.7605
-        BeitragssatzRV(2015) = 18.7 : BeitragssatzAV(2015) = 3.0 : BeitragssatzKV(2015) = 14.6 : BeitragssatzPV(2015) = 2.35 : BeitragssatzPV2(2015) = 2.6 : KVSonderbeitragSatz(2015) = 0 : Faktor(2015) = 0.7605
+        BeitragssatzRV(2015) = 18.7 : BeitragssatzAV(2015) = 3.0 : BeitragssatzKV(2015) = 14.6 : BeitragssatzPV(2015) = 2.35 : BeitragssatzPV2(2015) = 2.6 : KVSonderbeitragSatz(2015) = 0 : Faktor(2015) = 0.7585
         ' The MaxJahr values are defaults only: upLesenXmlSV runs after this in Main and
         ' overwrites them from EinstellungenSV.xml.
         BeitragssatzRV(MaxJahr) = 18.7 : BeitragssatzAV(MaxJahr) = 3.0 : BeitragssatzKV(MaxJahr) = 14.6 : BeitragssatzPV(MaxJahr) = 2.35 : BeitragssatzPV2(MaxJahr) = 2.6 : KVSonderbeitragSatz(MaxJahr) = 0 : Faktor(MaxJahr) = 0.7547
