@@ -1,4 +1,5 @@
 Imports System.Math
+Imports System.Xml
 
 Partial Public Class frmNettolohnab2010
     Inherits Standartformular
@@ -309,6 +310,160 @@ Partial Public Class frmNettolohnab2010
         itxtBrutto.Focus()
         ' Recomputes so every output matches the reset inputs.
         Call NettoAusgabe()
+    End Sub
+
+#End Region
+
+#Region "Xml"
+
+    ''' <summary>
+    ''' Writes the inputs as frmNettolohn does: a frmNettolohnab2010 element under the
+    ''' ProgrammnameSpeichern root. Opening refills the inputs, and their change handlers
+    ''' recompute the results.
+    ''' </summary>
+    Public Overrides Sub upSpeichernXml()
+        Dim file As New XmlDocument
+        Dim wurzel As XmlElement = file.CreateElement("frmNettolohnab2010")
+        Dim neu = Sub(name As String, wert As String) wurzel.AppendChild(file.CreateElement(name)).InnerText = wert
+        Dim JaNein = Function(wert As Boolean) If(wert, "Ja", "Nein")
+
+        neu("BruttooderVBez", If(rbArbeitslohn.Checked, rbArbeitslohn.Text, rbVBez.Text))
+        neu("Bruttolohn", itxtBrutto.Text)
+        neu("Versorgungsbezüge", itxtVBEZ.Text)
+        neu("Bezugsdauer", CStr(sbZMVB.Value))
+        neu("Laufzeitbeginn", CStr(sbVFBJahr.Value))
+        neu("BetragErstmonat", itxtBetragErstmonat.Text)
+        neu("SonderzahlungenErstjahr", itxtVBEZS.Text)
+        neu("Jahr", CStr(sbJahr.Value))
+        neu("Zeitraum", CStr(cbZeitraum.SelectedItem))
+        neu("Freibetrag", itxtFreibetrag.Text)
+        neu("Hinzurechnungsbetrag", itxtHinzu.Text)
+        neu("Kinderfreibeträge", CStr(sbKinderFB.Value))
+        neu("ZahlderKinder", CStr(sbKiGeld.Value))
+        neu("Altersentlastungsbetrag", JaNein(chkAltersEB.Checked))
+        neu("AltersentlastungsbetragJahr", CStr(sbAltersEB2006Jahr.Value))
+        neu("Abweichentgelt", itxtAbweichEntgelt.Text)
+        neu("EntgeltandDV", itxtAndDV.Text)
+        neu("Bemessungsgrundlage", CStr(cbBundesländer.SelectedItem))
+        neu("Gleitzone", JaNein(chkMinijob800.Checked))
+        neu("GleitzoneGültigkeit", If(rbMinijob800ohneRV.Checked, "ohne RV", "alle SV-Zweige"))
+        neu("Übergangsregelung", JaNein(chkÜbergangsregelung.Checked))
+        neu("Dezember", JaNein(chkDezember.Checked))
+        neu("Lohnsteuer", JaNein(chkLohnsteuer.Checked))
+        neu("Steuerklasse", CStr(cbStKl.SelectedItem))
+        neu("Faktor", txtFaktor.Text)
+        neu("Kirchensteuer", JaNein(ChurchTaxCheckBox.Checked))
+        neu("Kirchensteuersatz", If(ChurchTaxRadio9.Checked, "9", "8"))
+        neu("Solidaritätszuschlag", JaNein(SolidarityTaxCheckBox.Checked))
+        neu("Rentenversicherung", JaNein(chkRentenV.Checked))
+        neu("RVArt", If(rbRVPrivat.Checked, rbRVPrivat.Text, rbRVGesetzlich.Text))
+        neu("Arbeitslosenversicherung", JaNein(UnemploymentCheckBox.Checked))
+        neu("Pflegeversicherung", JaNein(chkPflegeV.Checked))
+        neu("PV-Zuschlag", JaNein(rbPVSatz2.Checked))
+        neu("Krankenversicherung", JaNein(chkKrankenV.Checked))
+        neu("KVArt", CStr(cbKrankenversicherung.SelectedItem))
+        neu("KV-Beitrag", itxtKV.Text)
+        neu("KV-Zusatzbeitrag", itxtKVZ.Text)
+        neu("Kindergeld", JaNein(chkKiGeld.Checked))
+        neu("ZuAbzug", If(rbNettoAbzug.Checked, "abzüglich", "zuzüglich"))
+        neu("BetragZuAbzug", itxtNettozuschlag.Text)
+        neu("AuswahlZielbetrag", CStr(cbZielbetrag.SelectedItem))
+        neu("Zielbetrag", itxtZielbetrag.Text)
+
+        file.AppendChild(file.CreateXmlDeclaration("1.0", "utf-8", Nothing))
+        file.AppendChild(file.CreateElement(ProgrammnameSpeichern)).AppendChild(wurzel)
+        file.Save(PfadMerker)
+    End Sub
+
+    Public Overrides Sub upLesenXml()
+        Dim file As New XmlDocument
+        Dim wert = Function(name As String) file.SelectSingleNode("//" & name).InnerText
+
+        ' Filling the target amount must not start the search for the gross amount.
+        starter = True
+        ' A missing element or a value outside a control's range ends the reading; the fields read
+        ' before keep their new values.
+        Try
+            file.Load(PfadMerker)
+
+            If wert("BruttooderVBez") = rbVBez.Text Then rbVBez.Checked = True Else rbArbeitslohn.Checked = True
+            itxtBrutto.Text = wert("Bruttolohn")
+            itxtVBEZ.Text = wert("Versorgungsbezüge")
+            sbZMVB.Value = CDec(wert("Bezugsdauer"))
+            sbVFBJahr.Value = CDec(wert("Laufzeitbeginn"))
+            itxtBetragErstmonat.Text = wert("BetragErstmonat")
+            itxtVBEZS.Text = wert("SonderzahlungenErstjahr")
+            sbJahr.Value = CDec(wert("Jahr"))
+            cbZeitraum.SelectedItem = wert("Zeitraum")
+            itxtFreibetrag.Text = wert("Freibetrag")
+            itxtHinzu.Text = wert("Hinzurechnungsbetrag")
+            sbKinderFB.Value = CDec(wert("Kinderfreibeträge"))
+            sbKiGeld.Value = CDec(wert("ZahlderKinder"))
+            chkAltersEB.Checked = wert("Altersentlastungsbetrag") = "Ja"
+            sbAltersEB2006Jahr.Value = CDec(wert("AltersentlastungsbetragJahr"))
+            itxtAbweichEntgelt.Text = wert("Abweichentgelt")
+            itxtAndDV.Text = wert("EntgeltandDV")
+            cbBundesländer.SelectedItem = wert("Bemessungsgrundlage")
+            chkMinijob800.Checked = wert("Gleitzone") = "Ja"
+            If wert("GleitzoneGültigkeit") = "ohne RV" Then rbMinijob800ohneRV.Checked = True Else rbMinijob800alle.Checked = True
+            chkÜbergangsregelung.Checked = wert("Übergangsregelung") = "Ja"
+            chkDezember.Checked = wert("Dezember") = "Ja"
+            chkLohnsteuer.Checked = wert("Lohnsteuer") = "Ja"
+            cbStKl.SelectedItem = wert("Steuerklasse")
+            txtFaktor.Text = wert("Faktor")
+            ChurchTaxCheckBox.Checked = wert("Kirchensteuer") = "Ja"
+            If wert("Kirchensteuersatz") = "9" Then ChurchTaxRadio9.Checked = True Else ChurchTaxRadio8.Checked = True
+            SolidarityTaxCheckBox.Checked = wert("Solidaritätszuschlag") = "Ja"
+            chkRentenV.Checked = wert("Rentenversicherung") = "Ja"
+            If wert("RVArt") = rbRVPrivat.Text Then rbRVPrivat.Checked = True Else rbRVGesetzlich.Checked = True
+            UnemploymentCheckBox.Checked = wert("Arbeitslosenversicherung") = "Ja"
+            chkPflegeV.Checked = wert("Pflegeversicherung") = "Ja"
+            If wert("PV-Zuschlag") = "Ja" Then rbPVSatz2.Checked = True Else rbPVSatz1.Checked = True
+            chkKrankenV.Checked = wert("Krankenversicherung") = "Ja"
+            cbKrankenversicherung.SelectedItem = wert("KVArt")
+            itxtKV.Text = wert("KV-Beitrag")
+            itxtKVZ.Text = wert("KV-Zusatzbeitrag")
+            chkKiGeld.Checked = wert("Kindergeld") = "Ja"
+            If wert("ZuAbzug") = "abzüglich" Then rbNettoAbzug.Checked = True Else rbNettoZuschlag.Checked = True
+            itxtNettozuschlag.Text = wert("BetragZuAbzug")
+            cbZielbetrag.SelectedItem = wert("AuswahlZielbetrag")
+            itxtZielbetrag.Text = wert("Zielbetrag")
+        Catch vError As Exception
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The window's own settings file under root keeps only the Bundesland and the church-tax rate;
+    ''' the other selections always start as upZurücksetzen sets them.
+    ''' </summary>
+    Public Overrides Sub uplesenxmlStandard()
+        Dim file As New XmlDocument
+
+        cbStKl.SelectedItem = "I"
+        cbZeitraum.SelectedItem = "Monat"
+        cbZielbetrag.SelectedItem = "Nettolohn"
+        cbKrankenversicherung.SelectedItem = "Gesetzlich"
+        cbBundesländer.SelectedIndex = 0
+
+        ' A missing or unreadable file leaves the defaults above.
+        Try
+            file.Load(root & "\EinstellungenNettolohnab2010.xml")
+            cbBundesländer.SelectedItem = file.SelectSingleNode("//Bemessungsgrundlage").InnerText
+            If file.SelectSingleNode("//Kirchensteuersatz").InnerText = "9" Then ChurchTaxRadio9.Checked = True
+        Catch vError As Exception
+        End Try
+    End Sub
+
+    Public Overrides Sub upSpeichernxmlStandard()
+        Dim file As New XmlDocument
+        Dim wurzel As XmlElement = file.CreateElement("frmNettolohnab2010")
+
+        wurzel.AppendChild(file.CreateElement("Bemessungsgrundlage")).InnerText = CStr(cbBundesländer.SelectedItem)
+        wurzel.AppendChild(file.CreateElement("Kirchensteuersatz")).InnerText = If(ChurchTaxRadio9.Checked, "9", "8")
+
+        file.AppendChild(file.CreateXmlDeclaration("1.0", "utf-8", Nothing))
+        file.AppendChild(file.CreateElement(ProgrammnameSpeichern)).AppendChild(wurzel)
+        file.Save(root & "\EinstellungenNettolohnab2010.xml")
     End Sub
 
 #End Region
