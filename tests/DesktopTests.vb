@@ -12,20 +12,21 @@ Public Class DesktopTests
         Starten()
         Dim desktop = Forms.frmHauptmenü
         desktop.Show()
-        Dim knöpfe As New Dictionary(Of Button, String) From {
-            {desktop.cmdLohnsteuer, "frmLohnsteuer"}, {desktop.cmgGratifikationab2010, "frmGratifikation"},
-            {desktop.cmdLStKlassenwahl, "frmLStKlassenwahl"}, {desktop.cmdEinkommensteuer, "frmEinkommensteuer"},
-            {desktop.cmdEinkommensteuervor96, "frmEinkommensteuervor96"}, {desktop.cmdKindergeld, "frmFamilienleistungsausgleich"},
-            {desktop.cmdNettolohnab2010, "frmNettolohnab2010"}, {desktop.cmdNettolohn, "frmNettolohn"},
-            {desktop.cmdLohnpfändung, "frmPfändung"}, {desktop.cmdVersorgungsfreibetrag, "frmVersorgungsfreibetrag"},
-            {desktop.cmdMFristen, "frmMutterschaftsfristen"}, {desktop.cmdMGeld, "frmMutterschaftsgeld"},
-            {desktop.cmgMLohn, "frmMutterschaftslohn"}, {desktop.cmdProgrammerläuterungen, "frmErläuterungen"}}
+        Dim knöpfe As New Dictionary(Of Button, Form) From {
+            {desktop.cmdLohnsteuer, Forms.frmLohnsteuer}, {desktop.cmgGratifikationab2010, Forms.frmGratifikation},
+            {desktop.cmdLStSonstigeBezüge, Forms.frmGratifikation0809}, {desktop.cmdLStKlassenwahl, Forms.frmLStKlassenwahl},
+            {desktop.cmdEinkommensteuer, Forms.frmEinkommensteuer}, {desktop.cmdEinkommensteuervor96, Forms.frmEinkommensteuervor96},
+            {desktop.cmdKindergeld, Forms.frmFamilienleistungsausgleich}, {desktop.cmdNettolohnab2010, Forms.frmNettolohnab2010},
+            {desktop.cmdNettolohn, Forms.frmNettolohn}, {desktop.cmdLohnpfändung, Forms.frmPfändung},
+            {desktop.cmdVersorgungsfreibetrag, Forms.frmVersorgungsfreibetrag}, {desktop.cmdMFristen, Forms.frmMutterschaftsfristen},
+            {desktop.cmdMGeld, Forms.frmMutterschaftsgeld}, {desktop.cmgMLohn, Forms.frmMutterschaftslohn},
+            {desktop.cmdProgrammerläuterungen, Forms.frmErläuterungen}}
         For Each knopf In knöpfe
+            knopf.Value.Hide()
             knopf.Key.PerformClick()
             Application.DoEvents()
-            Dim fenster = Application.OpenForms(knopf.Value)
-            Assert.True(fenster IsNot Nothing AndAlso fenster.Visible, knopf.Value)
-            fenster.Close()
+            Assert.True(knopf.Value.Visible, knopf.Key.Text)
+            knopf.Value.Close()
         Next
     End Sub
 End Class

@@ -2,7 +2,7 @@ Imports System.IO
 
 ''' <summary>
 ''' Gratifikation (frmGratifikation) and Gratifikation 2008/2009 (frmGratifikation0809): the bonus
-''' calculation, Öffnen after a target search, Neu berechnen and the desktop button.
+''' calculation, Öffnen after a target search and Neu berechnen.
 ''' </summary>
 Public Class GratifikationTests
     <Fact>
@@ -81,16 +81,6 @@ Public Class GratifikationTests
             Application.DoEvents()
             Assert.Equal("3000,00", Feld(f, "txtNettogratifikation").Text)
         Next
-    End Sub
-
-    <Fact>
-    Public Sub DesktopKnopfOeffnetGratifikation0809()
-        Starten()
-        Forms.frmHauptmenü.Show()
-        Forms.frmGratifikation0809.Hide()
-        Forms.frmHauptmenü.cmdLStSonstigeBezüge.PerformClick()
-        Application.DoEvents()
-        Assert.True(Forms.frmGratifikation0809.Visible)
     End Sub
 
     Private Shared Function Feld(fenster As Form, name As String) As Control
