@@ -86,7 +86,7 @@ Partial Public Class frmLStKlassenwahl
             End If
             sbKinder2.Value = CDec(xmlDokument.SelectSingleNode("//ZahlderKinderEhemann").InnerText)
             ChurchTaxCombo2.SelectedItem = xmlDokument.SelectSingleNode("//KirchensteuerEhemann").InnerText
-            If xmlDokument.SelectSingleNode("//Ausgabeart").InnerText = IncomeTaxRadio.Text Then
+            If xmlDokument.SelectSingleNode("//Ausgabeart").InnerText = "LSt" Then
                 IncomeTaxRadio.Checked = True
             Else
                 SolidarityChurchTaxRadio.Checked = True
