@@ -67,7 +67,7 @@ Partial Public Class frmLStKlassenwahl
         e.Graphics.DrawString(Convert.ToString(cbBundesländer1.SelectedItem), Normalg, Brushes.Black, XPos1, t.Y, Style1)
         e.Graphics.DrawString(Convert.ToString(cbBundesländer2.SelectedItem), Normalg, Brushes.Black, XPos2, t.Y, Style1)
         t.Y = t.Y + h * 2
-        e.Graphics.DrawString("Bruttomonatslohn:", Normalg, Brushes.Black, XPos, t.Y, Style2)
+        e.Graphics.DrawString(lblBruttolohn.Text, Normalg, Brushes.Black, XPos, t.Y, Style2)
         e.Graphics.DrawString(Format(BETRAG(itxtBrutto1.Text), "Currency"), Normalg, Brushes.Black, XPos1, t.Y, Style1)
         e.Graphics.DrawString(Format(BETRAG(itxtBrutto2.Text), "Currency"), Normalg, Brushes.Black, XPos2, t.Y, Style1)
         t.Y = t.Y + h * 2
@@ -201,7 +201,7 @@ Partial Public Class frmLStKlassenwahl
         t.Y = t.Y + h * 2
         ' The row label spans two lines. The factor values are drawn on the second line, next to
         ' "Faktor:".
-        e.Graphics.DrawString("VI/VI-  ", Normalg, Brushes.Black, Position0, t.Y, Style2)
+        e.Graphics.DrawString("IV/IV-  ", Normalg, Brushes.Black, Position0, t.Y, Style2)
         t.Y = t.Y + h
         e.Graphics.DrawString("IV-Fak:  ", Normalg, Brushes.Black, Position2, t.Y, Style1)
         e.Graphics.DrawString("IV-Fak:  ", Normalg, Brushes.Black, Position4, t.Y, Style1)
