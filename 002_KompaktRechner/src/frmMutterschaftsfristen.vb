@@ -151,7 +151,7 @@ Public Class frmMutterschaftsfristen
         'Ausgabe Dauer für Dauer
         'Grundsätzlich Ende-Anfang=Dauer 
         '26.05-27.12= 333-307=26 Tage minimum 26 Tage
-        txtBisBeginnSchutzfristDauer.Text = CStr(dtpSchutzfristVor.AddDays(-1).Subtract(dtpMutAblauf.AddDays(-280)).Days + 1)
+        txtBisBeginnSchutzfristDauer.Text = CStr(CDate(txtBisBeginnSchutzfristEnde.Text).Subtract(dtpMutAblauf.AddDays(-280)).Days + 1)
 
 
         'Gesamt
