@@ -54,12 +54,7 @@ Public Class AllgemeinTests
         box.CreateControl()
         For Each fall In {({"1234,567", "1234,56"}), ({"1,2,3", "1,23"}), ({",5", "5"}), ({"05", "0"}), ({"12a3", "123"})}
             box.Text = ""
-            ' As a TextBox takes a key: KeyPress first, then the character goes in at the caret unless Handled.
-            For Each zeichen In fall(0)
-                Dim e As New KeyPressEventArgs(zeichen)
-                GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {e})
-                If Not e.Handled Then box.SelectedText = zeichen
-            Next
+            Tippen(box, fall(0))
             Assert.Equal(fall(1), box.Text)
         Next
     End Sub

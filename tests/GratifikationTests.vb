@@ -54,10 +54,7 @@ Public Class GratifikationTests
             Dim lohnsteuer = Feld(f, "txtLSt").Text
             Speichern(f, datei)
             ' A typed target searches the gross and replaces the bonus.
-            f.Activate()
-            Feld(f, "itxtZielbetrag").Focus()
-            SendKeys.SendWait("3000")
-            Application.DoEvents()
+            Tippen(Feld(f, "itxtZielbetrag"), "3000")
             Assert.NotEqual("5000", Feld(f, "itxtBrutto").Text)
             Oeffnen(f, datei)
             Assert.Equal({"5000", lohnsteuer}, {Feld(f, "itxtBrutto").Text, Feld(f, "txtLSt").Text})

@@ -30,9 +30,7 @@ Public Class NettolohnTests
         Speichern(f, datei)
         ' A target search (the user types into the target field) before the file is opened.
         f.cbZielbetrag.SelectedItem = "Nettolohn"
-        GetType(frmNettolohn).GetMethod("itxtZielbetrag_KeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).
-            Invoke(f, {f.itxtZielbetrag, New KeyPressEventArgs("2"c)})
-        f.itxtZielbetrag.Text = "2000"
+        Tippen(f.itxtZielbetrag, "2000")
         f.sbJahr.Value = 2005
         Oeffnen(f, datei)
         Assert.Equal({"2009", "3000", "535,33", "1776,66"}, {f.sbJahr.Value.ToString(), f.itxtBrutto.Text, f.txtLSt.Text, f.txtNettolohn.Text})

@@ -43,6 +43,19 @@ Friend Module Programmstart
         Application.DoEvents()
     End Sub
 
+    ''' <summary>
+    ''' Types into a text box as a key press does: KeyPress first (the control's and the window's
+    ''' handlers), then the character goes in at the caret unless a handler set Handled.
+    ''' </summary>
+    Friend Sub Tippen(box As TextBox, text As String)
+        For Each zeichen In text
+            Dim e As New KeyPressEventArgs(zeichen)
+            GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {e})
+            If Not e.Handled Then box.SelectedText = zeichen
+        Next
+        Application.DoEvents()
+    End Sub
+
     ''' <summary>Calls a Private Shared routine of clMain that Main calls, such as upLesenXml.</summary>
     Friend Sub Startroutine(name As String)
         GetType(clMain).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, Nothing)
