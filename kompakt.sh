@@ -13,7 +13,7 @@ if [ -z "$DISPLAY" ]; then
   sleep 1
 fi
 pgrep -x cupsd >/dev/null || { cupsd; sleep 2; }
-if ! LANG=C lpstat -d 2>/dev/null | grep -q "system default destination"; then
+if ! LANG=C lpstat -d 2>/dev/null | grep -q "system default destination:"; then
   lpadmin -p PDF -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_noopt.ppd -E && lpadmin -d PDF
 fi
 case "$1" in
