@@ -28,7 +28,7 @@ Public Class LohnsteuerTests
         For Each vorsorge In {False, True}
             f.rbBesondere.Checked = True : f.chkVorsorge.Checked = vorsorge
             Speichern(f, datei)
-            f.rbAllgemeine.Checked = True : f.chkVorsorge.Checked = False
+            f.rbAllgemeine.Checked = True : f.chkVorsorge.Checked = Not vorsorge
             Oeffnen(f, datei)
             Assert.True(f.rbBesondere.Checked)
             Assert.Equal(vorsorge, f.chkVorsorge.Checked)

@@ -506,7 +506,7 @@ Partial Public Class frmLohnsteuer
             itxtBrutto.Text = xmlDok.SelectSingleNode("//Bruttolohn").InnerText
 
             If xmlDok.SelectSingleNode("//Tabelle").InnerText = "Allgemeine" Then rbAllgemeine.Checked = True
-            If xmlDok.SelectSingleNode("//Tabelle").InnerText = "Besondere" Then rbBesondere.Checked = True
+            If xmlDok.SelectSingleNode("//Tabelle").InnerText = "Besondere" Then rbBesondere.Checked = True : chkVorsorge.Checked = False
             ' "Günstigerprüfung" is stored as the special table with chkVorsorge checked.
             If xmlDok.SelectSingleNode("//Tabelle").InnerText = "Günstigerprüfung" Then
                 rbBesondere.Checked = True
