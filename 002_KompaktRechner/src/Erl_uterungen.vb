@@ -34,19 +34,21 @@ Public Class frmErläuterungen
         Me.Text = "Programmerläuterungen - " & clMain.Programmname & " - " & clMain.Verlagsname
         ' Hide every module entry first so that only the current sender's entry stays visible,
         ' even when another module reuses the open window.
-        mnuEinkommensteuer.Visible = False
-        mnuEStvor96.Visible = False
-        mnuFamilienleistungsausgleich.Visible = False
-        mnuGratifikation.Visible = False
-        mnuLStKlassenwahl.Visible = False
-        mnuLohnsteuer.Visible = False
-        mnuPfändung.Visible = False
-        mnuNettolohn.Visible = False
-        mnuVFB.Visible = False
-        mnuFristen.Visible = False
-        mnuLohn.Visible = False
-        mnuGeld.Visible = False
-        mnuHauptmenü.Visible = False
+        If clMain.absender <> "" Then
+            mnuEinkommensteuer.Visible = False
+            mnuEStvor96.Visible = False
+            mnuFamilienleistungsausgleich.Visible = False
+            mnuGratifikation.Visible = False
+            mnuLStKlassenwahl.Visible = False
+            mnuLohnsteuer.Visible = False
+            mnuPfändung.Visible = False
+            mnuNettolohn.Visible = False
+            mnuVFB.Visible = False
+            mnuFristen.Visible = False
+            mnuLohn.Visible = False
+            mnuGeld.Visible = False
+            mnuHauptmenü.Visible = False
+        End If
 
         ' The general start page sits directly in Hilfe, so no folder is set.
         If clMain.absender = "Main" Then
@@ -135,7 +137,7 @@ Public Class frmErläuterungen
             folder = "desk"
         End If
         ' Cleared so that a later activation matches no sender and keeps the page the user has
-        ' navigated to. The module entries hidden above then stay hidden.
+        ' navigated to. The module entries shown before then stay visible.
         clMain.absender = ""
     End Sub
 
