@@ -333,10 +333,10 @@ Public Class IncomeTaxCalculator1998
 
     Shared Sub ComputeSolidarityTax1998()
 
-        ' This uses its own free amount of 1332 per splitting factor, independent of MSOLZ98.
+        ' This uses the same free amount of 1836 per splitting factor as MSOLZ98.
         clMain.SolZ = Int(clMain.EStMaßstab * 5.5) / 100
-        If clMain.EStMaßstab <= (1332 * clMain.Splitting) Then clMain.SolZ = 0
-        If clMain.SolZ > Int((clMain.EStMaßstab - (clMain.Splitting * 1332)) * 20) / 100 Then clMain.SolZ = Int((clMain.EStMaßstab - (clMain.Splitting * 1332)) * 20) / 100
+        If clMain.EStMaßstab <= (1836 * clMain.Splitting) Then clMain.SolZ = 0
+        If clMain.SolZ > Int((clMain.EStMaßstab - (clMain.Splitting * 1836)) * 20) / 100 Then clMain.SolZ = Int((clMain.EStMaßstab - (clMain.Splitting * 1836)) * 20) / 100
         If clMain.SolZ < 0 Then clMain.SolZ = 0
 
     End Sub
