@@ -32,8 +32,8 @@ Partial Class frmLStKlassenwahl
             '1.4.2. Barlohn (Lohnsteuerfreibetrag)
             If itxtBrutto1.Text <> "" Then
                 ' The text converts implicitly and is then stored in cents, e.g. "2500,50" becomes
-                ' 250050. A non-numeric entry throws, the empty Catch swallows it, and outputs set
-                ' before that step keep their values.
+                ' 250050. A non-numeric entry throws, the Catch clears the class labels, and the
+                ' other outputs set before that step keep their values.
                 GrossWage = itxtBrutto1.Text
                 GrossWage = GrossWage * 100
             Else
@@ -392,7 +392,8 @@ Partial Class frmLStKlassenwahl
                 End If
             End If
         Catch ex As Exception
-
+            TaxClassLabel1.Text = ""
+            TaxClassLabel2.Text = ""
         End Try
     End Sub
 
