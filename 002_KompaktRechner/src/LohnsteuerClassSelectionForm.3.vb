@@ -94,7 +94,7 @@ Partial Public Class frmLStKlassenwahl
             HealthSurchargeTextBox1.Text = xmlDokument.SelectSingleNode("//KV-ZusatzbeitragEhefrau").InnerText
             HealthSurchargeTextBox2.Text = xmlDokument.SelectSingleNode("//KV-ZusatzbeitragEhemann").InnerText
         Catch ex As IO.DirectoryNotFoundException
-            Directory.CreateDirectory(dÖffnen.FileName)
+            Directory.CreateDirectory(Path.GetDirectoryName(xmlPfad))
             rbMonat.Checked = True
             cbBundesländer1.SelectedIndex = 0
             cbBundesländer2.SelectedIndex = 0
@@ -124,7 +124,7 @@ Partial Public Class frmLStKlassenwahl
             xmlTextSchreiber.WriteEndDocument()
             xmlTextSchreiber.Close()
         Catch ex As DirectoryNotFoundException
-            Directory.CreateDirectory(dSpeichern.FileName)
+            Directory.CreateDirectory(Path.GetDirectoryName(xmlPfad))
             xmlSColectorF = New StreamWriter(xmlPfad)
             xmlTextSchreiber = New Xml.XmlTextWriter(xmlSColectorF)
             xmlTextSchreiber.WriteStartDocument()
@@ -388,7 +388,13 @@ Partial Public Class frmLStKlassenwahl
         itxtBrutto1.Focus()
     End Sub
     Private Sub frmLStKlassenwahl_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        upSpeichernxmlStandard()
+        Try
+            upSpeichernxmlStandard()
+        Catch ex As IOException
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, clMain.Programmname)
+        Catch ex As UnauthorizedAccessException
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, clMain.Programmname)
+        End Try
     End Sub
     Private Sub frmLStKlassenwahl_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.Alt And e.KeyCode = Keys.Space Then
