@@ -338,7 +338,7 @@ Partial Class Standartformular
     '
     Me.DruckerEinstellungen.AllowPrintToFile = False
     Me.DruckerEinstellungen.Document = Me.Seite
-    Me.DruckerEinstellungen.PrintToFile = True
+    Me.DruckerEinstellungen.PrintToFile = False
     Me.DruckerEinstellungen.UseEXDialog = True
     '
     'TestVorschau
