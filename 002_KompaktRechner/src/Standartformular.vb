@@ -385,9 +385,11 @@ Public Class Standartformular
     Dim lingrd As New System.Drawing.Drawing2D.LinearGradientBrush(aa, farbe1, farbe2, _
                                                                     Drawing2D.LinearGradientMode.Vertical)
     e.Graphics.FillRectangle(lingrd, aa)
+    lingrd.Dispose()
 
     Dim b As New System.Drawing.SolidBrush(farbe3)
     e.Graphics.FillRectangle(b, bb)
+    b.Dispose()
   End Sub
 
   ''' <summary>
