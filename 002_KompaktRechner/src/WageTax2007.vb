@@ -703,8 +703,8 @@ Public Class WageTax2007
                 clMain.TaxSupplement = 0
             End If
             clMain.SolidarityTaxSpecial = clMain.TaxSupplement * 5.5
-            clMain.SolidarityTaxSpecial = Int(clMain.SolidarityTaxSpecial)
             clMain.SolidarityTaxSpecial = clMain.SolidarityTaxSpecial / 100
+            clMain.SolidarityTaxSpecial = Int(clMain.SolidarityTaxSpecial)
             If clMain.ChurchTaxFlag > 0 Then
                 clMain.ChurchTaxBaseSpecial = clMain.TaxSupplement
             Else
