@@ -412,7 +412,7 @@ Public Class cl2011Dezember
                 ' The pension lump sum is 102 €, or only the smaller remainder of the pension
                 ' after the supplement.
                 If clMain.TaxablePension - clMain.PensionReliefSupplement < 102 Then
-                    clMain.EmployeeLumpSum = CInt(clMain.TaxablePension - clMain.PensionReliefSupplement)
+                    clMain.EmployeeLumpSum = Math.Ceiling(clMain.TaxablePension - clMain.PensionReliefSupplement)
                     clMain.EmployeeLumpSum = System.Convert.ToInt32(Math.Ceiling(New Decimal(clMain.EmployeeLumpSum)))
                 Else
                     clMain.EmployeeLumpSum = 102
