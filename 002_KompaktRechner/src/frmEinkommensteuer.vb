@@ -359,7 +359,7 @@ Partial Public Class frmEinkommensteuer
             itxtGewinneinkünfte.Text = MeinDokument.SelectSingleNode("//SummederGewinneinkünfte").InnerText
 
         Catch ex As System.IO.DirectoryNotFoundException
-            IO.Directory.CreateDirectory(dÖffnen.FileName)
+            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(dateiname))
             sbJahr.Value = 2016
         Catch ex As System.IO.FileNotFoundException
             sbJahr.Value = 2016
@@ -387,7 +387,7 @@ Partial Public Class frmEinkommensteuer
             MeinWriter.WriteEndDocument()
             MeinWriter.Close()
         Catch ex As IO.DirectoryNotFoundException
-            IO.Directory.CreateDirectory(dSpeichern.FileName)
+            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(dateiname))
             MeinStream = New IO.StreamWriter(dateiname)
             MeinWriter = New Xml.XmlTextWriter(MeinStream)
 
