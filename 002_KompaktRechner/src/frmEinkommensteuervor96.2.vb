@@ -4,8 +4,7 @@ Partial Public Class frmEinkommensteuervor96
     Private Sub EStAusgabe()
         Dim ESt As Decimal, GrenzbelastungGrund As Decimal, DurchschnittsbelastungGrund As Decimal
         Dim ZTABAnzeige As Boolean
-        ' Any failure, such as non-numeric input, ends the update silently and leaves the
-        ' remaining fields as they were.
+        ' Any failure, such as non-numeric input, ends the update and clears the result fields.
         Try
             ' The zone value exists only for the 1993 to 1995 tariffs.
             ZTABAnzeige = (sbJahr.Value >= 1993) And (sbJahr.Value <= 1995)
@@ -134,6 +133,11 @@ Partial Public Class frmEinkommensteuervor96
 
             lblTarifAusgabe.Text = "nach dem " & _lawReference
         Catch ex As Exception
+            txtESt.Text = "" : txtGrenz.Text = "" : txtDurchschnitt.Text = ""
+            txtTabellenstufenGrund.Text = "" : txtZTABGrund.Text = ""
+            txtEinkommensteuerSplitting.Text = "" : txtGrenzbelastungSplitting.Text = "" : txtDurchschnittSplitting.Text = ""
+            txtTabellenstufenSplitting.Text = "" : txtZTABSplitting.Text = ""
+            txtEinkommensteuerDifferenz.Text = "" : txtGrenzbelastungDifferenz.Text = "" : txtDurchschnittDifferenz.Text = ""
         End Try
     End Sub
     Private Sub Berechnen()
