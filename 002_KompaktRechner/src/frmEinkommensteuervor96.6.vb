@@ -242,7 +242,7 @@ Partial Public Class frmEinkommensteuervor96
             sbJahr.Value = doc.SelectSingleNode("//Jahr").InnerText
 
         Catch ex As System.IO.DirectoryNotFoundException
-            System.IO.Directory.CreateDirectory(dÖffnen.FileName)
+            System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(d))
             sbJahr.Value = 2016
         Catch ex As System.IO.FileNotFoundException
             sbJahr.Value = 2016
@@ -271,9 +271,9 @@ Partial Public Class frmEinkommensteuervor96
             xml.Close()
 
         Catch ex As System.IO.DirectoryNotFoundException
-            System.IO.Directory.CreateDirectory(dSpeichern.FileName)
-            Dim Writer As New System.IO.StreamWriter(d)
-            Dim xml As New System.Xml.XmlTextWriter(Writer)
+            System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(d))
+            Dim Writer As System.IO.StreamWriter
+            Dim xml As System.Xml.XmlTextWriter
 
             Writer = New System.IO.StreamWriter(d)
             xml = New System.Xml.XmlTextWriter(Writer)
