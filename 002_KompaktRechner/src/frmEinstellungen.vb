@@ -136,6 +136,7 @@ Public Class frmEinstellungen
 
             sw = New StreamWriter(FILENAME)
             xtw = New XmlTextWriter(sw)
+            xtw.Close()
 
             sw = New StreamWriter(FILENAME)
             xtw = New XmlTextWriter(sw)
