@@ -115,7 +115,7 @@ Public Class frmFamilienleistungsausgleich
             sbKiGeldMonate4.Value = doc.SelectSingleNode("//KiGeld4").InnerText
 
         Catch ex As System.IO.DirectoryNotFoundException
-            System.IO.Directory.CreateDirectory(dÖffnen.FileName)
+            System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(pfad))
             sbJahr.Value = 2016
         Catch ex As System.IO.FileNotFoundException
             sbJahr.Value = 2016
@@ -142,9 +142,10 @@ Public Class frmFamilienleistungsausgleich
             xmlWriter.WriteEndDocument()
             xmlWriter.Close()
         Catch ex As System.IO.DirectoryNotFoundException
-            System.IO.Directory.CreateDirectory(dSpeichern.FileName)
+            System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(pfad))
             stream = New System.IO.StreamWriter(pfad)
             xmlWriter = New System.Xml.XmlTextWriter(stream)
+            xmlWriter.Close()
 
 
             stream = New System.IO.StreamWriter(pfad)
