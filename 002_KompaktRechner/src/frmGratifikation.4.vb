@@ -222,7 +222,7 @@ Partial Public Class frmGratifikation
 
         Catch Fehler As IO.DirectoryNotFoundException
 
-            IO.Directory.CreateDirectory(dÖffnen.FileName)
+            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(Pfad))
             ' Each failure path sets only the defaults the form needs to calculate: tax class,
             ' target type, state and health insurance.
             cbStKl.SelectedItem = "I"
@@ -272,7 +272,7 @@ Partial Public Class frmGratifikation
 
         Catch Fehler As IO.DirectoryNotFoundException
 
-            IO.Directory.CreateDirectory(dSpeichern.FileName)
+            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(Pfad))
             DateiStream = New IO.StreamWriter(Pfad)
             xmlWriter = New Xml.XmlTextWriter(DateiStream)
             xmlWriter.WriteStartDocument()
