@@ -84,7 +84,7 @@ Partial Public Class frmGratifikation0809
         Catch excDirectoryNotFoundException As System.IO.DirectoryNotFoundException
             ' Creates the directory so later saves do not fail for the same reason, then falls
             ' back to the defaults below.
-            Directory.CreateDirectory(dÖffnen.FileName)
+            Directory.CreateDirectory(Path.GetDirectoryName(strPfad))
             rbMaxjahr.Checked = True
             cbStKl.SelectedItem = "I"
             rbNettogratifikation.Checked = True
@@ -128,9 +128,7 @@ Partial Public Class frmGratifikation0809
             objTextWriter.WriteEndDocument()
             objTextWriter.Close()
         Catch excDirectoryNotFoundException As System.IO.DirectoryNotFoundException
-            Directory.CreateDirectory(dSpeichern.FileName)
-            objfilestrWriter = New StreamWriter(strPfad)
-            objTextWriter = New XmlTextWriter(objfilestrWriter)
+            Directory.CreateDirectory(Path.GetDirectoryName(strPfad))
             objfilestrWriter = New StreamWriter(strPfad)
             objTextWriter = New XmlTextWriter(objfilestrWriter)
             objTextWriter.WriteStartDocument()
@@ -377,8 +375,6 @@ Partial Public Class frmGratifikation0809
             objTextWriter.Close()
         Catch excDirectoryNotFoundException As System.IO.DirectoryNotFoundException
             Directory.CreateDirectory(root)
-            objfilestrWriter = New StreamWriter(strPfad)
-            objTextWriter = New XmlTextWriter(objfilestrWriter)
             objfilestrWriter = New StreamWriter(strPfad)
             objTextWriter = New XmlTextWriter(objfilestrWriter)
             objTextWriter.WriteStartDocument()
