@@ -23,18 +23,19 @@ Public Class frmKassewählen
 
         Dim i As Integer = 0
         Dim FileName As String = root2 & "/Krankenkassen.dat"
-        Dim objReader As New System.IO.StreamReader(FileName)
+        Using objReader As New System.IO.StreamReader(FileName)
 
-        lblStand.Text = objReader.ReadLine
+            lblStand.Text = objReader.ReadLine
 
-        Do
-            Krankenkasse = objReader.ReadLine
-            cbKasse.Items.Add(Krankenkasse)
-            ' Beitrag(i) pairs with combo item i, so the selected index picks the rate.
-            Beitrag(i) = objReader.ReadLine
-            If objReader.EndOfStream Then Exit Do
-            i = i + 1
-        Loop
+            Do
+                Krankenkasse = objReader.ReadLine
+                cbKasse.Items.Add(Krankenkasse)
+                ' Beitrag(i) pairs with combo item i, so the selected index picks the rate.
+                Beitrag(i) = objReader.ReadLine
+                If objReader.EndOfStream Then Exit Do
+                i = i + 1
+            Loop
+        End Using
 
     End Sub
 
