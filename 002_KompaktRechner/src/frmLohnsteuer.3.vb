@@ -24,7 +24,7 @@ Partial Public Class frmLohnsteuer
             xmlWriter.Close()
             Return
         Catch ex As System.IO.DirectoryNotFoundException
-            System.IO.Directory.CreateDirectory(dSpeichern.FileName)
+            System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(Pfad))
             xmlSchreiber = New System.IO.StreamWriter(Pfad)
             xmlWriter = New XmlTextWriter(xmlSchreiber)
 
