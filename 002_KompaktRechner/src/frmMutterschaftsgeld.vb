@@ -105,7 +105,7 @@ Public Class frmMutterschaftsgeld
             xmlWriter.WriteEndDocument()
             xmlWriter.Close()
         Catch ex As IO.DirectoryNotFoundException
-            IO.Directory.CreateDirectory(dSpeichern.FileName)
+            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(pfad))
 
             file = New IO.StreamWriter(pfad)
             xmlWriter = New Xml.XmlTextWriter(file)
@@ -173,7 +173,7 @@ Public Class frmMutterschaftsgeld
             spTage.Value = _
                 xmlDocument.SelectSingleNode("//" & spTage.Name).InnerText
         Catch ex As IO.DirectoryNotFoundException
-            IO.Directory.CreateDirectory(dÖffnen.FileName)
+            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(pfad))
             Me.cbBemessungszeitraum.SelectedIndex = 0
         Catch ex As IO.FileNotFoundException
             ' With no saved file, only the reference period is reset to its first entry.
