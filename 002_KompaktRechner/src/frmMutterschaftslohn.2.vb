@@ -177,9 +177,10 @@ Partial Public Class frmMutterschaftslohn
 
         Catch DirectoryNotFoundException As DirectoryNotFoundException
 
-            IO.Directory.CreateDirectory(dSpeichern.FileName)
+            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(FILE_NAME))
             srXml = New StreamWriter(FILE_NAME, False)
             writer = New XmlTextWriter(srXml)
+            writer.Close()
             srXml = New StreamWriter(FILE_NAME, False)
             writer = New XmlTextWriter(srXml)
             writer.WriteStartDocument()
@@ -245,7 +246,7 @@ Partial Public Class frmMutterschaftslohn
                 rbMaxjahrkleiner1.Checked = True
             End If
         Catch DirectoryNotFoundException As DirectoryNotFoundException
-            IO.Directory.CreateDirectory(dÖffnen.FileName)
+            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(FILE_NAME))
 
         Catch FileNotFoundException As FileNotFoundException
 
@@ -273,6 +274,7 @@ Partial Public Class frmMutterschaftslohn
             IO.Directory.CreateDirectory(root)
             srXml = New StreamWriter(FILE_NAME, False)
             writer = New XmlTextWriter(srXml)
+            writer.Close()
             srXml = New StreamWriter(FILE_NAME, False)
             writer = New XmlTextWriter(srXml)
             writer.WriteStartDocument()
