@@ -449,7 +449,7 @@ Partial Public Class frmNettolohn
             itxtZielbetrag.Text = ""
             itxtBrutto.Text = ""
             itxtVBEZ.Text = ""
-            sbZMVB.Value = 1
+            sbZMVB.Value = 12
             itxtBetragErstmonat.Text = ""
             itxtVBEZS.Text = ""
             itxtFreibetrag.Text = ""
