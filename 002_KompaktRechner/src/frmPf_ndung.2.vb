@@ -313,8 +313,8 @@ Partial Public Class frmPfändung
     End Sub
 
     Private Sub PfändungAusgabeTest(ByVal Einkommen As Double)
-        ' Any exception is swallowed. The fields keep what was last written, so the caller copies
-        ' the previous txtSummePfändbar into the table.
+        ' Any exception is caught. txtSummePfändbar is then cleared, so the caller copies an empty
+        ' value into the table instead of a previous result.
         Try
             ' With no selection the index is -1, and Jahr and _periodIndex keep their previous
             ' values.
@@ -382,6 +382,7 @@ Partial Public Class frmPfändung
             txtSummeUnpfändbar.Text = Format(CDbl(txtFreibetrag1.Text) * 1 + CDbl(txtFreibetrag2.Text) * 1 + CDbl(txtAbrundBetrag.Text) * 1, "0.00")
             txtSummePfändbar.Text = Format(CDbl(txtVoll.Text) * 1 + CDbl(txtZehntelPfändbar.Text) * 1, "0.00")
         Catch ex As Exception
+            txtSummePfändbar.Text = String.Empty
         End Try
 
     End Sub
