@@ -370,7 +370,7 @@ Partial Public Class frmPfändung
             itxtEinkommen.Text = xmlD.SelectSingleNode("//Einkommen").InnerText
 
         Catch ex As System.IO.DirectoryNotFoundException
-            System.IO.Directory.CreateDirectory(dÖffnen.FileName)
+            System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(strPfad))
 
             cbPersonen.Text = cbPersonen.Items(0)
             cbZeitraum.Text = cbZeitraum.Items(0)
