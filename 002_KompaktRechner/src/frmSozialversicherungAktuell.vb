@@ -9,8 +9,14 @@ Public Class frmSozialversicherungAktuell
 
     Private Sub cmdZurücksetzen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdZurücksetzen.Click
 
-        ' Only the shared tables and the fields are refilled. Nothing is written to disk until
+        ' Only the fields are refilled; the shared tables keep their values. Nothing is written to disk until
         ' Speichern is clicked.
+        Dim alt() As Object = {PensionAssessmentCeiling(2016, 0), PensionAssessmentCeiling(2016, 1), _
+            UnemploymentAssessmentCeiling(2016, 0), UnemploymentAssessmentCeiling(2016, 1), _
+            HealthAssessmentCeiling(2016, 0), HealthAssessmentCeiling(2016, 1), _
+            CareAssessmentCeiling(2016, 0), CareAssessmentCeiling(2016, 1), _
+            BeitragssatzRV(2016), BeitragssatzAV(2016), BeitragssatzKV(2016), KVSonderbeitragSatz(2016), _
+            BeitragssatzPV(2016), BeitragssatzPV2(2016), Faktor(2016)}
         ParameterSV()
         itxtRValt.Text = PensionAssessmentCeiling(2016, 0)
         itxtAValt.Text = UnemploymentAssessmentCeiling(2016, 0)
@@ -31,6 +37,22 @@ Public Class frmSozialversicherungAktuell
         ' Four decimals and a comma separator must match the checks in
         ' itxtGleitzonenfaktor_TextChanged. Otherwise the loaded value could not be edited.
         itxtGleitzonenfaktor.Text = Format(Faktor(2016), "0.0000")
+
+        PensionAssessmentCeiling(2016, 0) = alt(0)
+        PensionAssessmentCeiling(2016, 1) = alt(1)
+        UnemploymentAssessmentCeiling(2016, 0) = alt(2)
+        UnemploymentAssessmentCeiling(2016, 1) = alt(3)
+        HealthAssessmentCeiling(2016, 0) = alt(4)
+        HealthAssessmentCeiling(2016, 1) = alt(5)
+        CareAssessmentCeiling(2016, 0) = alt(6)
+        CareAssessmentCeiling(2016, 1) = alt(7)
+        BeitragssatzRV(2016) = alt(8)
+        BeitragssatzAV(2016) = alt(9)
+        BeitragssatzKV(2016) = alt(10)
+        KVSonderbeitragSatz(2016) = alt(11)
+        BeitragssatzPV(2016) = alt(12)
+        BeitragssatzPV2(2016) = alt(13)
+        Faktor(2016) = alt(14)
 
         ' Marks the values as built-in, so the saved note says they were not changed.
         Reset = True
@@ -148,7 +170,7 @@ Public Class frmSozialversicherungAktuell
         ' values written in this method survive.
         strPfad = root & "\" & "EinstellungenSV.xml"
         Try
-            ' Write a document that holds only the root element. The Finally block reloads it and
+            ' Write a document that holds only the root element. The code after the Try block reloads it and
             ' adds the data under that root.
             sw = New StreamWriter(strPfad)
             writer = New XmlTextWriter(sw)
@@ -170,7 +192,7 @@ Public Class frmSozialversicherungAktuell
             writer.WriteEndDocument()
             writer.Close()
 
-        Finally
+        End Try
             'xml-datei laden und rootelement hinzufügen
             Dim doc As New XmlDocument
             Dim element, elementData As XmlElement
@@ -256,7 +278,6 @@ Public Class frmSozialversicherungAktuell
             elementData = Nothing
             doc.DocumentElement.AppendChild(element)
             doc.Save(strPfad)
-        End Try
 
     End Sub
 
