@@ -53,8 +53,7 @@ Public Class frmVersorgungsfreibetrag
     Private Sub VFBAusgabe()
         Try
             ' Inputs are in euros and are converted to cents here; an empty field counts as 0. Any
-            ' conversion error jumps to the empty Catch, so the output fields keep their previous
-            ' text.
+            ' conversion error jumps to the Catch, which empties the output fields.
             VBEZMme = itxtVBezMonat.Text : If VBEZMme = "" Then VBEZMme = 0
             VBEZMme = VBEZMme * 100 'Versorgungsbezug Monat
             VBEZSme = itxtVBezSonderzahlungen.Text : If VBEZSme = "" Then VBEZSme = 0
@@ -85,6 +84,9 @@ Public Class frmVersorgungsfreibetrag
             txtZuschlagMonate.Text = Format(BETRAG(txtVFBZMonat.Text) * ZMVBme, "0.00") 'ZuschlagMonate
             txtGesamtMonate.Text = Format(BETRAG(txtVBezMonate.Text) + BETRAG(txtZuschlagMonate.Text), "0.00") 'GesamtMonate
         Catch ex As Exception
+            For Each t As Control In New Control() {txtVFBProzentsatz, txtVFBHöchstbetrag, txtZuschlagHöchstbetrag, txtGesamtHöchstbetrag, txtVFBJahr, txtVFBZJahr, txtGesamtJahr, txtVFBMonat, txtVFBZMonat, txtGesamtMonat, txtVFBWoche, txtVFBZWoche, txtGesamtWoche, txtVFBTag, txtVFBZTag, txtGesamtTag, txtVBezMonate, txtZuschlagMonate, txtGesamtMonate}
+                t.Text = ""
+            Next
         End Try
     End Sub
     Private Sub upParameter()
@@ -187,7 +189,7 @@ Public Class frmVersorgungsfreibetrag
             sbJahr.Value = xmlKr.SelectSingleNode("//Jahr").InnerText
             sbMonate.Value = xmlKr.SelectSingleNode("//Monate").InnerText
         Catch exLADDir As System.IO.DirectoryNotFoundException 'Das Verzeichnis exisitiert nicht.
-            System.IO.Directory.CreateDirectory(dÖffnen.FileName) 'Es wird versucht das Verzeichnis anzulegen
+            System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(pfad)) 'Es wird versucht das Verzeichnis anzulegen
             sbJahr.Value = 2016
             sbMonate.Value = 12
         Catch ex As System.IO.FileNotFoundException 'Datei wurde nicht gefunden.
@@ -215,7 +217,7 @@ Public Class frmVersorgungsfreibetrag
                 .Close()
             End With
         Catch ex As System.IO.DirectoryNotFoundException 'Das Verzeichnis exisitiert nicht.
-            System.IO.Directory.CreateDirectory(dSpeichern.FileName) 'Es wird versucht das Verzeichnis anzulegen
+            System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(pfad)) 'Es wird versucht das Verzeichnis anzulegen
             schreiben = New System.IO.StreamWriter(pfad)
             xwriter = New System.Xml.XmlTextWriter(schreiben)
             With xwriter
