@@ -323,7 +323,7 @@ Public Class WageTaxCalculator2011
                 ' supplement. The wage lump sum below is at most 920 and no more than the wage
                 ' part.
                 If clMain.TaxablePension - clMain.PensionReliefSupplement < 102 Then
-                    clMain.EmployeeLumpSum = clMain.TaxablePension - clMain.PensionReliefSupplement
+                    clMain.EmployeeLumpSum = Math.Ceiling(clMain.TaxablePension - clMain.PensionReliefSupplement)
                     clMain.EmployeeLumpSum = Math.Ceiling(clMain.EmployeeLumpSum)
                 Else
                     clMain.EmployeeLumpSum = 102

@@ -320,7 +320,7 @@ m30:
                 ' The 102 lump sum for pensions is limited to the pension left after the
                 ' supplement and rounded up.
                 If clMain.TaxablePension - clMain.PensionReliefSupplement < 102 Then
-                    clMain.EmployeeLumpSum = clMain.TaxablePension - clMain.PensionReliefSupplement
+                    clMain.EmployeeLumpSum = Math.Ceiling(clMain.TaxablePension - clMain.PensionReliefSupplement)
                     clMain.EmployeeLumpSum = Math.Ceiling(clMain.EmployeeLumpSum)
                 Else
                     clMain.EmployeeLumpSum = 102

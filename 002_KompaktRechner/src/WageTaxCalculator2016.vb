@@ -445,7 +445,7 @@ Public Class WageTaxCalculator2016
                 ' The lump sums are limited to what is left. Example: a pension of 50 after the
                 ' supplement gives 50 instead of 102.
                 If TaxablePension - PensionReliefSupplement < 102 Then
-                    EmployeeLumpSum = TaxablePension - PensionReliefSupplement
+                    EmployeeLumpSum = Math.Ceiling(TaxablePension - PensionReliefSupplement)
                     EmployeeLumpSum = Math.Ceiling(EmployeeLumpSum)
                 Else
                     EmployeeLumpSum = 102

@@ -166,7 +166,7 @@ Partial Public Class WageTaxCalculator4
                 ' The pension lump sum is capped at 102, and the wage lump sum below at 920 of the
                 ' non-pension wage. Example: 500 of non-pension wage adds 500.
                 If clMain.TaxablePension - clMain.PensionReliefSupplement < 102 Then
-                    clMain.EmployeeLumpSum = clMain.TaxablePension - clMain.PensionReliefSupplement
+                    clMain.EmployeeLumpSum = Math.Ceiling(clMain.TaxablePension - clMain.PensionReliefSupplement)
                     clMain.EmployeeLumpSum = Math.Ceiling(clMain.EmployeeLumpSum)
 
                 Else

@@ -353,7 +353,7 @@ Public Class WageTaxCalculator5
 		If TaxClass < 6 Then
 			If TaxablePension > 0 Then
 				If TaxablePension - PensionReliefSupplement < 102 Then
-					EmployeeLumpSum = TaxablePension - PensionReliefSupplement
+					EmployeeLumpSum = Math.Ceiling(TaxablePension - PensionReliefSupplement)
 					''''''' Aufrunden
 					EmployeeLumpSum = System.Math.Ceiling(EmployeeLumpSum)
 				Else

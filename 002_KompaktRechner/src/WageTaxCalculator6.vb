@@ -355,7 +355,7 @@ Public Class WageTaxCalculator6
         If clMain.TaxClass < 6 Then
             If clMain.TaxablePension > 0.0 Then
                 If clMain.TaxablePension - clMain.PensionReliefSupplement < 102.0 Then
-                    clMain.EmployeeLumpSum = clMain.TaxablePension - clMain.PensionReliefSupplement
+                    clMain.EmployeeLumpSum = Math.Ceiling(clMain.TaxablePension - clMain.PensionReliefSupplement)
                     clMain.EmployeeLumpSum = Math.Ceiling(clMain.EmployeeLumpSum)
                 Else
                     clMain.EmployeeLumpSum = 102

@@ -309,7 +309,7 @@ Public Class WithholdingTaxCalculator2
             If clMain.TaxablePension > 0 Then
                 ' Pension lump sum: the pension left after the supplement, up to 102, rounded up.
                 If clMain.TaxablePension - clMain.PensionReliefSupplement < 102 Then
-                    clMain.EmployeeLumpSum = clMain.TaxablePension - clMain.PensionReliefSupplement
+                    clMain.EmployeeLumpSum = Math.Ceiling(clMain.TaxablePension - clMain.PensionReliefSupplement)
                     clMain.EmployeeLumpSum = Math.Ceiling(CDec(clMain.EmployeeLumpSum))
                 Else
                     clMain.EmployeeLumpSum = 102

@@ -461,7 +461,7 @@ Public Class cl2015Dezember
                 ' The pension lump sum is the pension left after the supplement, up to 102,
                 ' rounded up. Class 6 gets neither the lump sum nor the supplement.
                 If TaxablePension - PensionReliefSupplement < 102 Then
-                    EmployeeLumpSum = TaxablePension - PensionReliefSupplement
+                    EmployeeLumpSum = Math.Ceiling(TaxablePension - PensionReliefSupplement)
                     EmployeeLumpSum = Math.Ceiling(EmployeeLumpSum)
                 Else
                     EmployeeLumpSum = 102
@@ -520,7 +520,7 @@ Public Class cl2015Dezember
         If TaxClass < 6 Then
             If TaxablePension > 0 Then
                 If TaxablePension - PensionReliefSupplement < 102 Then
-                    EmployeeLumpSum = TaxablePension - PensionReliefSupplement
+                    EmployeeLumpSum = Math.Ceiling(TaxablePension - PensionReliefSupplement)
                     EmployeeLumpSum = Math.Ceiling(EmployeeLumpSum)
                 Else
                     EmployeeLumpSum = 102
