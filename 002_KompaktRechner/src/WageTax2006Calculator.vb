@@ -599,8 +599,8 @@ Public Class WageTax2006Calculator
             clMain.WageTaxPart2 = clMain.Tax * 100
             clMain.TaxSupplement = clMain.WageTaxPart2 - clMain.WageTaxPart1
             clMain.SolidarityTaxSpecial = clMain.TaxSupplement * 5.5
-            clMain.SolidarityTaxSpecial = Int(clMain.SolidarityTaxSpecial)
             clMain.SolidarityTaxSpecial = clMain.SolidarityTaxSpecial / 100
+            clMain.SolidarityTaxSpecial = Int(clMain.SolidarityTaxSpecial)
             If clMain.ChurchTaxFlag > 0 Then
                 clMain.ChurchTaxBaseSpecial = clMain.TaxSupplement
             Else : clMain.ChurchTaxBaseSpecial = 0
