@@ -554,7 +554,7 @@ Partial Public Class frmLohnsteuer
             ' back to the defaults.
             chkDezember.Checked = CBool(xmlDok.SelectSingleNode("//Dezember").InnerText)
         Catch ex As DirectoryNotFoundException
-            Directory.CreateDirectory(dÖffnen.FileName)
+            Directory.CreateDirectory(Path.GetDirectoryName(xmlpfad))
             sbJahr.Value = 2016
             cbStKl.SelectedItem = "I"
             cbZeitraum.SelectedItem = "Monat"

@@ -183,7 +183,7 @@ Public Class frmMutterschaftsfristen
 
         Catch ex As IO.DirectoryNotFoundException
             'Ordner anlegen
-            IO.Directory.CreateDirectory(dSpeichern.FileName)
+            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(dateiadress))
             sw = New IO.StreamWriter(dateiadress)
             xwFenster = New Xml.XmlTextWriter(sw)
             xwFenster.WriteStartDocument()
@@ -254,7 +254,7 @@ Public Class frmMutterschaftsfristen
 
         Catch ex As IO.DirectoryNotFoundException
             'Ordner anlegen
-            IO.Directory.CreateDirectory(dÖffnen.FileName)
+            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(dateiadress))
             'normaler Fehlerfall
             cbGeburtsart.SelectedIndex = 0
         Catch ex As IO.FileNotFoundException

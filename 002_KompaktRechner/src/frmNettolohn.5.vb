@@ -222,7 +222,7 @@ Partial Public Class frmNettolohn
         Catch vError As DirectoryNotFoundException
 
 
-            Directory.CreateDirectory(dÖffnen.FileName)
+            Directory.CreateDirectory(Path.GetDirectoryName(pfad))
 
             Me.sbJahr.Value = 2009
 
@@ -288,7 +288,7 @@ Partial Public Class frmNettolohn
         Catch vError As DirectoryNotFoundException
 
 
-            Directory.CreateDirectory(dSpeichern.FileName)
+            Directory.CreateDirectory(Path.GetDirectoryName(pfad))
 
             Dim fs As StreamWriter = New StreamWriter(pfad)
             Dim writer As XmlTextWriter = New XmlTextWriter(fs)
