@@ -21,7 +21,13 @@ Public Class Standartformular
 
   Private Sub Standartformular_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
     ' Saving the standard settings runs on every close of a derived window.
-    upSpeichernxmlStandard() ' die zwei letzten Kannten sollte am ende jedes Unterprogramms geschrieben werden. Das Speichern des Pfades
+    Try
+      upSpeichernxmlStandard() ' die zwei letzten Kannten sollte am ende jedes Unterprogramms geschrieben werden. Das Speichern des Pfades
+    Catch ex As IO.IOException
+      MsgBox(ex.Message, MsgBoxStyle.Exclamation, clMain.Programmname)
+    Catch ex As UnauthorizedAccessException
+      MsgBox(ex.Message, MsgBoxStyle.Exclamation, clMain.Programmname)
+    End Try
   End Sub
 #End Region
 
