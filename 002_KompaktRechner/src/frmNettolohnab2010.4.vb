@@ -295,7 +295,7 @@ Partial Public Class frmNettolohnab2010
             itxtVBEZ.Text = ""
             ' Both sbZMVB and the counters below must accept these values, or NumericUpDown throws
             ' ArgumentOutOfRangeException.
-            sbZMVB.Value = 1
+            sbZMVB.Value = 12
             itxtBetragErstmonat.Text = ""
             itxtVBEZS.Text = ""
             itxtFreibetrag.Text = ""
