@@ -53,7 +53,9 @@ Public Class EinkommensteuerTests
     <Fact>
     Public Sub SpeichernUndOeffnen()
         Starten()
-        Dim datei = IO.Path.Combine(IO.Path.GetTempPath(), "est-test.xml")
+        ' The folder does not exist yet: Speichern creates it.
+        Dim ordner = IO.Path.Combine(IO.Path.GetTempPath(), "est-test")
+        Dim datei = IO.Path.Combine(ordner, "est-test.xml")
         Dim f = Forms.frmEinkommensteuer
         f.Show()
         f.sbJahr.Value = 2015 : f.rbSplitting.Checked = True : f.rbKiSt9.Checked = True
@@ -68,6 +70,6 @@ Public Class EinkommensteuerTests
         Tariffenster(2016, "1")
         Oeffnen(t, datei)
         Assert.Equal({"1990", "50000", "11084"}, {t.sbJahr.Value.ToString(), t.itxtEinkommen.Text, t.txtESt.Text})
-        IO.File.Delete(datei)
+        IO.Directory.Delete(ordner, True)
     End Sub
 End Class
