@@ -81,7 +81,11 @@ Public Class NettolohnAb2010Tests
         sv.itxtRVSatz.Text = "19,00"
         ' Speichern ends with a message box: close it when it shows.
         Dim uhr As New Windows.Forms.Timer With {.Interval = 100}
-        AddHandler uhr.Tick, Sub() If Form.ActiveForm IsNot Nothing AndAlso Form.ActiveForm IsNot sv Then Form.ActiveForm.Close()
+        AddHandler uhr.Tick, Sub()
+                                 ' Read once: the active window can change between two reads.
+                                 Dim offen = Form.ActiveForm
+                                 If offen IsNot Nothing AndAlso offen IsNot sv Then offen.Close()
+                             End Sub
         uhr.Start()
         sv.cmdSpeichern.PerformClick()
         uhr.Dispose()
