@@ -718,16 +718,16 @@ Public Class clMain
             ' For 2002 and 2003 the tariff is evaluated 18 above the lower end of the 36-wide
             ' step: 39996 goes in as 40014. The 18 is taken off again after the call.
             Amount = Amount + 18
-            WageTaxCalculator2.UPTAB02()
+            WageTaxCalculator2002.UPTAB02()
         End If
         If JAHR = 2004 Then
             WageTaxCalculator2004.UPTAB04()
         End If
         If JAHR = 2005 Then
-            PayrollTaxCalculator.UPTAB05()
+            WageTaxCalculator2005.UPTAB05()
         End If
         If JAHR = 2006 Then
-            PayrollTaxCalculator.UPTAB05()
+            WageTaxCalculator2005.UPTAB05()
         End If
         If JAHR = 2007 Then
             WageTax2007.UPTAB07()
@@ -736,22 +736,22 @@ Public Class clMain
             WageTax2007.UPTAB07()
         End If
         If JAHR = 2009 Then
-            WithholdingTaxCalculator.UPTAB09()
+            WageTaxCalculator2009.UPTAB09()
         End If
         If JAHR = 2010 Then
-            WageTaxCalculator4.UPTAB10()
+            WageTaxCalculator2010.UPTAB10()
         End If
         If JAHR = 2011 Then
-            WageTaxCalculator4.UPTAB10()
+            WageTaxCalculator2010.UPTAB10()
         End If
         If JAHR = 2012 Then
-            WageTaxCalculator4.UPTAB10()
+            WageTaxCalculator2010.UPTAB10()
         End If
         If JAHR = 2013 Then
-            WageTaxCalculator5.UPTAB13()
+            WageTaxCalculator2013.UPTAB13()
         End If
         If JAHR = 2014 Then
-            WageTaxCalculator6.UPTAB14()
+            WageTaxCalculator2014.UPTAB14()
         End If
         If JAHR = 2015 Then
             ' 2015 always uses the cl2015Dezember tariff, whatever Dezember2015 holds.
@@ -891,10 +891,10 @@ Public Class clMain
             WageTaxCalculator1997.CalculateWageTax()
         End If
         If JAHR = 1998 Then
-            IncomeTaxCalculator1998.CalculateIncomeTax1998()
+            WageTaxCalculator1998.CalculateWageTax1998()
         End If
         If JAHR = 1999 Then
-            WageTaxCalculator.ComputeWageTax()
+            WageTaxCalculator1999.ComputeWageTax()
         End If
         If JAHR = 2000 Then
             WageTax2000.CalculateWageTax2000()
@@ -903,16 +903,16 @@ Public Class clMain
             WageTax2001.CalculateWageTax2001()
         End If
         If JAHR = 2002 Then
-            WageTaxCalculator2.CalculateWageTax()
+            WageTaxCalculator2002.CalculateWageTax()
         End If
         If JAHR = 2003 Then
-            WageTaxCalculator2.CalculateWageTax()
+            WageTaxCalculator2002.CalculateWageTax()
         End If
         If JAHR = 2004 Then
             WageTaxCalculator2004.CalculateAnnualWageTax()
         End If
         If JAHR = 2005 Then
-            PayrollTaxCalculator.ComputeWageTax2005()
+            WageTaxCalculator2005.ComputeWageTax2005()
         End If
         If JAHR = 2006 Then
             WageTax2006Calculator.CalculateWageTax2006()
@@ -921,13 +921,13 @@ Public Class clMain
             WageTax2007.CalculateWageTax2007()
         End If
         If JAHR = 2008 Then
-            WageTaxCalculator3.CalculateWageTax()
+            WageTaxCalculator2008.CalculateWageTax()
         End If
         If JAHR = 2009 Then
-            WithholdingTaxCalculator.CalculateAnnualWageTax()
+            WageTaxCalculator2009.CalculateAnnualWageTax()
         End If
         If JAHR = 2010 Then
-            WageTaxCalculator4.ComputeWageTax()
+            WageTaxCalculator2010.ComputeWageTax()
         End If
         If JAHR = 2011 Then
             ' 2011 has two calculators; ZuflussImDezember2011 picks between them.
@@ -938,13 +938,13 @@ Public Class clMain
             End If
         End If
         If JAHR = 2012 Then
-            WithholdingTaxCalculator2.CalculateWageTax()
+            WageTaxCalculator2012.CalculateWageTax()
         End If
         If JAHR = 2013 Then
-            WageTaxCalculator5.CalcWageTax2013()
+            WageTaxCalculator2013.CalcWageTax2013()
         End If
         If JAHR = 2014 Then
-            WageTaxCalculator6.CalculateWageTax2014()
+            WageTaxCalculator2014.CalculateWageTax2014()
         End If
         If JAHR = 2015 Then
             ' PayPeriod 1, or Dezember2015 set, sends 2015 to the cl2015Dezember routine. All
@@ -976,20 +976,20 @@ Public Class clMain
             WageTaxCalculator1997.CalculateSolidarity1997()
         End If
         If JAHR = 1998 Then
-            IncomeTaxCalculator1998.ComputeSolidarityTax1998()
+            WageTaxCalculator1998.ComputeSolidarityTax1998()
         End If
         If JAHR = 1999 Then
-            WageTaxCalculator.ComputeSolidarityTax()
+            WageTaxCalculator1999.ComputeSolidarityTax()
         End If
         ' 2000 and 2001 reuse the 1999 routine.
         If JAHR = 2000 Then
-            WageTaxCalculator.ComputeSolidarityTax()
+            WageTaxCalculator1999.ComputeSolidarityTax()
         End If
         If JAHR = 2001 Then
-            WageTaxCalculator.ComputeSolidarityTax()
+            WageTaxCalculator1999.ComputeSolidarityTax()
         End If
         If JAHR >= 2002 Then
-            WageTaxCalculator2.CalculateSolidaritySurcharge()
+            WageTaxCalculator2002.CalculateSolidaritySurcharge()
         End If
     End Sub
 

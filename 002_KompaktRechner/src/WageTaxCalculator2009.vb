@@ -1,4 +1,4 @@
-Public Class WithholdingTaxCalculator
+Public Class WageTaxCalculator2009
 
     Public Shared Sub UPTAB09()
         'Tarif  ab 2009  

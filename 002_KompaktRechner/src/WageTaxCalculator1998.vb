@@ -1,11 +1,11 @@
-Public Class IncomeTaxCalculator1998
+Public Class WageTaxCalculator1998
 
 
     ''' <summary>
     ''' Order matters: MRE4LZZ produces GrossWagePeriod for MRE4, and MZTABFB98 sets TariffCode and
     ''' TariffAllowance, which MLSTJAHR98 reads.
     ''' </summary>
-    Public Shared Sub CalculateIncomeTax1998()
+    Public Shared Sub CalculateWageTax1998()
         Call clMain.InternClear()
         MRE4LZZ()
         MRE4()

@@ -1,4 +1,4 @@
-Partial Public Class WageTaxCalculator4
+Partial Public Class WageTaxCalculator2010
     Private Shared Sub MRE4JL()
         ' Inputs are in cents. Periods 1 to 4 scale by 1, 12, 360/7 and 360. Any other value
         ' leaves the annual fields unchanged.

@@ -1,4 +1,4 @@
-Public Class WithholdingTaxCalculator2
+Public Class WageTaxCalculator2012
     Private Shared Sub UPTAB10()
         ' Reset on every call; only the top zone raises it to 45.
         clMain.Spitzensteuersatz = 42

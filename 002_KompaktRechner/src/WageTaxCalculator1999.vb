@@ -1,4 +1,4 @@
-Public Class WageTaxCalculator
+Public Class WageTaxCalculator1999
 
     Public Shared Sub ComputeWageTax()
         MRE4LZZ()

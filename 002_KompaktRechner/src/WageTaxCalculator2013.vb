@@ -2,7 +2,7 @@ Option Strict Off
 
 Imports KompaktRechner.clMain
 
-Public Class WageTaxCalculator5
+Public Class WageTaxCalculator2013
 	
 	Public Shared Sub UPTAB13()
 		Spitzensteuersatz = 42

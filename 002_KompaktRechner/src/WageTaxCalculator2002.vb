@@ -1,7 +1,7 @@
 ''' <summary>
 ''' All routines share state, so call order matters and only one calculation may run at a time.
 ''' </summary>
-Public Class WageTaxCalculator2
+Public Class WageTaxCalculator2002
     Public Shared Sub UPTAB02()
         Spitzensteuersatz = 48.5
         If Amount < 7236 Then

@@ -2,7 +2,7 @@
 ''' All members are Shared and pass values through shared fields, inputs in cents and most
 ''' intermediate figures in euros, so the call order decides what each step reads.
 ''' </summary>
-Public Class WageTaxCalculator3
+Public Class WageTaxCalculator2008
 
 
 

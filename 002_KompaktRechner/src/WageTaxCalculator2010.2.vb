@@ -1,4 +1,4 @@
-Partial Public Class WageTaxCalculator4
+Partial Public Class WageTaxCalculator2010
     Private Shared Sub MST56()
         clMain.TaxRoundedX = clMain.Amount
         ' Above 26441, the tax at 26441 gets 42% up to 200584 and 45% beyond. 73140.06 = (200584 -

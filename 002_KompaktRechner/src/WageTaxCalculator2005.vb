@@ -1,4 +1,4 @@
-Public Class PayrollTaxCalculator
+Public Class WageTaxCalculator2005
 
     Public Shared Sub UPTAB05()
 

@@ -1,4 +1,4 @@
-Public Class WageTaxCalculator6
+Public Class WageTaxCalculator2014
 
 	''' <summary>
 	''' Amount is whole euros except when UP56 passes cent values; those still fall into exactly one

@@ -1,0 +1,2 @@
+Partial Public Class WageTaxCalculator2010
+End Class

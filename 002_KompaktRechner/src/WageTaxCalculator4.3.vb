@@ -1,2 +1,0 @@
-Partial Public Class WageTaxCalculator4
-End Class
