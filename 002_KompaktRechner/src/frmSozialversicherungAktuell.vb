@@ -11,53 +11,53 @@ Public Class frmSozialversicherungAktuell
 
         ' Only the fields are refilled; the shared tables keep their values. Nothing is written to disk until
         ' Speichern is clicked.
-        Dim alt() As Object = {PensionAssessmentCeiling(2016, 0), PensionAssessmentCeiling(2016, 1), _
-            UnemploymentAssessmentCeiling(2016, 0), UnemploymentAssessmentCeiling(2016, 1), _
-            HealthAssessmentCeiling(2016, 0), HealthAssessmentCeiling(2016, 1), _
-            CareAssessmentCeiling(2016, 0), CareAssessmentCeiling(2016, 1), _
-            BeitragssatzRV(2016), BeitragssatzAV(2016), BeitragssatzKV(2016), KVSonderbeitragSatz(2016), _
-            BeitragssatzPV(2016), BeitragssatzPV2(2016), Faktor(2016)}
+        Dim alt() As Object = {PensionAssessmentCeiling(MaxJahr, 0), PensionAssessmentCeiling(MaxJahr, 1), _
+            UnemploymentAssessmentCeiling(MaxJahr, 0), UnemploymentAssessmentCeiling(MaxJahr, 1), _
+            HealthAssessmentCeiling(MaxJahr, 0), HealthAssessmentCeiling(MaxJahr, 1), _
+            CareAssessmentCeiling(MaxJahr, 0), CareAssessmentCeiling(MaxJahr, 1), _
+            BeitragssatzRV(MaxJahr), BeitragssatzAV(MaxJahr), BeitragssatzKV(MaxJahr), KVSonderbeitragSatz(MaxJahr), _
+            BeitragssatzPV(MaxJahr), BeitragssatzPV2(MaxJahr), Faktor(MaxJahr)}
         ParameterSV()
-        itxtRValt.Text = PensionAssessmentCeiling(2016, 0)
-        itxtAValt.Text = UnemploymentAssessmentCeiling(2016, 0)
-        itxtKValt.Text = HealthAssessmentCeiling(2016, 0)
-        itxtPValt.Text = CareAssessmentCeiling(2016, 0)
+        itxtRValt.Text = PensionAssessmentCeiling(MaxJahr, 0)
+        itxtAValt.Text = UnemploymentAssessmentCeiling(MaxJahr, 0)
+        itxtKValt.Text = HealthAssessmentCeiling(MaxJahr, 0)
+        itxtPValt.Text = CareAssessmentCeiling(MaxJahr, 0)
 
-        itxtRVneu.Text = PensionAssessmentCeiling(2016, 1)
-        itxtAVneu.Text = UnemploymentAssessmentCeiling(2016, 1)
-        itxtKVneu.Text = HealthAssessmentCeiling(2016, 1)
-        itxtPVneu.Text = CareAssessmentCeiling(2016, 1)
+        itxtRVneu.Text = PensionAssessmentCeiling(MaxJahr, 1)
+        itxtAVneu.Text = UnemploymentAssessmentCeiling(MaxJahr, 1)
+        itxtKVneu.Text = HealthAssessmentCeiling(MaxJahr, 1)
+        itxtPVneu.Text = CareAssessmentCeiling(MaxJahr, 1)
 
-        itxtRVSatz.Text = Format(BeitragssatzRV(2016), "0.00")
-        itxtAVSatz.Text = Format(BeitragssatzAV(2016), "0.00")
-        itxtKVSatz.Text = Format(BeitragssatzKV(2016), "0.00")
-        itxtKVSonderbeitrag.Text = Format(KVSonderbeitragSatz(2016), "0.00")
-        itxtPVSatz.Text = Format(BeitragssatzPV(2016), "0.00")
-        itxtPVSatz2.Text = Format(BeitragssatzPV2(2016), "0.00")
+        itxtRVSatz.Text = Format(BeitragssatzRV(MaxJahr), "0.00")
+        itxtAVSatz.Text = Format(BeitragssatzAV(MaxJahr), "0.00")
+        itxtKVSatz.Text = Format(BeitragssatzKV(MaxJahr), "0.00")
+        itxtKVSonderbeitrag.Text = Format(KVSonderbeitragSatz(MaxJahr), "0.00")
+        itxtPVSatz.Text = Format(BeitragssatzPV(MaxJahr), "0.00")
+        itxtPVSatz2.Text = Format(BeitragssatzPV2(MaxJahr), "0.00")
         ' Four decimals and a comma separator must match the checks in
         ' itxtGleitzonenfaktor_TextChanged. Otherwise the loaded value could not be edited.
-        itxtGleitzonenfaktor.Text = Format(Faktor(2016), "0.0000")
+        itxtGleitzonenfaktor.Text = Format(Faktor(MaxJahr), "0.0000")
 
-        PensionAssessmentCeiling(2016, 0) = alt(0)
-        PensionAssessmentCeiling(2016, 1) = alt(1)
-        UnemploymentAssessmentCeiling(2016, 0) = alt(2)
-        UnemploymentAssessmentCeiling(2016, 1) = alt(3)
-        HealthAssessmentCeiling(2016, 0) = alt(4)
-        HealthAssessmentCeiling(2016, 1) = alt(5)
-        CareAssessmentCeiling(2016, 0) = alt(6)
-        CareAssessmentCeiling(2016, 1) = alt(7)
-        BeitragssatzRV(2016) = alt(8)
-        BeitragssatzAV(2016) = alt(9)
-        BeitragssatzKV(2016) = alt(10)
-        KVSonderbeitragSatz(2016) = alt(11)
-        BeitragssatzPV(2016) = alt(12)
-        BeitragssatzPV2(2016) = alt(13)
-        Faktor(2016) = alt(14)
+        PensionAssessmentCeiling(MaxJahr, 0) = alt(0)
+        PensionAssessmentCeiling(MaxJahr, 1) = alt(1)
+        UnemploymentAssessmentCeiling(MaxJahr, 0) = alt(2)
+        UnemploymentAssessmentCeiling(MaxJahr, 1) = alt(3)
+        HealthAssessmentCeiling(MaxJahr, 0) = alt(4)
+        HealthAssessmentCeiling(MaxJahr, 1) = alt(5)
+        CareAssessmentCeiling(MaxJahr, 0) = alt(6)
+        CareAssessmentCeiling(MaxJahr, 1) = alt(7)
+        BeitragssatzRV(MaxJahr) = alt(8)
+        BeitragssatzAV(MaxJahr) = alt(9)
+        BeitragssatzKV(MaxJahr) = alt(10)
+        KVSonderbeitragSatz(MaxJahr) = alt(11)
+        BeitragssatzPV(MaxJahr) = alt(12)
+        BeitragssatzPV2(MaxJahr) = alt(13)
+        Faktor(MaxJahr) = alt(14)
 
         ' Marks the values as built-in, so the saved note says they were not changed.
         Reset = True
 
-        MsgBox("Die sozialversicherungsrechtlichen Kennzahlen für " & 2016 & " wurden wieder auf die fest einprogrammierten Werte zurückgesetzt!" & vbNewLine & _
+        MsgBox("Die sozialversicherungsrechtlichen Kennzahlen für " & MaxJahr & " wurden wieder auf die fest einprogrammierten Werte zurückgesetzt!" & vbNewLine & _
                "Klicken Sie auf die Schaltfläche ""Speichern"", wenn diese Werte abgespeichert werden sollen." & vbNewLine & _
                "Falls Sie die Werte nicht speichern wollen, klicken Sie auf ""Abbrechen"".", MsgBoxStyle.OkOnly, Programmname & ": " & "Bitte beachten Sie ...")
     End Sub
@@ -75,29 +75,29 @@ Public Class frmSozialversicherungAktuell
 
         ' Index 0 holds the old federal states and index 1 the new ones. The shared tables are
         ' updated before upSpeichernXml, which reads from them rather than from the fields.
-        PensionAssessmentCeiling(2016, 0) = BETRAG(itxtRValt.Text)
-        PensionAssessmentCeiling(2016, 1) = BETRAG(itxtRVneu.Text)
-        BeitragssatzRV(2016) = BETRAG(itxtRVSatz.Text)
+        PensionAssessmentCeiling(MaxJahr, 0) = BETRAG(itxtRValt.Text)
+        PensionAssessmentCeiling(MaxJahr, 1) = BETRAG(itxtRVneu.Text)
+        BeitragssatzRV(MaxJahr) = BETRAG(itxtRVSatz.Text)
 
-        UnemploymentAssessmentCeiling(2016, 0) = BETRAG(itxtAValt.Text)
-        UnemploymentAssessmentCeiling(2016, 1) = BETRAG(itxtAVneu.Text)
-        BeitragssatzAV(2016) = BETRAG(itxtAVSatz.Text)
+        UnemploymentAssessmentCeiling(MaxJahr, 0) = BETRAG(itxtAValt.Text)
+        UnemploymentAssessmentCeiling(MaxJahr, 1) = BETRAG(itxtAVneu.Text)
+        BeitragssatzAV(MaxJahr) = BETRAG(itxtAVSatz.Text)
 
-        HealthAssessmentCeiling(2016, 0) = BETRAG(itxtKValt.Text)
-        HealthAssessmentCeiling(2016, 1) = BETRAG(itxtKVneu.Text)
-        BeitragssatzKV(2016) = BETRAG(itxtKVSatz.Text)
-        KVSonderbeitragSatz(2016) = BETRAG(itxtKVSonderbeitrag.Text)
+        HealthAssessmentCeiling(MaxJahr, 0) = BETRAG(itxtKValt.Text)
+        HealthAssessmentCeiling(MaxJahr, 1) = BETRAG(itxtKVneu.Text)
+        BeitragssatzKV(MaxJahr) = BETRAG(itxtKVSatz.Text)
+        KVSonderbeitragSatz(MaxJahr) = BETRAG(itxtKVSonderbeitrag.Text)
 
-        CareAssessmentCeiling(2016, 0) = BETRAG(itxtPValt.Text)
-        CareAssessmentCeiling(2016, 1) = BETRAG(itxtPVneu.Text)
-        BeitragssatzPV(2016) = BETRAG(itxtPVSatz.Text)
-        BeitragssatzPV2(2016) = BETRAG(itxtPVSatz2.Text)
+        CareAssessmentCeiling(MaxJahr, 0) = BETRAG(itxtPValt.Text)
+        CareAssessmentCeiling(MaxJahr, 1) = BETRAG(itxtPVneu.Text)
+        BeitragssatzPV(MaxJahr) = BETRAG(itxtPVSatz.Text)
+        BeitragssatzPV2(MaxJahr) = BETRAG(itxtPVSatz2.Text)
 
-        Faktor(2016) = BETRAG(itxtGleitzonenfaktor.Text)
+        Faktor(MaxJahr) = BETRAG(itxtGleitzonenfaktor.Text)
 
         upSpeichernXml()
 
-        MsgBox("Die eingegebenen sozialversicherungsrechtlichen Kennzahlen für " & 2016 & " wurden gespeichert.", MsgBoxStyle.OkOnly, Programmname & ": " & "Bitte beachten Sie ...")
+        MsgBox("Die eingegebenen sozialversicherungsrechtlichen Kennzahlen für " & MaxJahr & " wurden gespeichert.", MsgBoxStyle.OkOnly, Programmname & ": " & "Bitte beachten Sie ...")
         Me.Close()
 
     End Sub
@@ -125,10 +125,10 @@ Public Class frmSozialversicherungAktuell
 
         Me.Text = "Sozialversicherung aktualisieren - " & Programmname & " - " & Verlagsname
 
-        strMeldung = "Die  für das Jahr " & 2016 & " programmseitig verwendeten sozialversicherungs-rechtlichen Kennzahlen basieren auf dem maßgeblichen Gesetztesentwurf vom November " & 2015 & ". "
+        strMeldung = "Die  für das Jahr " & MaxJahr & " programmseitig verwendeten sozialversicherungs-rechtlichen Kennzahlen basieren auf dem maßgeblichen Gesetztesentwurf vom November " & 2015 & ". "
         strMeldung = strMeldung & "Zum Zeitpunkt der Produktion des Programms stand der (zustimmende) Beschluss des Bundesrats noch aus. "
         strMeldung = strMeldung & "Sollten gegenüber diesen programmseitig eingestellten Werten Änderungen erforderlich werden, können Sie " & ProgrammnameKurz & " insoweit aktualisieren."
-        strMeldung = strMeldung & "Tragen Sie dazu in den entsprechenden Feldern dieses Fensters die geänderten Daten für das Jahr " & 2016 & " ein und klicken Sie auf die Schaltfäche ""Speichern"". "
+        strMeldung = strMeldung & "Tragen Sie dazu in den entsprechenden Feldern dieses Fensters die geänderten Daten für das Jahr " & MaxJahr & " ein und klicken Sie auf die Schaltfäche ""Speichern"". "
         strMeldung = strMeldung & "Falls Sie eine Änderung jetzt nicht vornehmen möchten, dann klicken Sie auf die Schaltfläche ""Abbrechen"". " & vbNewLine & vbNewLine
         strMeldung = strMeldung & "Anmerkung:" & vbNewLine & Anmerkung
 
@@ -138,25 +138,25 @@ Public Class frmSozialversicherungAktuell
         ' timestamp, even if no field was edited.
         Reset = False
 
-        itxtRValt.Text = PensionAssessmentCeiling(2016, 0)
-        itxtRVneu.Text = PensionAssessmentCeiling(2016, 1)
-        itxtRVSatz.Text = Format(BeitragssatzRV(2016), "0.00")
+        itxtRValt.Text = PensionAssessmentCeiling(MaxJahr, 0)
+        itxtRVneu.Text = PensionAssessmentCeiling(MaxJahr, 1)
+        itxtRVSatz.Text = Format(BeitragssatzRV(MaxJahr), "0.00")
 
-        itxtAValt.Text = UnemploymentAssessmentCeiling(2016, 0)
-        itxtAVneu.Text = UnemploymentAssessmentCeiling(2016, 1)
-        itxtAVSatz.Text = Format(BeitragssatzAV(2016), "0.00")
+        itxtAValt.Text = UnemploymentAssessmentCeiling(MaxJahr, 0)
+        itxtAVneu.Text = UnemploymentAssessmentCeiling(MaxJahr, 1)
+        itxtAVSatz.Text = Format(BeitragssatzAV(MaxJahr), "0.00")
 
-        itxtKValt.Text = HealthAssessmentCeiling(2016, 0)
-        itxtKVneu.Text = HealthAssessmentCeiling(2016, 1)
-        itxtKVSatz.Text = Format(BeitragssatzKV(2016), "0.00")
-        itxtKVSonderbeitrag.Text = Format(KVSonderbeitragSatz(2016), "0.00")
+        itxtKValt.Text = HealthAssessmentCeiling(MaxJahr, 0)
+        itxtKVneu.Text = HealthAssessmentCeiling(MaxJahr, 1)
+        itxtKVSatz.Text = Format(BeitragssatzKV(MaxJahr), "0.00")
+        itxtKVSonderbeitrag.Text = Format(KVSonderbeitragSatz(MaxJahr), "0.00")
 
-        itxtPValt.Text = CareAssessmentCeiling(2016, 0)
-        itxtPVneu.Text = CareAssessmentCeiling(2016, 1)
-        itxtPVSatz.Text = Format(BeitragssatzPV(2016), "0.00")
-        itxtPVSatz2.Text = Format(BeitragssatzPV2(2016), "0.00")
+        itxtPValt.Text = CareAssessmentCeiling(MaxJahr, 0)
+        itxtPVneu.Text = CareAssessmentCeiling(MaxJahr, 1)
+        itxtPVSatz.Text = Format(BeitragssatzPV(MaxJahr), "0.00")
+        itxtPVSatz2.Text = Format(BeitragssatzPV2(MaxJahr), "0.00")
 
-        itxtGleitzonenfaktor.Text = Format(Faktor(2016), "0.0000")
+        itxtGleitzonenfaktor.Text = Format(Faktor(MaxJahr), "0.0000")
 
     End Sub
 
@@ -216,63 +216,63 @@ Public Class frmSozialversicherungAktuell
 
             elementData = doc.CreateElement("BBGRValt")
             ' Numbers are converted to text implicitly, using the current culture's number format.
-            elementData.InnerText = PensionAssessmentCeiling(2016, 0)
+            elementData.InnerText = PensionAssessmentCeiling(MaxJahr, 0)
             element.AppendChild(elementData)
 
             elementData = doc.CreateElement("BBGRVneu")
-            elementData.InnerText = PensionAssessmentCeiling(2016, 1)
+            elementData.InnerText = PensionAssessmentCeiling(MaxJahr, 1)
             element.AppendChild(elementData)
 
             elementData = doc.CreateElement("RVSatz")
-            elementData.InnerText = BeitragssatzRV(2016)
+            elementData.InnerText = BeitragssatzRV(MaxJahr)
             element.AppendChild(elementData)
 
             elementData = doc.CreateElement("BBGAValt")
-            elementData.InnerText = UnemploymentAssessmentCeiling(2016, 0)
+            elementData.InnerText = UnemploymentAssessmentCeiling(MaxJahr, 0)
             element.AppendChild(elementData)
 
             elementData = doc.CreateElement("BBGAVneu")
-            elementData.InnerText = UnemploymentAssessmentCeiling(2016, 1)
+            elementData.InnerText = UnemploymentAssessmentCeiling(MaxJahr, 1)
             element.AppendChild(elementData)
 
             elementData = doc.CreateElement("AVSatz")
-            elementData.InnerText = BeitragssatzAV(2016)
+            elementData.InnerText = BeitragssatzAV(MaxJahr)
             element.AppendChild(elementData)
 
             elementData = doc.CreateElement("BBGKValt")
-            elementData.InnerText = HealthAssessmentCeiling(2016, 0)
+            elementData.InnerText = HealthAssessmentCeiling(MaxJahr, 0)
             element.AppendChild(elementData)
 
             elementData = doc.CreateElement("BBGKVneu")
-            elementData.InnerText = HealthAssessmentCeiling(2016, 1)
+            elementData.InnerText = HealthAssessmentCeiling(MaxJahr, 1)
             element.AppendChild(elementData)
 
             elementData = doc.CreateElement("KVSatz")
-            elementData.InnerText = BeitragssatzKV(2016)
+            elementData.InnerText = BeitragssatzKV(MaxJahr)
             element.AppendChild(elementData)
 
             elementData = doc.CreateElement("KVSonderbeitrag")
-            elementData.InnerText = KVSonderbeitragSatz(2016)
+            elementData.InnerText = KVSonderbeitragSatz(MaxJahr)
             element.AppendChild(elementData)
 
             elementData = doc.CreateElement("BBGPValt")
-            elementData.InnerText = CareAssessmentCeiling(2016, 0)
+            elementData.InnerText = CareAssessmentCeiling(MaxJahr, 0)
             element.AppendChild(elementData)
 
             elementData = doc.CreateElement("BBGPVneu")
-            elementData.InnerText = CareAssessmentCeiling(2016, 1)
+            elementData.InnerText = CareAssessmentCeiling(MaxJahr, 1)
             element.AppendChild(elementData)
 
             elementData = doc.CreateElement("PVSatz1")
-            elementData.InnerText = BeitragssatzPV(2016)
+            elementData.InnerText = BeitragssatzPV(MaxJahr)
             element.AppendChild(elementData)
 
             elementData = doc.CreateElement("PVSatz2")
-            elementData.InnerText = BeitragssatzPV2(2016)
+            elementData.InnerText = BeitragssatzPV2(MaxJahr)
             element.AppendChild(elementData)
 
             elementData = doc.CreateElement("Gleitzonenfaktor")
-            elementData.InnerText = Faktor(2016)
+            elementData.InnerText = Faktor(MaxJahr)
             element.AppendChild(elementData)
 
             elementData = Nothing
