@@ -127,21 +127,21 @@ Partial Class frmLStKlassenwahl
             'StKL1
             '2. Berechnungsarten
             '2.1. Klassenwahl III
-            AgeReliefFlag = 0 'Großes PAP 2013
+            FactorMethodFlag = 0 'Großes PAP 2013
             TaxClass = 3
             PayPeriod = myLZZ
             LStWeiche()
             WertErmitteln1()
             ClassIIITextBox1.Text = Format(Wert, "0.00")
             '2.2. Klassenwahl IV
-            AgeReliefFlag = 0 'Großes PAP 2013
+            FactorMethodFlag = 0 'Großes PAP 2013
             TaxClass = 4
             PayPeriod = myLZZ
             LStWeiche()
             WertErmitteln1()
             txtIV1.Text = Format(Wert, "0.00")
             '2.3. Klassenwahl IV (Faktor)
-            AgeReliefFlag = 0 'Großes PAP 2013
+            FactorMethodFlag = 0 'Großes PAP 2013
             TaxClass = 4
             PayPeriod = myLZZ
             ' The factor base is computed without the allowance. It must run after class IV and
@@ -151,7 +151,7 @@ Partial Class frmLStKlassenwahl
             WertErmitteln1()
             Dim IVFAKTOR1 As Decimal = Wert
             '2.4. Klassenwahl V
-            AgeReliefFlag = 0 'Großes PAP 2013
+            FactorMethodFlag = 0 'Großes PAP 2013
             TaxClass = 5
             PayPeriod = myLZZ
             PeriodAllowance = LZZFREIB1
@@ -164,7 +164,7 @@ Partial Class frmLStKlassenwahl
             ZVEFAKTORGESAMT = 0
             LSTLZZGESAMT = 0
 
-            AgeReliefFlag = 0 'Großes PAP 2013
+            FactorMethodFlag = 0 'Großes PAP 2013
             TaxClass = 4
             PayPeriod = 1
             PeriodAllowance = 0
@@ -265,21 +265,21 @@ Partial Class frmLStKlassenwahl
             '3.2.2. Taxeneinordnung
             '3.2.2.1 Klassenwahl III/IV
             'StKl III
-            AgeReliefFlag = 0 'Großes PAP 2013
+            FactorMethodFlag = 0 'Großes PAP 2013
             TaxClass = 3
             PayPeriod = myLZZ
             LStWeiche()
             WertErmitteln2()
             ClassIIITextBox2.Text = Format(Wert, "0.00")
             'StKl IV
-            AgeReliefFlag = 0 'Großes PAP 2013
+            FactorMethodFlag = 0 'Großes PAP 2013
             TaxClass = 4
             PayPeriod = myLZZ
             LStWeiche()
             WertErmitteln2()
             txtIV2.Text = Format(Wert, "0.00")
             'StKl IV (Faktor)
-            AgeReliefFlag = 0 'Großes PAP 2013
+            FactorMethodFlag = 0 'Großes PAP 2013
             TaxClass = 4
             PayPeriod = myLZZ
             PeriodAllowance = 0
@@ -287,7 +287,7 @@ Partial Class frmLStKlassenwahl
             WertErmitteln2()
             Dim IVFAKTOR2 As Decimal = Wert
             'StKl V
-            AgeReliefFlag = 0 'Großes PAP 2013
+            FactorMethodFlag = 0 'Großes PAP 2013
             TaxClass = 5
             PayPeriod = myLZZ
             PeriodAllowance = LZZFREIB2
@@ -297,7 +297,7 @@ Partial Class frmLStKlassenwahl
 
             'StKl II
             ChildAllowanceCount = 0
-            AgeReliefFlag = 0 'Großes PAP 2013
+            FactorMethodFlag = 0 'Großes PAP 2013
             TaxClass = 4
             PayPeriod = 1
             PeriodAllowance = 0

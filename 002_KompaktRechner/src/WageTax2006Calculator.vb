@@ -154,10 +154,10 @@ Public Class WageTax2006Calculator
         Else
             ' Index 1 covers all years up to 2005. 2006..2039 map to 2..35 (2006 -> 2), and later
             ' years to 36, where the tables are zero.
-            If clMain.PreviousYear < 2006 Then
+            If clMain.PensionStartYear < 2006 Then
                 clMain.LoopIndexJ = 1
-            ElseIf clMain.PreviousYear < 2040 Then
-                clMain.LoopIndexJ = clMain.PreviousYear - 2004
+            ElseIf clMain.PensionStartYear < 2040 Then
+                clMain.LoopIndexJ = clMain.PensionStartYear - 2004
             Else
                 clMain.LoopIndexJ = 36
             End If
@@ -165,21 +165,21 @@ Public Class WageTax2006Calculator
             If clMain.PayPeriod = 1 Then
                 If clMain.STERBE + clMain.VKAPA > 0 Then
                     ' Pension relief for a full-year run: when STERBE or VKAPA is present,
-                    ' full-year caps apply. Otherwise the caps are prorated by CombinedAssessment
+                    ' full-year caps apply. Otherwise the caps are prorated by PensionMonthCount
                     ' months out of 12, and the supplement is rounded up to whole euros.
-                    clMain.PensionBase = clMain.PensionMonth * clMain.CombinedAssessment + clMain.PensionSpecial
-                    clMain.HouseholdPensionRelief = clMain.TAB2(clMain.LoopIndexJ) * 100
+                    clMain.PensionBase = clMain.PensionMonth * clMain.PensionMonthCount + clMain.PensionSpecial
+                    clMain.PensionReliefMax = clMain.TAB2(clMain.LoopIndexJ) * 100
                     clMain.PensionReliefSupplement = clMain.TAB3(clMain.LoopIndexJ)
                 Else
-                    clMain.PensionBase = clMain.PensionMonth * clMain.CombinedAssessment + clMain.PensionSpecial
-                    clMain.HouseholdPensionRelief = clMain.TAB2(clMain.LoopIndexJ) / 12 * clMain.CombinedAssessment * 100
-                    clMain.PensionReliefSupplement = clMain.TAB3(clMain.LoopIndexJ) / 12 * clMain.CombinedAssessment
+                    clMain.PensionBase = clMain.PensionMonth * clMain.PensionMonthCount + clMain.PensionSpecial
+                    clMain.PensionReliefMax = clMain.TAB2(clMain.LoopIndexJ) / 12 * clMain.PensionMonthCount * 100
+                    clMain.PensionReliefSupplement = clMain.TAB3(clMain.LoopIndexJ) / 12 * clMain.PensionMonthCount
                     clMain.PensionReliefSupplement = clMain.PensionReliefSupplement + 0.99
                     clMain.PensionReliefSupplement = Int(clMain.PensionReliefSupplement)
                 End If
             Else
                 clMain.PensionBase = clMain.PensionMonth * 12 + clMain.PensionSpecial
-                clMain.HouseholdPensionRelief = clMain.TAB2(clMain.LoopIndexJ) * 100
+                clMain.PensionReliefMax = clMain.TAB2(clMain.LoopIndexJ) * 100
                 clMain.PensionReliefSupplement = clMain.TAB3(clMain.LoopIndexJ)
             End If
             ' Relief rounded up to the cent, then capped at TAB2 (euros * 100). Example, index 1
@@ -188,8 +188,8 @@ Public Class WageTax2006Calculator
             clMain.PensionRelief = clMain.PensionBase * clMain.TAB1(clMain.LoopIndexJ)
             clMain.PensionRelief = clMain.PensionRelief + 0.99
             clMain.PensionRelief = Int(clMain.PensionRelief)
-            If clMain.PensionRelief > clMain.HouseholdPensionRelief Then
-                clMain.PensionRelief = clMain.HouseholdPensionRelief
+            If clMain.PensionRelief > clMain.PensionReliefMax Then
+                clMain.PensionRelief = clMain.PensionReliefMax
             End If
             clMain.AnnualTaxable = clMain.PensionRelief
             UPANTEIL()
@@ -199,15 +199,15 @@ Public Class WageTax2006Calculator
         If clMain.ALTER1 = 0 Then
             clMain.ALTE = 0
         Else
-            If clMain.AssessmentYear < 2006 Then
+            If clMain.AgeReliefStartYear < 2006 Then
                 clMain.LoopIndexK = 1
-            ElseIf clMain.AssessmentYear < 2040 Then
-                clMain.LoopIndexK = clMain.AssessmentYear - 2004
+            ElseIf clMain.AgeReliefStartYear < 2040 Then
+                clMain.LoopIndexK = clMain.AgeReliefStartYear - 2004
             Else
                 clMain.LoopIndexK = 36
             End If
             ' Age relief is on wage without pensions, rounded up to the cent and capped at TAB5
-            ' for the period. Index K follows AssessmentYear, not PreviousYear.
+            ' for the period. Index K follows AgeReliefStartYear, not PensionStartYear.
             clMain.AssessmentBase = clMain.GrossWage - clMain.Pension
             clMain.ALTE = clMain.AssessmentBase * clMain.TAB4(clMain.LoopIndexK)
             clMain.ALTE = clMain.ALTE + 0.99

@@ -192,35 +192,35 @@ Public Class WageTax2007
         Else
             ' The tables are indexed from 1 to 36 by year minus 2004, so 2007 gives 3. Years
             ' before 2006 use 1, and 2040 onward uses 36.
-            If clMain.PreviousYear < 2006 Then
+            If clMain.PensionStartYear < 2006 Then
                 clMain.LoopIndexJ = 1
-            ElseIf clMain.PreviousYear < 2040 Then
-                clMain.LoopIndexJ = clMain.PreviousYear - 2004
+            ElseIf clMain.PensionStartYear < 2040 Then
+                clMain.LoopIndexJ = clMain.PensionStartYear - 2004
             Else
                 clMain.LoopIndexJ = 36
             End If
             If clMain.PayPeriod = 1 Then
 
                 ' In an annual run with STERBE or VKAPA the full-year caps apply. Otherwise they
-                ' are scaled by the months in CombinedAssessment and the supplement is rounded up.
+                ' are scaled by the months in PensionMonthCount and the supplement is rounded up.
                 If clMain.STERBE + clMain.VKAPA > 0 Then      '--  Sterbequartal
-                    clMain.PensionBase = clMain.PensionMonth * clMain.CombinedAssessment + clMain.PensionSpecial
+                    clMain.PensionBase = clMain.PensionMonth * clMain.PensionMonthCount + clMain.PensionSpecial
                     ' This cap is in cents like PensionBase, while the supplement stays in euros
                     ' to match TaxablePension in MZTABFB.
-                    clMain.HouseholdPensionRelief = clMain.TAB2(clMain.LoopIndexJ) * 100
+                    clMain.PensionReliefMax = clMain.TAB2(clMain.LoopIndexJ) * 100
                     clMain.PensionReliefSupplement = clMain.TAB3(clMain.LoopIndexJ)
                 Else
 
-                    clMain.PensionBase = clMain.PensionMonth * clMain.CombinedAssessment + clMain.PensionSpecial
-                    clMain.HouseholdPensionRelief = clMain.TAB2(clMain.LoopIndexJ) / 12 * clMain.CombinedAssessment * 100
-                    clMain.PensionReliefSupplement = clMain.TAB3(clMain.LoopIndexJ) / 12 * clMain.CombinedAssessment
+                    clMain.PensionBase = clMain.PensionMonth * clMain.PensionMonthCount + clMain.PensionSpecial
+                    clMain.PensionReliefMax = clMain.TAB2(clMain.LoopIndexJ) / 12 * clMain.PensionMonthCount * 100
+                    clMain.PensionReliefSupplement = clMain.TAB3(clMain.LoopIndexJ) / 12 * clMain.PensionMonthCount
 
                     clMain.PensionReliefSupplement = clMain.PensionReliefSupplement + 0.99999999
                     clMain.PensionReliefSupplement = Int(clMain.PensionReliefSupplement)
                 End If
             Else
                 clMain.PensionBase = clMain.PensionMonth * 12 + clMain.PensionSpecial
-                clMain.HouseholdPensionRelief = clMain.TAB2(clMain.LoopIndexJ) * 100
+                clMain.PensionReliefMax = clMain.TAB2(clMain.LoopIndexJ) * 100
                 clMain.PensionReliefSupplement = clMain.TAB3(clMain.LoopIndexJ)
             End If
 
@@ -228,8 +228,8 @@ Public Class WageTax2007
             clMain.PensionRelief = clMain.PensionRelief + 0.9999999
             clMain.PensionRelief = Int(clMain.PensionRelief)
 
-            If clMain.PensionRelief > clMain.HouseholdPensionRelief Then
-                clMain.PensionRelief = clMain.HouseholdPensionRelief
+            If clMain.PensionRelief > clMain.PensionReliefMax Then
+                clMain.PensionRelief = clMain.PensionReliefMax
             End If
 
             ' The annual relief becomes a period share, rounded up.
@@ -242,10 +242,10 @@ Public Class WageTax2007
         If clMain.ALTER1 = 0 Then
             clMain.ALTE = 0
         Else
-            If clMain.AssessmentYear < 2006 Then
+            If clMain.AgeReliefStartYear < 2006 Then
                 clMain.LoopIndexK = 1
-            ElseIf clMain.AssessmentYear < 2040 Then
-                clMain.LoopIndexK = clMain.AssessmentYear - 2004
+            ElseIf clMain.AgeReliefStartYear < 2040 Then
+                clMain.LoopIndexK = clMain.AgeReliefStartYear - 2004
             Else
                 clMain.LoopIndexK = 36
             End If

@@ -126,8 +126,8 @@ Public Class WageTaxCalculator2005
             PensionRelief = 0
         Else
             If PayPeriod = 1 Then
-                PensionBase = PensionMonth * CombinedAssessment + PensionSpecial
-                PensionReliefSupplement = 75 * CombinedAssessment
+                PensionBase = PensionMonth * PensionMonthCount + PensionSpecial
+                PensionReliefSupplement = 75 * PensionMonthCount
             Else
                 PensionBase = PensionMonth * 12 + PensionSpecial
                 PensionReliefSupplement = 900

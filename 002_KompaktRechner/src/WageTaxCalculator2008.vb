@@ -229,28 +229,28 @@ Public Class WageTaxCalculator2008
         Else
             ' Index 1 covers years before 2006, 2 to 35 cover 2006 to 2039, 36 later years, so
             ' TAB1 to TAB3 need at least 36 entries.
-            If PreviousYear < 2006 Then
+            If PensionStartYear < 2006 Then
                 LoopIndexJ = 1
-            ElseIf PreviousYear < 2040 Then
-                LoopIndexJ = PreviousYear - 2004
+            ElseIf PensionStartYear < 2040 Then
+                LoopIndexJ = PensionStartYear - 2004
             Else
                 LoopIndexJ = 36 ' ... nach Jahr 2040 folgen noch 19 Werte aus Tabelle 2
             End If
-            ' For PayPeriod 1 the caps are pro-rated over CombinedAssessment months.
+            ' For PayPeriod 1 the caps are pro-rated over PensionMonthCount months.
             If PayPeriod = 1 Then
-                PensionBase = PensionMonth * CombinedAssessment + PensionSpecial  ' L 219
-                HouseholdPensionRelief = TAB2(LoopIndexJ) / 12 * CombinedAssessment
-                PensionReliefSupplement = TAB3(LoopIndexJ) / 12 * CombinedAssessment
+                PensionBase = PensionMonth * PensionMonthCount + PensionSpecial  ' L 219
+                PensionReliefMax = TAB2(LoopIndexJ) / 12 * PensionMonthCount
+                PensionReliefSupplement = TAB3(LoopIndexJ) / 12 * PensionMonthCount
                 PensionReliefSupplement = System.Math.Ceiling(PensionReliefSupplement)
             Else
                 PensionBase = PensionMonth * 12 + PensionSpecial ' L220
-                HouseholdPensionRelief = TAB2(LoopIndexJ) ' L 221
+                PensionReliefMax = TAB2(LoopIndexJ) ' L 221
                 PensionReliefSupplement = TAB3(LoopIndexJ) ' L 222
             End If
             PensionRelief = PensionBase * TAB1(LoopIndexJ)
             PensionRelief = System.Math.Ceiling(PensionRelief)
             PensionRelief /= 100
-            If PensionRelief > HouseholdPensionRelief Then PensionRelief = HouseholdPensionRelief
+            If PensionRelief > PensionReliefMax Then PensionRelief = PensionReliefMax
             PensionBaseSpecial = STERBE + VKAPA
             ' Adds the relief share of STERBE and VKAPA, rounded up to the cent and capped by the
             ' full-year TAB2 value.
@@ -261,17 +261,17 @@ Public Class WageTaxCalculator2008
             If PensionReliefSpecial > TAB2(LoopIndexJ) Then
                 PensionReliefSpecial = TAB2(LoopIndexJ)
             End If
-            HouseholdPensionRefSpecial = (PensionBase + PensionBaseSpecial) / 100 - PensionReliefSpecial
-            If TAB3(LoopIndexJ) > HouseholdPensionRefSpecial Then
-                PensionReliefSupplementSpecial = HouseholdPensionRefSpecial
+            PensionReliefSupplementMaxSpecial = (PensionBase + PensionBaseSpecial) / 100 - PensionReliefSpecial
+            If TAB3(LoopIndexJ) > PensionReliefSupplementMaxSpecial Then
+                PensionReliefSupplementSpecial = PensionReliefSupplementMaxSpecial
                 PensionReliefSupplementSpecial = Math.Ceiling(PensionReliefSupplementSpecial)
             Else
                 PensionReliefSupplementSpecial = TAB3(LoopIndexJ)
             End If
             ' The supplement may not exceed the pension left after the relief.
-            HouseholdPensionRef = PensionBase / 100 - PensionRelief
-            If PensionReliefSupplement > HouseholdPensionRef Then
-                PensionReliefSupplement = HouseholdPensionRef
+            PensionReliefSupplementMax = PensionBase / 100 - PensionRelief
+            If PensionReliefSupplement > PensionReliefSupplementMax Then
+                PensionReliefSupplement = PensionReliefSupplementMax
                 PensionReliefSupplement = Math.Ceiling(PensionReliefSupplement)
             End If
         End If
@@ -284,10 +284,10 @@ Public Class WageTaxCalculator2008
         If ALTER1 = 0 Then
             ALTE = 0 ' L 228
         Else
-            If AssessmentYear < 2006 Then
+            If AgeReliefStartYear < 2006 Then
                 LoopIndexK = 1
-            ElseIf AssessmentYear < 2040 Then
-                LoopIndexK = AssessmentYear - 2004
+            ElseIf AgeReliefStartYear < 2040 Then
+                LoopIndexK = AgeReliefStartYear - 2004
             Else
                 LoopIndexK = 36 ' ... nach Jahr 2040 folgen noch 19 Werte aus Tabelle 4 bzw. 5
             End If
@@ -620,7 +620,7 @@ Public Class WageTaxCalculator2008
         ' Lohnzahlungszeitraumes
         PayPeriod = 1
         ' Zero months would zero the pro-rated pension caps in MRE4.
-        If CombinedAssessment = 0 Then CombinedAssessment = 12
+        If PensionMonthCount = 0 Then PensionMonthCount = 12
         If SONSTB = 0 Then
             LSTSO = 0
             TaxSupplement = 0

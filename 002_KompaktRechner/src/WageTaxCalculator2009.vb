@@ -237,24 +237,24 @@ Public Class WageTaxCalculator2009
             clMain.PensionReliefSpecial = 0
         Else
             '* Ermittlung des FVB und des Zuschlags zum FVB (FVBZ)
-            If clMain.PreviousYear < 2006 Then
+            If clMain.PensionStartYear < 2006 Then
                 clMain.LoopIndexJ = 1
-            ElseIf clMain.PreviousYear < 2040 Then
-                clMain.LoopIndexJ = clMain.PreviousYear - 2004
+            ElseIf clMain.PensionStartYear < 2040 Then
+                clMain.LoopIndexJ = clMain.PensionStartYear - 2004
             Else
                 clMain.LoopIndexJ = 36
             End If
 
-            ' PayPeriod 1 prorates the cap and the supplement over CombinedAssessment months and
+            ' PayPeriod 1 prorates the cap and the supplement over PensionMonthCount months and
             ' rounds the supplement up.
             If clMain.PayPeriod = 1 Then
-                clMain.PensionBase = clMain.PensionMonth * clMain.CombinedAssessment + clMain.PensionSpecial
-                clMain.HouseholdPensionRelief = clMain.TAB2(clMain.LoopIndexJ) / 12 * clMain.CombinedAssessment
-                clMain.PensionReliefSupplement = clMain.TAB3(clMain.LoopIndexJ) / 12 * clMain.CombinedAssessment
+                clMain.PensionBase = clMain.PensionMonth * clMain.PensionMonthCount + clMain.PensionSpecial
+                clMain.PensionReliefMax = clMain.TAB2(clMain.LoopIndexJ) / 12 * clMain.PensionMonthCount
+                clMain.PensionReliefSupplement = clMain.TAB3(clMain.LoopIndexJ) / 12 * clMain.PensionMonthCount
                 clMain.PensionReliefSupplement = System.Math.Ceiling(clMain.PensionReliefSupplement)
             Else
                 clMain.PensionBase = clMain.PensionMonth * 12 + clMain.PensionSpecial
-                clMain.HouseholdPensionRelief = clMain.TAB2(clMain.LoopIndexJ)
+                clMain.PensionReliefMax = clMain.TAB2(clMain.LoopIndexJ)
                 clMain.PensionReliefSupplement = clMain.TAB3(clMain.LoopIndexJ)
             End If
             ' PensionBase is in cents; the relief is rounded up to the cent, converted to euros,
@@ -263,8 +263,8 @@ Public Class WageTaxCalculator2009
             clMain.PensionRelief = System.Math.Ceiling(clMain.PensionRelief)
             clMain.PensionRelief /= 100
 
-            If clMain.PensionRelief > clMain.HouseholdPensionRelief Then
-                clMain.PensionRelief = clMain.HouseholdPensionRelief
+            If clMain.PensionRelief > clMain.PensionReliefMax Then
+                clMain.PensionRelief = clMain.PensionReliefMax
             End If
             clMain.PensionReliefSpecial = clMain.PensionRelief + clMain.PensionBaseSpecial * clMain.TAB1(clMain.LoopIndexJ) / 100
             clMain.PensionReliefSpecial *= 100
@@ -276,19 +276,19 @@ Public Class WageTaxCalculator2009
                 clMain.PensionReliefSpecial = clMain.TAB2(clMain.LoopIndexJ)
             End If
             ' The special supplement may not exceed the pension left after the special relief.
-            clMain.HouseholdPensionRefSpecial = (clMain.PensionBase + clMain.PensionBaseSpecial) / 100 - clMain.PensionReliefSpecial
+            clMain.PensionReliefSupplementMaxSpecial = (clMain.PensionBase + clMain.PensionBaseSpecial) / 100 - clMain.PensionReliefSpecial
             clMain.PensionReliefSupplementSpecial = clMain.PensionReliefSupplement + clMain.PensionBaseSpecial / 100
             clMain.PensionReliefSupplementSpecial = System.Math.Ceiling(clMain.PensionReliefSupplementSpecial)
-            If clMain.PensionReliefSupplementSpecial > clMain.HouseholdPensionRefSpecial Then
-                clMain.PensionReliefSupplementSpecial = clMain.HouseholdPensionRefSpecial
+            If clMain.PensionReliefSupplementSpecial > clMain.PensionReliefSupplementMaxSpecial Then
+                clMain.PensionReliefSupplementSpecial = clMain.PensionReliefSupplementMaxSpecial
             End If
             If clMain.PensionReliefSupplementSpecial > clMain.TAB3(clMain.LoopIndexJ) Then
                 clMain.PensionReliefSupplementSpecial = clMain.TAB3(clMain.LoopIndexJ)
             End If
             ' The supplement may not exceed the pension left after relief.
-            clMain.HouseholdPensionRef = clMain.PensionBase / 100 - clMain.PensionRelief
-            If clMain.PensionReliefSupplement > clMain.HouseholdPensionRef Then
-                clMain.PensionReliefSupplement = clMain.HouseholdPensionRef
+            clMain.PensionReliefSupplementMax = clMain.PensionBase / 100 - clMain.PensionRelief
+            If clMain.PensionReliefSupplement > clMain.PensionReliefSupplementMax Then
+                clMain.PensionReliefSupplement = clMain.PensionReliefSupplementMax
                 clMain.PensionReliefSupplement = System.Math.Ceiling(clMain.PensionReliefSupplement)
             End If
         End If
@@ -301,10 +301,10 @@ Public Class WageTaxCalculator2009
             clMain.ALTE = 0
         Else
             '* Altersentlastungsbetrag
-            If clMain.AssessmentYear < 2006 Then
+            If clMain.AgeReliefStartYear < 2006 Then
                 clMain.LoopIndexK = 1
-            ElseIf clMain.AssessmentYear < 2040 Then
-                clMain.LoopIndexK = clMain.AssessmentYear - 2004
+            ElseIf clMain.AgeReliefStartYear < 2040 Then
+                clMain.LoopIndexK = clMain.AgeReliefStartYear - 2004
             Else
                 clMain.LoopIndexK = 36
             End If
@@ -681,12 +681,12 @@ Public Class WageTaxCalculator2009
 
     Private Shared Sub MSONST()
 
-        ' From here on MRE4 prorates pension relief over CombinedAssessment months, and PayPeriod
+        ' From here on MRE4 prorates pension relief over PensionMonthCount months, and PayPeriod
         ' stays 1 after the run, so the per-period results must be taken before this call.
         clMain.PayPeriod = 1
 
         ' Zero months is read as a full year.
-        If clMain.CombinedAssessment = 0 Then clMain.CombinedAssessment = 12
+        If clMain.PensionMonthCount = 0 Then clMain.PensionMonthCount = 12
 
         If clMain.SONSTB = 0 Then
             clMain.LSTSO = 0

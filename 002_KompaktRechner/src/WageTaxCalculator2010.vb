@@ -41,7 +41,7 @@ Partial Public Class WageTaxCalculator2010
         End If
 
         ' ScalingFactor multiplies every tax result. A zero flag forces 1.
-        If clMain.AgeReliefFlag = 0 Then clMain.ScalingFactor = 1
+        If clMain.FactorMethodFlag = 0 Then clMain.ScalingFactor = 1
     End Sub
 
     Private Shared Sub MRE4SONST()
@@ -62,25 +62,25 @@ Partial Public Class WageTaxCalculator2010
 
             ' Maps the year to a table index between 1 and 36: before 2006 gives 1, 2006 gives 2,
             ' 2039 gives 35, and 2040 or later gives 36. TAB1 to TAB3 must hold entries 1 to 36.
-            If clMain.PreviousYear < 2006 Then
+            If clMain.PensionStartYear < 2006 Then
                 clMain.LoopIndexJ = 1
             Else
-                If clMain.PreviousYear < 2040 Then
-                    clMain.LoopIndexJ = clMain.PreviousYear - 2004
+                If clMain.PensionStartYear < 2040 Then
+                    clMain.LoopIndexJ = clMain.PensionStartYear - 2004
                 Else
                     clMain.LoopIndexJ = 36
                 End If
             End If
             If clMain.PayPeriod = 1 Then
-                clMain.PensionBase = clMain.PensionMonth * clMain.CombinedAssessment + clMain.PensionSpecial
-                ' In annual mode the caps are prorated by CombinedAssessment months, so 6 months
+                clMain.PensionBase = clMain.PensionMonth * clMain.PensionMonthCount + clMain.PensionSpecial
+                ' In annual mode the caps are prorated by PensionMonthCount months, so 6 months
                 ' gives half the table value.
-                clMain.HouseholdPensionRelief = (clMain.TAB2(clMain.LoopIndexJ) / 12) * clMain.CombinedAssessment
-                clMain.PensionReliefSupplement = (clMain.TAB3(clMain.LoopIndexJ) / 12) * clMain.CombinedAssessment
+                clMain.PensionReliefMax = (clMain.TAB2(clMain.LoopIndexJ) / 12) * clMain.PensionMonthCount
+                clMain.PensionReliefSupplement = (clMain.TAB3(clMain.LoopIndexJ) / 12) * clMain.PensionMonthCount
                 clMain.PensionReliefSupplement = Math.Ceiling(clMain.PensionReliefSupplement)
             Else
                 clMain.PensionBase = clMain.PensionMonth * 12 + clMain.PensionSpecial
-                clMain.HouseholdPensionRelief = clMain.TAB2(clMain.LoopIndexJ)
+                clMain.PensionReliefMax = clMain.TAB2(clMain.LoopIndexJ)
                 clMain.PensionReliefSupplement = clMain.TAB3(clMain.LoopIndexJ)
             End If
             ' PensionBase is in cents, so the relief is rounded up to whole cents before
@@ -88,7 +88,7 @@ Partial Public Class WageTaxCalculator2010
             clMain.PensionRelief = clMain.PensionBase * clMain.TAB1(clMain.LoopIndexJ)
             clMain.PensionRelief = Math.Ceiling(clMain.PensionRelief)
             clMain.PensionRelief /= 100
-            If clMain.PensionRelief > clMain.HouseholdPensionRelief Then clMain.PensionRelief = clMain.HouseholdPensionRelief
+            If clMain.PensionRelief > clMain.PensionReliefMax Then clMain.PensionRelief = clMain.PensionReliefMax
             ' The special-payment relief adds PensionBaseSpecial, is rounded up to cents, and is
             ' capped by the full, unprorated TAB2 value.
             clMain.PensionReliefSpecial = clMain.PensionRelief + (clMain.PensionBaseSpecial * clMain.TAB1(clMain.LoopIndexJ)) / 100
@@ -98,18 +98,18 @@ Partial Public Class WageTaxCalculator2010
             clMain.PensionReliefSpecial /= 100
 
             If clMain.PensionReliefSpecial > clMain.TAB2(clMain.LoopIndexJ) Then clMain.PensionReliefSpecial = clMain.TAB2(clMain.LoopIndexJ)
-            clMain.HouseholdPensionRefSpecial = (clMain.PensionBase + clMain.PensionBaseSpecial) / 100 - clMain.PensionReliefSpecial
+            clMain.PensionReliefSupplementMaxSpecial = (clMain.PensionBase + clMain.PensionBaseSpecial) / 100 - clMain.PensionReliefSpecial
             ' This uses the supplement before the cap below is applied. Reordering these steps
             ' changes the special result.
             clMain.PensionReliefSupplementSpecial = clMain.PensionReliefSupplement + clMain.PensionBaseSpecial / 100
 
             clMain.PensionReliefSupplementSpecial = Math.Ceiling(clMain.PensionReliefSupplementSpecial)
 
-            If clMain.PensionReliefSupplementSpecial > clMain.HouseholdPensionRefSpecial Then clMain.PensionReliefSupplementSpecial = clMain.HouseholdPensionRefSpecial
+            If clMain.PensionReliefSupplementSpecial > clMain.PensionReliefSupplementMaxSpecial Then clMain.PensionReliefSupplementSpecial = clMain.PensionReliefSupplementMaxSpecial
             If clMain.PensionReliefSupplementSpecial > clMain.TAB3(clMain.LoopIndexJ) Then clMain.PensionReliefSupplementSpecial = clMain.TAB3(clMain.LoopIndexJ)
-            clMain.HouseholdPensionRef = clMain.PensionBase / 100 - clMain.PensionRelief
-            If clMain.PensionReliefSupplement > clMain.HouseholdPensionRef Then
-                clMain.PensionReliefSupplement = clMain.HouseholdPensionRef
+            clMain.PensionReliefSupplementMax = clMain.PensionBase / 100 - clMain.PensionRelief
+            If clMain.PensionReliefSupplement > clMain.PensionReliefSupplementMax Then
+                clMain.PensionReliefSupplement = clMain.PensionReliefSupplementMax
 
                 clMain.PensionReliefSupplement = Math.Ceiling(clMain.PensionReliefSupplement)
             End If
@@ -122,11 +122,11 @@ Partial Public Class WageTaxCalculator2010
             clMain.ALTE = 0
         Else
 
-            If clMain.AssessmentYear < 2006 Then
+            If clMain.AgeReliefStartYear < 2006 Then
                 clMain.LoopIndexK = 1
             Else
-                If clMain.AssessmentYear < 2040 Then
-                    clMain.LoopIndexK = clMain.AssessmentYear - 2004
+                If clMain.AgeReliefStartYear < 2040 Then
+                    clMain.LoopIndexK = clMain.AgeReliefStartYear - 2004
                 Else
                     clMain.LoopIndexK = 36
                 End If
@@ -409,7 +409,7 @@ Partial Public Class WageTaxCalculator2010
         ' regular tax, because that split depends on PayPeriod.
         clMain.PayPeriod = 1
         ' Zero months means a full year.
-        If clMain.CombinedAssessment = 0 Then clMain.CombinedAssessment = 12
+        If clMain.PensionMonthCount = 0 Then clMain.PensionMonthCount = 12
         If clMain.SONSTB = 0 Then
             clMain.LSTSO = 0
             clMain.TaxSupplement = 0

@@ -218,8 +218,8 @@ Public Class WageTaxCalculator2011
             clMain.AnnualWageTaxAddition = (clMain.PeriodAddition * 360) / 100
 
         End If
-        ' A nonzero AgeReliefFlag keeps the supplied ScalingFactor.
-        If clMain.AgeReliefFlag = 0 Then clMain.ScalingFactor = 1
+        ' A nonzero FactorMethodFlag keeps the supplied ScalingFactor.
+        If clMain.FactorMethodFlag = 0 Then clMain.ScalingFactor = 1
     End Sub
 
     Private Shared Sub MRE4()
@@ -231,23 +231,23 @@ Public Class WageTaxCalculator2011
         Else
             ' From 2006 the index is year - 2004, so 2006 gives 2. Earlier years use 1, and 2040
             ' or later use the last entry, 36.
-            If clMain.PreviousYear < 2006 Then
+            If clMain.PensionStartYear < 2006 Then
                 clMain.LoopIndexJ = 1
-            ElseIf clMain.PreviousYear < 2040 Then
-                clMain.LoopIndexJ = clMain.PreviousYear - 2004
+            ElseIf clMain.PensionStartYear < 2040 Then
+                clMain.LoopIndexJ = clMain.PensionStartYear - 2004
             Else
                 clMain.LoopIndexJ = 36
             End If
             If clMain.PayPeriod = 1 Then
-                clMain.PensionBase = clMain.PensionMonth * clMain.CombinedAssessment + clMain.PensionSpecial
-                ' For annual runs the cap and the supplement are scaled by CombinedAssessment /
+                clMain.PensionBase = clMain.PensionMonth * clMain.PensionMonthCount + clMain.PensionSpecial
+                ' For annual runs the cap and the supplement are scaled by PensionMonthCount /
                 ' 12, and the supplement is rounded up to whole euros.
-                clMain.HouseholdPensionRelief = clMain.TAB2(clMain.LoopIndexJ) / 12 * clMain.CombinedAssessment
-                clMain.PensionReliefSupplement = clMain.TAB3(clMain.LoopIndexJ) / 12 * clMain.CombinedAssessment
+                clMain.PensionReliefMax = clMain.TAB2(clMain.LoopIndexJ) / 12 * clMain.PensionMonthCount
+                clMain.PensionReliefSupplement = clMain.TAB3(clMain.LoopIndexJ) / 12 * clMain.PensionMonthCount
                 clMain.PensionReliefSupplement = Math.Ceiling(clMain.PensionReliefSupplement)
             Else
                 clMain.PensionBase = clMain.PensionMonth * 12 + clMain.PensionSpecial
-                clMain.HouseholdPensionRelief = clMain.TAB2(clMain.LoopIndexJ)
+                clMain.PensionReliefMax = clMain.TAB2(clMain.LoopIndexJ)
                 clMain.PensionReliefSupplement = clMain.TAB3(clMain.LoopIndexJ)
             End If
             ' PensionBase is in cents. The relief is rounded up to whole cents and then converted
@@ -255,22 +255,22 @@ Public Class WageTaxCalculator2011
             clMain.PensionRelief = clMain.PensionBase * clMain.TAB1(clMain.LoopIndexJ)
             clMain.PensionRelief = Math.Ceiling(clMain.PensionRelief)
             clMain.PensionRelief /= 100
-            If clMain.PensionRelief > clMain.HouseholdPensionRelief Then clMain.PensionRelief = clMain.HouseholdPensionRelief
+            If clMain.PensionRelief > clMain.PensionReliefMax Then clMain.PensionRelief = clMain.PensionReliefMax
             clMain.PensionReliefSpecial = clMain.PensionRelief + clMain.PensionBaseSpecial * clMain.TAB1(clMain.LoopIndexJ) / 100
             clMain.PensionReliefSpecial *= 100
             clMain.PensionReliefSpecial = Math.Ceiling(clMain.PensionReliefSpecial)
             clMain.PensionReliefSpecial = clMain.PensionReliefSpecial / 100
             ' The special relief is capped by the full TAB2 amount, not the prorated one.
             If clMain.PensionReliefSpecial > clMain.TAB2(clMain.LoopIndexJ) Then clMain.PensionReliefSpecial = clMain.TAB2(clMain.LoopIndexJ)
-            clMain.HouseholdPensionRefSpecial = (clMain.PensionBase + clMain.PensionBaseSpecial) / 100 - clMain.PensionReliefSpecial
+            clMain.PensionReliefSupplementMaxSpecial = (clMain.PensionBase + clMain.PensionBaseSpecial) / 100 - clMain.PensionReliefSpecial
             clMain.PensionReliefSupplementSpecial = clMain.PensionReliefSupplement + clMain.PensionBaseSpecial / 100
             clMain.PensionReliefSupplementSpecial = Math.Ceiling(clMain.PensionReliefSupplementSpecial)
-            If clMain.PensionReliefSupplementSpecial > clMain.HouseholdPensionRefSpecial Then clMain.PensionReliefSupplementSpecial = clMain.HouseholdPensionRefSpecial
+            If clMain.PensionReliefSupplementSpecial > clMain.PensionReliefSupplementMaxSpecial Then clMain.PensionReliefSupplementSpecial = clMain.PensionReliefSupplementMaxSpecial
             If clMain.PensionReliefSupplementSpecial > clMain.TAB3(clMain.LoopIndexJ) Then clMain.PensionReliefSupplementSpecial = clMain.TAB3(clMain.LoopIndexJ)
-            clMain.HouseholdPensionRef = clMain.PensionBase / 100 - clMain.PensionRelief
+            clMain.PensionReliefSupplementMax = clMain.PensionBase / 100 - clMain.PensionRelief
             ' The supplement may not exceed the pension left after the relief.
-            If clMain.PensionReliefSupplement > clMain.HouseholdPensionRef Then
-                clMain.PensionReliefSupplement = clMain.HouseholdPensionRef
+            If clMain.PensionReliefSupplement > clMain.PensionReliefSupplementMax Then
+                clMain.PensionReliefSupplement = clMain.PensionReliefSupplementMax
                 clMain.PensionReliefSupplement = Math.Ceiling(clMain.PensionReliefSupplement)
             End If
         End If
@@ -283,10 +283,10 @@ Public Class WageTaxCalculator2011
         If clMain.ALTER1 = 0 Then
             clMain.ALTE = 0
         Else
-            If clMain.AssessmentYear < 2006 Then
+            If clMain.AgeReliefStartYear < 2006 Then
                 clMain.LoopIndexK = 1
-            ElseIf clMain.AssessmentYear < 2040 Then
-                clMain.LoopIndexK = clMain.AssessmentYear - 2004
+            ElseIf clMain.AgeReliefStartYear < 2040 Then
+                clMain.LoopIndexK = clMain.AgeReliefStartYear - 2004
             Else
                 clMain.LoopIndexK = 36
             End If
@@ -601,10 +601,10 @@ Public Class WageTaxCalculator2011
         End If
     End Sub
     Private Shared Sub MSONST()
-        ' With PayPeriod 1, MRE4 prorates the pension relief caps by CombinedAssessment months. A
+        ' With PayPeriod 1, MRE4 prorates the pension relief caps by PensionMonthCount months. A
         ' zero month count would make those caps zero, so it is treated as 12.
         clMain.PayPeriod = 1
-        If clMain.CombinedAssessment = 0 Then clMain.CombinedAssessment = 12
+        If clMain.PensionMonthCount = 0 Then clMain.PensionMonthCount = 12
 
         If clMain.SONSTB = 0 Then
             clMain.LSTSO = 0

@@ -193,7 +193,7 @@ Public Class WageTaxCalculator2012
             clMain.AnnualWageTaxAddition = (clMain.PeriodAddition * 360) / 100
         End If
         ' Any other flag keeps ScalingFactor as set before this call.
-        If clMain.AgeReliefFlag = 0 Then
+        If clMain.FactorMethodFlag = 0 Then
             clMain.ScalingFactor = 1
         End If
     End Sub
@@ -206,31 +206,31 @@ Public Class WageTaxCalculator2012
         Else
             ' Table index: years before 2006 map to 1, 2006 to 2039 map to year − 2004 (2 to 35),
             ' and later years map to 36; TAB1 to TAB3 must cover 1 to 36.
-            If clMain.PreviousYear < 2006 Then
+            If clMain.PensionStartYear < 2006 Then
                 clMain.LoopIndexJ = 1
-            ElseIf clMain.PreviousYear < 2040 Then
-                clMain.LoopIndexJ = clMain.PreviousYear - 2004
+            ElseIf clMain.PensionStartYear < 2040 Then
+                clMain.LoopIndexJ = clMain.PensionStartYear - 2004
             Else
                 clMain.LoopIndexJ = 36
             End If
             If clMain.PayPeriod = 1 Then
-                clMain.PensionBase = clMain.PensionMonth * clMain.CombinedAssessment + clMain.PensionSpecial
-                ' With PayPeriod 1 the caps are prorated by CombinedAssessment months, and the
+                clMain.PensionBase = clMain.PensionMonth * clMain.PensionMonthCount + clMain.PensionSpecial
+                ' With PayPeriod 1 the caps are prorated by PensionMonthCount months, and the
                 ' supplement is rounded up to whole euros.
-                clMain.HouseholdPensionRelief = clMain.TAB2(clMain.LoopIndexJ) / 12 * clMain.CombinedAssessment
-                clMain.PensionReliefSupplement = clMain.TAB3(clMain.LoopIndexJ) / 12 * clMain.CombinedAssessment
+                clMain.PensionReliefMax = clMain.TAB2(clMain.LoopIndexJ) / 12 * clMain.PensionMonthCount
+                clMain.PensionReliefSupplement = clMain.TAB3(clMain.LoopIndexJ) / 12 * clMain.PensionMonthCount
                 clMain.PensionReliefSupplement = Math.Ceiling(clMain.PensionReliefSupplement)
             Else
                 clMain.PensionBase = clMain.PensionMonth * 12 + clMain.PensionSpecial
-                clMain.HouseholdPensionRelief = clMain.TAB2(clMain.LoopIndexJ)
+                clMain.PensionReliefMax = clMain.TAB2(clMain.LoopIndexJ)
                 clMain.PensionReliefSupplement = clMain.TAB3(clMain.LoopIndexJ)
             End If
             ' PensionBase is in cents; rounding up in cents before /100 yields euros.
             clMain.PensionRelief = clMain.PensionBase * clMain.TAB1(clMain.LoopIndexJ)
             clMain.PensionRelief = Math.Ceiling(clMain.PensionRelief)
             clMain.PensionRelief = clMain.PensionRelief / 100
-            If clMain.PensionRelief > clMain.HouseholdPensionRelief Then
-                clMain.PensionRelief = clMain.HouseholdPensionRelief
+            If clMain.PensionRelief > clMain.PensionReliefMax Then
+                clMain.PensionRelief = clMain.PensionReliefMax
             End If
             ' The Special values add PensionBaseSpecial at the same rate and are capped by the
             ' full-year TAB2 and TAB3, never by the prorated caps.
@@ -241,19 +241,19 @@ Public Class WageTaxCalculator2012
             If clMain.PensionReliefSpecial > clMain.TAB2(clMain.LoopIndexJ) Then
                 clMain.PensionReliefSpecial = clMain.TAB2(clMain.LoopIndexJ)
             End If
-            clMain.HouseholdPensionRefSpecial = (clMain.PensionBase + clMain.PensionBaseSpecial) / 100 - clMain.PensionReliefSpecial
+            clMain.PensionReliefSupplementMaxSpecial = (clMain.PensionBase + clMain.PensionBaseSpecial) / 100 - clMain.PensionReliefSpecial
             clMain.PensionReliefSupplementSpecial = clMain.PensionReliefSupplement + clMain.PensionBaseSpecial / 100
             clMain.PensionReliefSupplementSpecial = Math.Ceiling(clMain.PensionReliefSupplementSpecial)
-            If clMain.PensionReliefSupplementSpecial > clMain.HouseholdPensionRefSpecial Then
-                clMain.PensionReliefSupplementSpecial = clMain.HouseholdPensionRefSpecial
+            If clMain.PensionReliefSupplementSpecial > clMain.PensionReliefSupplementMaxSpecial Then
+                clMain.PensionReliefSupplementSpecial = clMain.PensionReliefSupplementMaxSpecial
             End If
             If clMain.PensionReliefSupplementSpecial > clMain.TAB3(clMain.LoopIndexJ) Then
                 clMain.PensionReliefSupplementSpecial = clMain.TAB3(clMain.LoopIndexJ)
             End If
             ' Relief plus supplement may not exceed the pension itself.
-            clMain.HouseholdPensionRef = clMain.PensionBase / 100 - clMain.PensionRelief
-            If clMain.PensionReliefSupplement > clMain.HouseholdPensionRef Then
-                clMain.PensionReliefSupplement = clMain.HouseholdPensionRef
+            clMain.PensionReliefSupplementMax = clMain.PensionBase / 100 - clMain.PensionRelief
+            If clMain.PensionReliefSupplement > clMain.PensionReliefSupplementMax Then
+                clMain.PensionReliefSupplement = clMain.PensionReliefSupplementMax
                 clMain.PensionReliefSupplement = Math.Ceiling(clMain.PensionReliefSupplement)
             End If
         End If
@@ -263,10 +263,10 @@ Public Class WageTaxCalculator2012
         If clMain.ALTER1 = 0 Then
             clMain.ALTE = 0
         Else
-            If clMain.AssessmentYear < 2006 Then
+            If clMain.AgeReliefStartYear < 2006 Then
                 clMain.LoopIndexK = 1
-            ElseIf clMain.AssessmentYear < 2040 Then
-                clMain.LoopIndexK = clMain.AssessmentYear - 2004
+            ElseIf clMain.AgeReliefStartYear < 2040 Then
+                clMain.LoopIndexK = clMain.AgeReliefStartYear - 2004
             Else
                 clMain.LoopIndexK = 36
             End If
@@ -625,8 +625,8 @@ Public Class WageTaxCalculator2012
     Private Shared Sub MSONST()
         clMain.PayPeriod = 1
         ' Zero months counts as a full year.
-        If clMain.CombinedAssessment = 0 Then
-            clMain.CombinedAssessment = 12
+        If clMain.PensionMonthCount = 0 Then
+            clMain.PensionMonthCount = 12
         End If
         If clMain.SONSTB = 0 Then
             clMain.HealthInsuranceOther = 0

@@ -219,9 +219,9 @@ Public Class WageTaxCalculator2013
 			AnnualWageTaxAddition = (PeriodAddition * 360) / 100
 		End If
 		
-		' With AgeReliefFlag 0 the tax is not scaled. Otherwise ScalingFactor keeps its incoming
+		' With FactorMethodFlag 0 the tax is not scaled. Otherwise ScalingFactor keeps its incoming
 		' value.
-		If AgeReliefFlag = 0 Then
+		If FactorMethodFlag = 0 Then
 			ScalingFactor = 1
 		End If
 	End Sub
@@ -235,10 +235,10 @@ Public Class WageTaxCalculator2013
 		Else
 			' Table row from the year: before 2006 gives 1, 2013 gives 9, and 2040 or later gives
 			' 36.
-			If PreviousYear < 2006 Then
+			If PensionStartYear < 2006 Then
 				LoopIndexJ = 1
-			ElseIf PreviousYear < 2040 Then 
-				LoopIndexJ = PreviousYear - 2004
+			ElseIf PensionStartYear < 2040 Then 
+				LoopIndexJ = PensionStartYear - 2004
 			Else
 				LoopIndexJ = 36
 			End If
@@ -246,14 +246,14 @@ Public Class WageTaxCalculator2013
 			If PayPeriod = 1 Then
 				' For an annual pay period the caps are prorated by month count. With 6, half of
 				' each annual cap applies.
-				PensionBase = (PensionMonth * CombinedAssessment) + PensionSpecial
-				HouseholdPensionRelief = TAB2(LoopIndexJ) / 12 * CombinedAssessment
-				PensionReliefSupplement = TAB3(LoopIndexJ) / 12 * CombinedAssessment
+				PensionBase = (PensionMonth * PensionMonthCount) + PensionSpecial
+				PensionReliefMax = TAB2(LoopIndexJ) / 12 * PensionMonthCount
+				PensionReliefSupplement = TAB3(LoopIndexJ) / 12 * PensionMonthCount
 				''''''' Aufrunden
 				PensionReliefSupplement = System.Math.Ceiling(PensionReliefSupplement)
 			Else
 				PensionBase = (PensionMonth * 12) + PensionSpecial
-				HouseholdPensionRelief = TAB2(LoopIndexJ)
+				PensionReliefMax = TAB2(LoopIndexJ)
 				PensionReliefSupplement = TAB3(LoopIndexJ)
 			End If
 			' Percentage of a base in cents, rounded up to whole cents, then converted to euros
@@ -262,8 +262,8 @@ Public Class WageTaxCalculator2013
 			''''''' Aufrunden
 			PensionRelief = System.Math.Ceiling(PensionRelief)
 			PensionRelief /= 100
-			If PensionRelief > HouseholdPensionRelief Then
-				PensionRelief = HouseholdPensionRelief
+			If PensionRelief > PensionReliefMax Then
+				PensionRelief = PensionReliefMax
 			End If
 			
 			PensionReliefSpecial = (PensionRelief + (PensionBaseSpecial * TAB1(LoopIndexJ)) / 100)
@@ -275,22 +275,22 @@ Public Class WageTaxCalculator2013
 				PensionReliefSpecial = TAB2(LoopIndexJ)
 			End If
 			
-			HouseholdPensionRefSpecial = ((PensionBase + PensionBaseSpecial) / 100) - PensionReliefSpecial
+			PensionReliefSupplementMaxSpecial = ((PensionBase + PensionBaseSpecial) / 100) - PensionReliefSpecial
 			
 			PensionReliefSupplementSpecial = (PensionReliefSupplement + PensionBaseSpecial / 100)
 			''''''''Aufrunden
 			PensionReliefSupplementSpecial = System.Math.Ceiling(PensionReliefSupplementSpecial)
-			If PensionReliefSupplementSpecial > HouseholdPensionRefSpecial Then
-				PensionReliefSupplementSpecial = HouseholdPensionRefSpecial
+			If PensionReliefSupplementSpecial > PensionReliefSupplementMaxSpecial Then
+				PensionReliefSupplementSpecial = PensionReliefSupplementMaxSpecial
 			End If
 			
 			If PensionReliefSupplementSpecial > TAB3(LoopIndexJ) Then
 				PensionReliefSupplementSpecial = TAB3(LoopIndexJ)
 			End If
 			
-			HouseholdPensionRef = (PensionBase / 100) - PensionRelief
-			If PensionReliefSupplement > HouseholdPensionRef Then
-				PensionReliefSupplement = HouseholdPensionRef
+			PensionReliefSupplementMax = (PensionBase / 100) - PensionRelief
+			If PensionReliefSupplement > PensionReliefSupplementMax Then
+				PensionReliefSupplement = PensionReliefSupplementMax
 				''''''' Aufrunden
 				PensionReliefSupplement = System.Math.Ceiling(PensionReliefSupplement)
 			End If
@@ -303,10 +303,10 @@ Public Class WageTaxCalculator2013
 		If ALTER1 = 0 Then
 			ALTE = 0
 		Else
-			If AssessmentYear < 2006 Then
+			If AgeReliefStartYear < 2006 Then
 				LoopIndexK = 1
-			ElseIf AssessmentYear < 2040 Then 
-				LoopIndexK = AssessmentYear - 2004
+			ElseIf AgeReliefStartYear < 2040 Then 
+				LoopIndexK = AgeReliefStartYear - 2004
 			Else
 				LoopIndexK = 36
 			End If
@@ -704,8 +704,8 @@ Public Class WageTaxCalculator2013
 		' CalcWageTax2013. A zero month count defaults to 12, so the annual pension relief in MRE4
 		' is not scaled to zero.
 		PayPeriod = 1
-		If CombinedAssessment = 0 Then
-			CombinedAssessment = 12
+		If PensionMonthCount = 0 Then
+			PensionMonthCount = 12
 		End If
 		If SONSTB = 0 Then
 			HealthInsuranceOther = 0

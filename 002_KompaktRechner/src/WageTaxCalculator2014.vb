@@ -223,8 +223,8 @@ Public Class WageTaxCalculator2014
             clMain.AnnualWageTaxAllowance = (clMain.PeriodAllowance * 360) / 100
             clMain.AnnualWageTaxAddition = (clMain.PeriodAddition * 360) / 100
         End If
-        ' With AgeReliefFlag set, ScalingFactor is left unchanged here.
-        If clMain.AgeReliefFlag = 0 Then
+        ' With FactorMethodFlag set, ScalingFactor is left unchanged here.
+        If clMain.FactorMethodFlag = 0 Then
             clMain.ScalingFactor = 1.0
         End If
     End Sub
@@ -238,25 +238,25 @@ Public Class WageTaxCalculator2014
             clMain.PensionReliefSpecial = 0
         Else
             ' Index 1 for years before the lower bound, one step per later year, capped at 36.
-            If clMain.PreviousYear < 2006 Then
+            If clMain.PensionStartYear < 2006 Then
                 clMain.LoopIndexJ = 1
             Else
-                If clMain.PreviousYear < 2040 Then
-                    clMain.LoopIndexJ = clMain.PreviousYear - 2004
+                If clMain.PensionStartYear < 2040 Then
+                    clMain.LoopIndexJ = clMain.PensionStartYear - 2004
                 Else
                     clMain.LoopIndexJ = 36
                 End If
             End If
-            ' For PayPeriod 1 the TAB2 and TAB3 caps are prorated by CombinedAssessment twelfths,
+            ' For PayPeriod 1 the TAB2 and TAB3 caps are prorated by PensionMonthCount twelfths,
             ' e.g. 6 gives half.
             If clMain.PayPeriod = 1 Then
-                clMain.PensionBase = clMain.PensionMonth * clMain.CombinedAssessment + clMain.PensionSpecial
-                clMain.HouseholdPensionRelief = (clMain.TAB2(clMain.LoopIndexJ) / 12) * clMain.CombinedAssessment
-                clMain.PensionReliefSupplement = (clMain.TAB3(clMain.LoopIndexJ) / 12) * clMain.CombinedAssessment
+                clMain.PensionBase = clMain.PensionMonth * clMain.PensionMonthCount + clMain.PensionSpecial
+                clMain.PensionReliefMax = (clMain.TAB2(clMain.LoopIndexJ) / 12) * clMain.PensionMonthCount
+                clMain.PensionReliefSupplement = (clMain.TAB3(clMain.LoopIndexJ) / 12) * clMain.PensionMonthCount
                 clMain.PensionReliefSupplement = Math.Ceiling(clMain.PensionReliefSupplement)
             Else
                 clMain.PensionBase = clMain.PensionMonth * 12 + clMain.PensionSpecial
-                clMain.HouseholdPensionRelief = clMain.TAB2(clMain.LoopIndexJ)
+                clMain.PensionReliefMax = clMain.TAB2(clMain.LoopIndexJ)
                 clMain.PensionReliefSupplement = clMain.TAB3(clMain.LoopIndexJ)
             End If
             ' PensionBase is cents; the product is rounded up to a whole cent, then turned into
@@ -264,8 +264,8 @@ Public Class WageTaxCalculator2014
             clMain.PensionRelief = clMain.PensionBase * clMain.TAB1(clMain.LoopIndexJ)
             clMain.PensionRelief = Math.Ceiling(clMain.PensionRelief)
             clMain.PensionRelief = clMain.PensionRelief / 100
-            If clMain.PensionRelief > clMain.HouseholdPensionRelief Then
-                clMain.PensionRelief = clMain.HouseholdPensionRelief
+            If clMain.PensionRelief > clMain.PensionReliefMax Then
+                clMain.PensionRelief = clMain.PensionReliefMax
             End If
             ' Adds the share of PensionBaseSpecial, rounds up to a cent and caps at the full TAB2
             ' value, not the prorated one.
@@ -276,19 +276,19 @@ Public Class WageTaxCalculator2014
             If clMain.PensionReliefSpecial > clMain.TAB2(clMain.LoopIndexJ) Then
                 clMain.PensionReliefSpecial = clMain.TAB2(clMain.LoopIndexJ)
             End If
-            clMain.HouseholdPensionRefSpecial = ((clMain.PensionBase + clMain.PensionBaseSpecial) / 100) - clMain.PensionReliefSpecial
+            clMain.PensionReliefSupplementMaxSpecial = ((clMain.PensionBase + clMain.PensionBaseSpecial) / 100) - clMain.PensionReliefSpecial
             clMain.PensionReliefSupplementSpecial = clMain.PensionReliefSupplement + (clMain.PensionBaseSpecial / 100)
             clMain.PensionReliefSupplementSpecial = Math.Ceiling(clMain.PensionReliefSupplementSpecial)
             ' The supplement may not exceed the pension left after relief, nor TAB3.
-            If clMain.PensionReliefSupplementSpecial > clMain.HouseholdPensionRefSpecial Then
-                clMain.PensionReliefSupplementSpecial = clMain.HouseholdPensionRefSpecial
+            If clMain.PensionReliefSupplementSpecial > clMain.PensionReliefSupplementMaxSpecial Then
+                clMain.PensionReliefSupplementSpecial = clMain.PensionReliefSupplementMaxSpecial
             End If
             If clMain.PensionReliefSupplementSpecial > clMain.TAB3(clMain.LoopIndexJ) Then
                 clMain.PensionReliefSupplementSpecial = clMain.TAB3(clMain.LoopIndexJ)
             End If
-            clMain.HouseholdPensionRef = clMain.PensionBase / 100 - clMain.PensionRelief
-            If clMain.PensionReliefSupplement > clMain.HouseholdPensionRef Then
-                clMain.PensionReliefSupplement = clMain.HouseholdPensionRef
+            clMain.PensionReliefSupplementMax = clMain.PensionBase / 100 - clMain.PensionRelief
+            If clMain.PensionReliefSupplement > clMain.PensionReliefSupplementMax Then
+                clMain.PensionReliefSupplement = clMain.PensionReliefSupplementMax
                 clMain.PensionReliefSupplement = Math.Ceiling(clMain.PensionReliefSupplement)
             End If
         End If
@@ -299,11 +299,11 @@ Public Class WageTaxCalculator2014
         If clMain.ALTER1 = 0 Then
             clMain.ALTE = 0.0
         Else
-            If clMain.AssessmentYear < 2006 Then
+            If clMain.AgeReliefStartYear < 2006 Then
                 clMain.LoopIndexK = 1
             Else
-                If clMain.AssessmentYear < 2040 Then
-                    clMain.LoopIndexK = clMain.AssessmentYear - 2004
+                If clMain.AgeReliefStartYear < 2040 Then
+                    clMain.LoopIndexK = clMain.AgeReliefStartYear - 2004
                 Else
                     clMain.LoopIndexK = 36
                 End If
@@ -706,8 +706,8 @@ Public Class WageTaxCalculator2014
         ' been taken.
         clMain.PayPeriod = 1
         ' Zero is read as twelve months for the pension proration in MRE4.
-        If clMain.CombinedAssessment = 0 Then
-            clMain.CombinedAssessment = 12
+        If clMain.PensionMonthCount = 0 Then
+            clMain.PensionMonthCount = 12
         End If
         ' LSTSO stays 0 when there are no other payments, and MVMT relies on that to decide
         ' whether it needs its own baseline.

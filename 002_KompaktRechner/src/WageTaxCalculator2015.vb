@@ -134,7 +134,7 @@ Public Class WageTaxCalculator2015
         MRE4ABZ()
         MZTABFB()
         MLSTJAHR()
-        ' ScalingFactor is forced to 1 only when AgeReliefFlag is 0. Otherwise the value set
+        ' ScalingFactor is forced to 1 only when FactorMethodFlag is 0. Otherwise the value set
         ' beforehand applies.
         clMain.WageTaxAnnual = clMain.Tax * clMain.ScalingFactor
         UPLSTLZZ()
@@ -218,7 +218,7 @@ Public Class WageTaxCalculator2015
             clMain.AnnualWageTaxAllowance = (clMain.PeriodAllowance * 360) / 100
             clMain.AnnualWageTaxAddition = (clMain.PeriodAddition * 360) / 100
         End If
-        If clMain.AgeReliefFlag = 0 Then clMain.ScalingFactor = 1
+        If clMain.FactorMethodFlag = 0 Then clMain.ScalingFactor = 1
     End Sub
     Private Shared Sub MRE4()
         If clMain.AnnualTaxablePension = 0 Then
@@ -230,22 +230,22 @@ Public Class WageTaxCalculator2015
         End If
         ' Table index: before 2006 it is 1, from 2006 to 2039 it is year − 2004, and from 2040 on
         ' it is 36. The tables need entries 1 to 36.
-        If clMain.PreviousYear < 2006 Then
+        If clMain.PensionStartYear < 2006 Then
             clMain.LoopIndexJ = 1
-        Else : If clMain.PreviousYear < 2040 Then
-                clMain.LoopIndexJ = clMain.PreviousYear - 2004
+        Else : If clMain.PensionStartYear < 2040 Then
+                clMain.LoopIndexJ = clMain.PensionStartYear - 2004
             Else
                 clMain.LoopIndexJ = 36
             End If
         End If
         If clMain.PayPeriod = 1 Then
-            clMain.PensionBase = clMain.PensionMonth * clMain.CombinedAssessment + clMain.PensionSpecial
-            clMain.HouseholdPensionRelief = (clMain.TAB2(clMain.LoopIndexJ) / 12) * clMain.CombinedAssessment
-            clMain.PensionReliefSupplement = (clMain.TAB3(clMain.LoopIndexJ) / 12) * clMain.CombinedAssessment
+            clMain.PensionBase = clMain.PensionMonth * clMain.PensionMonthCount + clMain.PensionSpecial
+            clMain.PensionReliefMax = (clMain.TAB2(clMain.LoopIndexJ) / 12) * clMain.PensionMonthCount
+            clMain.PensionReliefSupplement = (clMain.TAB3(clMain.LoopIndexJ) / 12) * clMain.PensionMonthCount
             clMain.PensionReliefSupplement = Math.Ceiling(clMain.PensionReliefSupplement)
         Else
             clMain.PensionBase = clMain.PensionMonth * 12 + clMain.PensionSpecial
-            clMain.HouseholdPensionRelief = clMain.TAB2(clMain.LoopIndexJ)
+            clMain.PensionReliefMax = clMain.TAB2(clMain.LoopIndexJ)
             clMain.PensionReliefSupplement = clMain.TAB3(clMain.LoopIndexJ)
         End If
         ' The base is in cents. The product is rounded up to a whole cent and converted to euros.
@@ -253,22 +253,22 @@ Public Class WageTaxCalculator2015
         clMain.PensionRelief = Math.Ceiling(clMain.PensionRelief)
         clMain.PensionRelief = clMain.PensionRelief / 100
         ' The cap applies pro-rated by months when PayPeriod is 1.
-        If clMain.PensionRelief > clMain.HouseholdPensionRelief Then clMain.PensionRelief = clMain.HouseholdPensionRelief
+        If clMain.PensionRelief > clMain.PensionReliefMax Then clMain.PensionRelief = clMain.PensionReliefMax
         clMain.PensionReliefSpecial = clMain.PensionRelief + (clMain.PensionBaseSpecial * clMain.TAB1(clMain.LoopIndexJ)) / 100
         clMain.PensionReliefSpecial = clMain.PensionReliefSpecial * 100
         clMain.PensionReliefSpecial = Math.Ceiling(clMain.PensionReliefSpecial)
         clMain.PensionReliefSpecial = clMain.PensionReliefSpecial / 100
         ' This cap uses the full-year TAB2 value, not the pro-rated one.
         If clMain.PensionReliefSpecial > clMain.TAB2(clMain.LoopIndexJ) Then clMain.PensionReliefSpecial = clMain.TAB2(clMain.LoopIndexJ)
-        clMain.HouseholdPensionRefSpecial = (clMain.PensionBase + clMain.PensionBaseSpecial) / 100 - clMain.PensionReliefSpecial
+        clMain.PensionReliefSupplementMaxSpecial = (clMain.PensionBase + clMain.PensionBaseSpecial) / 100 - clMain.PensionReliefSpecial
         clMain.PensionReliefSupplementSpecial = clMain.PensionReliefSupplement + (clMain.PensionBaseSpecial / 100)
         clMain.PensionReliefSupplementSpecial = Math.Ceiling(clMain.PensionReliefSupplementSpecial)
-        If clMain.PensionReliefSupplementSpecial > clMain.HouseholdPensionRefSpecial Then clMain.PensionReliefSupplementSpecial = clMain.HouseholdPensionRefSpecial
+        If clMain.PensionReliefSupplementSpecial > clMain.PensionReliefSupplementMaxSpecial Then clMain.PensionReliefSupplementSpecial = clMain.PensionReliefSupplementMaxSpecial
         If clMain.PensionReliefSupplementSpecial > clMain.TAB3(clMain.LoopIndexJ) Then clMain.PensionReliefSupplementSpecial = clMain.TAB3(clMain.LoopIndexJ)
-        clMain.HouseholdPensionRef = clMain.PensionBase / 100 - clMain.PensionRelief
+        clMain.PensionReliefSupplementMax = clMain.PensionBase / 100 - clMain.PensionRelief
         ' The supplement can never exceed the pension left after relief.
-        If clMain.PensionReliefSupplement > clMain.HouseholdPensionRef Then
-            clMain.PensionReliefSupplement = clMain.HouseholdPensionRef
+        If clMain.PensionReliefSupplement > clMain.PensionReliefSupplementMax Then
+            clMain.PensionReliefSupplement = clMain.PensionReliefSupplementMax
             clMain.PensionReliefSupplement = Math.Ceiling(clMain.PensionReliefSupplement)
         End If
 m30:
@@ -279,11 +279,11 @@ m30:
         If clMain.ALTER1 = 0 Then
             clMain.ALTE = 0
         Else
-            If clMain.AssessmentYear < 2006 Then
+            If clMain.AgeReliefStartYear < 2006 Then
                 clMain.LoopIndexK = 1
             Else
-                If clMain.AssessmentYear < 2040 Then
-                    clMain.LoopIndexK = clMain.AssessmentYear - 2004
+                If clMain.AgeReliefStartYear < 2040 Then
+                    clMain.LoopIndexK = clMain.AgeReliefStartYear - 2004
                 Else
                     clMain.LoopIndexK = 36
                 End If
@@ -611,9 +611,9 @@ m30:
         ' From here on UPANTEIL returns annual values. UPLSTLZZ, UPVKVLZZ and MSOLZ therefore have
         ' to run before MSONST.
         clMain.PayPeriod = 1
-        ' With PayPeriod 1, MRE4 pro-rates pensions by CombinedAssessment months, so 0 is treated
+        ' With PayPeriod 1, MRE4 pro-rates pensions by PensionMonthCount months, so 0 is treated
         ' as a full year.
-        If clMain.CombinedAssessment = 0 Then clMain.CombinedAssessment = 12
+        If clMain.PensionMonthCount = 0 Then clMain.PensionMonthCount = 12
         If clMain.SONSTB = 0 Then
             clMain.HealthInsuranceOther = 0
             clMain.LSTSO = 0

@@ -207,9 +207,9 @@ Public Class WageTaxCalculator2016
             CareRateEmployee = CareRateEmployee + 0.25 / 100
         End If
 
-        TaxClass5Weight1 = 10070
-        TaxClass5Weight2 = 26832
-        TaxClass5Weight3 = 203557
+        TaxClass5Limit1 = 10070
+        TaxClass5Limit2 = 26832
+        TaxClass5Limit3 = 203557
 
         BasicAllowance = 8652
         ' MSOLZ multiplies this value by TariffCode in place. It is only correct because it is
@@ -292,7 +292,7 @@ Public Class WageTaxCalculator2016
             AnnualWageTaxAddition = PeriodAddition * 360 / 100
         End If
 
-        If AgeReliefFlag = 0 Then
+        If FactorMethodFlag = 0 Then
             ScalingFactor = 1
         End If
 
@@ -308,25 +308,25 @@ Public Class WageTaxCalculator2016
             PensionReliefSpecial = 0
         Else
             ' The index is held to 1..36, so TAB1 to TAB5 need at least 36 entries. Example:
-            ' PreviousYear 2016 gives 12.
-            If PreviousYear < 2006 Then
+            ' PensionStartYear 2016 gives 12.
+            If PensionStartYear < 2006 Then
                 LoopIndexJ = 1
-            ElseIf PreviousYear < 2040 Then
-                LoopIndexJ = PreviousYear - 2004
+            ElseIf PensionStartYear < 2040 Then
+                LoopIndexJ = PensionStartYear - 2004
             Else
                 LoopIndexJ = 36
             End If
 
             If PayPeriod = 1 Then 'Jahreslohnzahlung
-                PensionBase = PensionMonth * CombinedAssessment + PensionSpecial
-                ' For an annual payment, the caps are prorated by months. CombinedAssessment 6
+                PensionBase = PensionMonth * PensionMonthCount + PensionSpecial
+                ' For an annual payment, the caps are prorated by months. PensionMonthCount 6
                 ' gives half the table value.
-                HouseholdPensionRelief = (TAB2(LoopIndexJ) / 12 * CombinedAssessment)
-                PensionReliefSupplement = (TAB3(LoopIndexJ) / 12 * CombinedAssessment)
+                PensionReliefMax = (TAB2(LoopIndexJ) / 12 * PensionMonthCount)
+                PensionReliefSupplement = (TAB3(LoopIndexJ) / 12 * PensionMonthCount)
                 PensionReliefSupplement = Math.Ceiling(PensionReliefSupplement)
             Else
                 PensionBase = PensionMonth * 12 + PensionSpecial
-                HouseholdPensionRelief = TAB2(LoopIndexJ)
+                PensionReliefMax = TAB2(LoopIndexJ)
                 PensionReliefSupplement = TAB3(LoopIndexJ)
             End If
 
@@ -336,8 +336,8 @@ Public Class WageTaxCalculator2016
             PensionRelief = Math.Ceiling(PensionRelief)
             PensionRelief = PensionRelief / 100
 
-            If PensionRelief > HouseholdPensionRelief Then
-                PensionRelief = HouseholdPensionRelief
+            If PensionRelief > PensionReliefMax Then
+                PensionRelief = PensionReliefMax
             End If
 
             If PensionRelief > AnnualTaxablePension Then
@@ -353,23 +353,23 @@ Public Class WageTaxCalculator2016
                 PensionReliefSpecial = TAB2(LoopIndexJ)
             End If
 
-            HouseholdPensionRefSpecial = (PensionBase + PensionBaseSpecial) / 100 - PensionReliefSpecial
+            PensionReliefSupplementMaxSpecial = (PensionBase + PensionBaseSpecial) / 100 - PensionReliefSpecial
 
             PensionReliefSupplementSpecial = PensionReliefSupplement + (PensionBaseSpecial / 100)
             PensionReliefSupplementSpecial = Math.Ceiling(PensionReliefSupplementSpecial)
 
-            If PensionReliefSupplementSpecial > HouseholdPensionRefSpecial Then
-                PensionReliefSupplementSpecial = HouseholdPensionRefSpecial
+            If PensionReliefSupplementSpecial > PensionReliefSupplementMaxSpecial Then
+                PensionReliefSupplementSpecial = PensionReliefSupplementMaxSpecial
             End If
 
             If PensionReliefSupplementSpecial > TAB3(LoopIndexJ) Then
                 PensionReliefSupplementSpecial = TAB3(LoopIndexJ)
             End If
 
-            HouseholdPensionRef = PensionBase / 100 - PensionRelief
+            PensionReliefSupplementMax = PensionBase / 100 - PensionRelief
 
-            If PensionReliefSupplement > HouseholdPensionRef Then
-                PensionReliefSupplement = HouseholdPensionRef
+            If PensionReliefSupplement > PensionReliefSupplementMax Then
+                PensionReliefSupplement = PensionReliefSupplementMax
                 PensionReliefSupplement = Math.Ceiling(PensionReliefSupplement)
             End If
 
@@ -384,10 +384,10 @@ Public Class WageTaxCalculator2016
         If ALTER1 = 0 Then
             ALTE = 0
         Else
-            If AssessmentYear < 2006 Then
+            If AgeReliefStartYear < 2006 Then
                 LoopIndexK = 1
-            ElseIf AssessmentYear < 2040 Then
-                LoopIndexK = AssessmentYear - 2004
+            ElseIf AgeReliefStartYear < 2040 Then
+                LoopIndexK = AgeReliefStartYear - 2004
             Else
                 LoopIndexK = 36
             End If
@@ -664,17 +664,17 @@ Public Class WageTaxCalculator2016
         'PAP 2016 Seite 33
         TaxRoundedX = Amount
 
-        ' Above TaxClass5Weight2, the income is taxed at 42%, and at 45% above TaxClass5Weight3,
-        ' on top of the tax at TaxClass5Weight2.
-        If TaxRoundedX > TaxClass5Weight2 Then
-            TaxRounded = TaxClass5Weight2
+        ' Above TaxClass5Limit2, the income is taxed at 42%, and at 45% above TaxClass5Limit3,
+        ' on top of the tax at TaxClass5Limit2.
+        If TaxRoundedX > TaxClass5Limit2 Then
+            TaxRounded = TaxClass5Limit2
             UP56()
-            If TaxRoundedX > TaxClass5Weight3 Then
-                Tax = Tax + (TaxClass5Weight3 - TaxClass5Weight2) * 0.42
-                Tax = Tax + (TaxRoundedX - TaxClass5Weight3) * 0.45
+            If TaxRoundedX > TaxClass5Limit3 Then
+                Tax = Tax + (TaxClass5Limit3 - TaxClass5Limit2) * 0.42
+                Tax = Tax + (TaxRoundedX - TaxClass5Limit3) * 0.45
                 Tax = Int(Tax)
             Else
-                Tax = Tax + (TaxRoundedX - TaxClass5Weight2) * 0.42
+                Tax = Tax + (TaxRoundedX - TaxClass5Limit2) * 0.42
                 Tax = Int(Tax)
             End If
 
@@ -682,12 +682,12 @@ Public Class WageTaxCalculator2016
             TaxRounded = TaxRoundedX
             UP56()
             ' Between the first two weights, the result is the lower of the direct result and the
-            ' tax at TaxClass5Weight1 plus 42% of the excess.
-            If TaxRoundedX > TaxClass5Weight1 Then
+            ' tax at TaxClass5Limit1 plus 42% of the excess.
+            If TaxRoundedX > TaxClass5Limit1 Then
                 VERGL = Tax
-                TaxRounded = TaxClass5Weight1
+                TaxRounded = TaxClass5Limit1
                 UP56()
-                HOCH = Tax + (TaxRoundedX - TaxClass5Weight1) * 0.42
+                HOCH = Tax + (TaxRoundedX - TaxClass5Limit1) * 0.42
                 HOCH = Int(HOCH)
                 If HOCH < VERGL Then
                     Tax = HOCH
@@ -794,8 +794,8 @@ Public Class WageTaxCalculator2016
         PayPeriod = 1
 
         ' A value of 0 is treated as a full year for the one-off calculation.
-        If CombinedAssessment = 0 Then
-            CombinedAssessment = 12
+        If PensionMonthCount = 0 Then
+            PensionMonthCount = 12
         End If
 
         If SONSTB = 0 Then

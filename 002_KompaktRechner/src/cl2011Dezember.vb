@@ -279,7 +279,7 @@ Public Class cl2011Dezember
         End If
 
         ' ScalingFactor is only forced to 1 here; otherwise the value already set is kept.
-        If clMain.AgeReliefFlag = 0 Then clMain.ScalingFactor = 1
+        If clMain.FactorMethodFlag = 0 Then clMain.ScalingFactor = 1
 
     End Sub
 
@@ -297,23 +297,23 @@ Public Class cl2011Dezember
             clMain.PensionReliefSpecial = 0
         Else
             ' The table index is 1 before 2006, year − 2004 up to 2039, and 36 from 2040 on.
-            If clMain.PreviousYear < 2006 Then
+            If clMain.PensionStartYear < 2006 Then
                 clMain.LoopIndexJ = 1
-            ElseIf clMain.PreviousYear < 2040 Then
-                clMain.LoopIndexJ = clMain.PreviousYear - 2004
+            ElseIf clMain.PensionStartYear < 2040 Then
+                clMain.LoopIndexJ = clMain.PensionStartYear - 2004
             Else
                 clMain.LoopIndexJ = 36
             End If
             ' For an annual calculation the caps are prorated by the number of months in
-            ' CombinedAssessment, and the supplement is rounded up to whole euros.
+            ' PensionMonthCount, and the supplement is rounded up to whole euros.
             If clMain.PayPeriod = 1 Then
-                clMain.PensionBase = clMain.PensionMonth * clMain.CombinedAssessment + clMain.PensionSpecial
-                clMain.HouseholdPensionRelief = (clMain.TAB2(clMain.LoopIndexJ) / 12) * clMain.CombinedAssessment
-                clMain.PensionReliefSupplement = (clMain.TAB3(clMain.LoopIndexJ) / 12) * clMain.CombinedAssessment
+                clMain.PensionBase = clMain.PensionMonth * clMain.PensionMonthCount + clMain.PensionSpecial
+                clMain.PensionReliefMax = (clMain.TAB2(clMain.LoopIndexJ) / 12) * clMain.PensionMonthCount
+                clMain.PensionReliefSupplement = (clMain.TAB3(clMain.LoopIndexJ) / 12) * clMain.PensionMonthCount
                 clMain.PensionReliefSupplement = Math.Ceiling(clMain.PensionReliefSupplement)
             Else
                 clMain.PensionBase = clMain.PensionMonth * 12 + clMain.PensionSpecial
-                clMain.HouseholdPensionRelief = clMain.TAB2(clMain.LoopIndexJ)
+                clMain.PensionReliefMax = clMain.TAB2(clMain.LoopIndexJ)
                 clMain.PensionReliefSupplement = clMain.TAB3(clMain.LoopIndexJ)
             End If
             ' PensionBase is in cents. The relief is rounded up to a whole cent, then converted to
@@ -321,25 +321,25 @@ Public Class cl2011Dezember
             clMain.PensionRelief = clMain.PensionBase * clMain.TAB1(clMain.LoopIndexJ)
             clMain.PensionRelief = Math.Ceiling(clMain.PensionRelief)
             clMain.PensionRelief = clMain.PensionRelief / 100
-            If clMain.PensionRelief > clMain.HouseholdPensionRelief Then clMain.PensionRelief = clMain.HouseholdPensionRelief
+            If clMain.PensionRelief > clMain.PensionReliefMax Then clMain.PensionRelief = clMain.PensionReliefMax
             clMain.PensionReliefSpecial = clMain.PensionRelief + (clMain.PensionBaseSpecial * clMain.TAB1(clMain.LoopIndexJ) / 100)
             clMain.PensionReliefSpecial = clMain.PensionReliefSpecial * 100
             clMain.PensionReliefSpecial = Math.Ceiling(clMain.PensionReliefSpecial)
             clMain.PensionReliefSpecial = clMain.PensionReliefSpecial / 100
             ' The special relief is capped at the unprorated annual maximum.
             If clMain.PensionReliefSpecial > clMain.TAB2(clMain.LoopIndexJ) Then clMain.PensionReliefSpecial = clMain.TAB2(clMain.LoopIndexJ)
-            clMain.HouseholdPensionRefSpecial = (clMain.PensionBase + clMain.PensionBaseSpecial) / 100 - clMain.PensionReliefSpecial
+            clMain.PensionReliefSupplementMaxSpecial = (clMain.PensionBase + clMain.PensionBaseSpecial) / 100 - clMain.PensionReliefSpecial
             clMain.PensionReliefSupplementSpecial = clMain.PensionReliefSupplement + clMain.PensionBaseSpecial / 100
             clMain.PensionReliefSupplementSpecial = Math.Ceiling(clMain.PensionReliefSupplementSpecial)
-            If clMain.PensionReliefSupplementSpecial > clMain.HouseholdPensionRefSpecial Then clMain.PensionReliefSupplementSpecial = clMain.HouseholdPensionRefSpecial
+            If clMain.PensionReliefSupplementSpecial > clMain.PensionReliefSupplementMaxSpecial Then clMain.PensionReliefSupplementSpecial = clMain.PensionReliefSupplementMaxSpecial
             If clMain.PensionReliefSupplementSpecial > clMain.TAB3(clMain.LoopIndexJ) Then clMain.PensionReliefSupplementSpecial = clMain.TAB3(clMain.LoopIndexJ)
 
             'Anfang Rundungsvorschrift R39b_2(4)
-            clMain.HouseholdPensionRef = clMain.PensionBase / 100 - clMain.PensionRelief
+            clMain.PensionReliefSupplementMax = clMain.PensionBase / 100 - clMain.PensionRelief
             ' The supplement may not exceed what remains of the pension after the relief, rounded
             ' up to whole euros.
-            If clMain.PensionReliefSupplement > clMain.HouseholdPensionRef Then
-                clMain.PensionReliefSupplement = clMain.HouseholdPensionRef
+            If clMain.PensionReliefSupplement > clMain.PensionReliefSupplementMax Then
+                clMain.PensionReliefSupplement = clMain.PensionReliefSupplementMax
                 clMain.PensionReliefSupplement = Math.Ceiling(clMain.PensionReliefSupplement)
             End If
             'Ende
@@ -358,10 +358,10 @@ Public Class cl2011Dezember
             Exit Sub
         End If
         'Ende
-        If clMain.AssessmentYear < 2006 Then
+        If clMain.AgeReliefStartYear < 2006 Then
             clMain.LoopIndexK = 1
-        ElseIf clMain.AssessmentYear < 2040 Then
-            clMain.LoopIndexK = clMain.AssessmentYear - 2004
+        ElseIf clMain.AgeReliefStartYear < 2040 Then
+            clMain.LoopIndexK = clMain.AgeReliefStartYear - 2004
         Else
             clMain.LoopIndexK = 36
         End If
@@ -808,7 +808,7 @@ Public Class cl2011Dezember
         ' later UPANTEIL call also work annually.
         clMain.PayPeriod = 1
         'NUR EINMALIG!!
-        If clMain.CombinedAssessment = 0 Then clMain.CombinedAssessment = 12 '09.07.2008 ADAPTION DER PAP ZUR BERECHNUNG DER SONSTIGEN BEZÜGE NUR 1 MAL JÄHRLICH
+        If clMain.PensionMonthCount = 0 Then clMain.PensionMonthCount = 12 '09.07.2008 ADAPTION DER PAP ZUR BERECHNUNG DER SONSTIGEN BEZÜGE NUR 1 MAL JÄHRLICH
         If clMain.SONSTB = 0 Then
             'Keine sonstigen Bezüge bei der Berechnung im Jahr enthalten
             clMain.LSTSO = 0

@@ -206,7 +206,7 @@ Public Class cl2015Dezember
         LoopCount = 2
         ' The second pass uses a different first class 5/6 threshold. It must be set between the
         ' two MBERECH calls, because MPARA sets the first-pass value.
-        TaxClass5Weight1 = 9873
+        TaxClass5Limit1 = 9873
         ' UPEVP and MVSP clamp TaxableGrossWagePension to the assessment ceilings during a pass,
         ' so the saved base is restored first.
         TaxableGrossWagePension = TaxableGrossPensionMonth
@@ -251,9 +251,9 @@ Public Class cl2015Dezember
         '*********************************************
         '    W1STKL5,W2STKL5,W3STKL5
         '    Werte der StKl. 5 des vorvorigen Jahres
-        TaxClass5Weight1 = 9763
-        TaxClass5Weight2 = 26441
-        TaxClass5Weight3 = 200584
+        TaxClass5Limit1 = 9763
+        TaxClass5Limit2 = 26441
+        TaxClass5Limit3 = 200584
 
     End Sub
 
@@ -336,9 +336,9 @@ Public Class cl2015Dezember
             AnnualWageTaxAllowance = (PeriodAllowance * 360) / 100
             AnnualWageTaxAddition = (PeriodAddition * 360) / 100
         End If
-        ' ScalingFactor is forced to 1 only when AgeReliefFlag is 0. Otherwise it keeps its
+        ' ScalingFactor is forced to 1 only when FactorMethodFlag is 0. Otherwise it keeps its
         ' current value.
-        If AgeReliefFlag = 0 Then ScalingFactor = 1
+        If FactorMethodFlag = 0 Then ScalingFactor = 1
 
     End Sub
 
@@ -354,30 +354,30 @@ Public Class cl2015Dezember
             PensionReliefSpecial = 0
         Else
             ' ************* Vomhundertsatz und Hoechstbetrag beim Versorgungsfreibetrag nach Jahren *************
-            If PreviousYear < 2006 Then
+            If PensionStartYear < 2006 Then
                 LoopIndexJ = 1
-            ElseIf PreviousYear < 2040 Then
-                LoopIndexJ = PreviousYear - 2004
+            ElseIf PensionStartYear < 2040 Then
+                LoopIndexJ = PensionStartYear - 2004
             Else
                 LoopIndexJ = 36
             End If
             If PayPeriod = 1 Then
-                ' For yearly pay, the maximum amounts are prorated by CombinedAssessment months
+                ' For yearly pay, the maximum amounts are prorated by PensionMonthCount months
                 ' out of 12. Other periods use full-year values.
-                PensionBase = PensionMonth * CombinedAssessment + PensionSpecial
-                HouseholdPensionRelief = TAB2(LoopIndexJ) / 12 * CombinedAssessment
-                PensionReliefSupplement = (TAB3(LoopIndexJ) / 12) * CombinedAssessment
+                PensionBase = PensionMonth * PensionMonthCount + PensionSpecial
+                PensionReliefMax = TAB2(LoopIndexJ) / 12 * PensionMonthCount
+                PensionReliefSupplement = (TAB3(LoopIndexJ) / 12) * PensionMonthCount
                 PensionReliefSupplement = Math.Ceiling(PensionReliefSupplement)
             Else
                 PensionBase = PensionMonth * 12 + PensionSpecial
-                HouseholdPensionRelief = TAB2(LoopIndexJ)
+                PensionReliefMax = TAB2(LoopIndexJ)
                 PensionReliefSupplement = TAB3(LoopIndexJ)
             End If
             ' ************* Jahreswerte nach § 39b Abs. 2 Satz 5 Nr. 3 und Abs. 2 EStG und Nr. 4 und Abs. 2 EStG zu Nr. 3 *************
             PensionRelief = PensionBase * TAB1(LoopIndexJ)
             PensionRelief = Math.Ceiling(PensionRelief)
             PensionRelief /= 100
-            If PensionRelief > HouseholdPensionRelief Then PensionRelief = HouseholdPensionRelief
+            If PensionRelief > PensionReliefMax Then PensionRelief = PensionReliefMax
             '************* Sterbequartal ******************************
             PensionReliefSpecial = PensionRelief + PensionBaseSpecial * TAB1(LoopIndexJ) / 100
             PensionReliefSpecial *= 100
@@ -385,16 +385,16 @@ Public Class cl2015Dezember
             PensionReliefSpecial /= 100
             If PensionReliefSpecial > TAB2(LoopIndexJ) Then PensionReliefSpecial = TAB2(LoopIndexJ)
             ' *******ENDE SOZTERBE **********************
-            HouseholdPensionRefSpecial = (PensionBase + PensionBaseSpecial) / 100 - PensionReliefSpecial
+            PensionReliefSupplementMaxSpecial = (PensionBase + PensionBaseSpecial) / 100 - PensionReliefSpecial
             PensionReliefSupplementSpecial = PensionReliefSupplement + PensionBaseSpecial / 100
             PensionReliefSupplementSpecial = Math.Ceiling(PensionReliefSupplementSpecial)
-            If PensionReliefSupplementSpecial > HouseholdPensionRefSpecial Then PensionReliefSupplementSpecial = HouseholdPensionRefSpecial
+            If PensionReliefSupplementSpecial > PensionReliefSupplementMaxSpecial Then PensionReliefSupplementSpecial = PensionReliefSupplementMaxSpecial
             If PensionReliefSupplementSpecial > TAB3(LoopIndexJ) Then PensionReliefSupplementSpecial = TAB3(LoopIndexJ)
 
-            HouseholdPensionRef = (PensionBase / 100) - PensionRelief
+            PensionReliefSupplementMax = (PensionBase / 100) - PensionRelief
             ' The supplement never exceeds the pension left after relief.
-            If PensionReliefSupplement > HouseholdPensionRef Then
-                PensionReliefSupplement = HouseholdPensionRef
+            If PensionReliefSupplement > PensionReliefSupplementMax Then
+                PensionReliefSupplement = PensionReliefSupplementMax
                 PensionReliefSupplement = Math.Ceiling(PensionReliefSupplement)
             End If
         End If
@@ -411,10 +411,10 @@ Public Class cl2015Dezember
         Else
             ' ************* Altersentlastungsbetrag ****************
             ' ************* Vomhundertsatz und Hoechstbetrag des Altersentlastungsbetrags nach Jahren *************
-            If AssessmentYear < 2006 Then
+            If AgeReliefStartYear < 2006 Then
                 LoopIndexK = 1
-            ElseIf AssessmentYear < 2040 Then
-                LoopIndexK = AssessmentYear - 2004
+            ElseIf AgeReliefStartYear < 2040 Then
+                LoopIndexK = AgeReliefStartYear - 2004
             Else
                 LoopIndexK = 36
             End If
@@ -737,27 +737,27 @@ Public Class cl2015Dezember
         ' Class 5/6 tax. Above W2 it is UP56 at W2 plus 42 % linear, and 45 % above W3. Between W1
         ' and W2 it is the lower of UP56 and UP56(W1) plus 42 % of the excess.
         TaxRoundedX = Amount
-        If TaxRoundedX > TaxClass5Weight2 Then
-            TaxRounded = TaxClass5Weight2
+        If TaxRoundedX > TaxClass5Limit2 Then
+            TaxRounded = TaxClass5Limit2
             UP56()
-            If TaxRoundedX > TaxClass5Weight3 Then
-                Tax += (TaxClass5Weight3 - TaxClass5Weight2) * 0.42
-                Tax += (TaxRoundedX - TaxClass5Weight3) * 0.45
+            If TaxRoundedX > TaxClass5Limit3 Then
+                Tax += (TaxClass5Limit3 - TaxClass5Limit2) * 0.42
+                Tax += (TaxRoundedX - TaxClass5Limit3) * 0.45
                 Tax = Int(Tax)
             Else
-                Tax += (TaxRoundedX - TaxClass5Weight2) * 0.42
+                Tax += (TaxRoundedX - TaxClass5Limit2) * 0.42
                 Tax = Int(Tax)
             End If
         Else
             TaxRounded = TaxRoundedX
             UP56()
-            If TaxRoundedX > TaxClass5Weight1 Then
+            If TaxRoundedX > TaxClass5Limit1 Then
                 ' VERGL keeps the full-amount result, because the next UP56 call overwrites Tax
                 ' and Amount.
                 VERGL = Tax
-                TaxRounded = TaxClass5Weight1
+                TaxRounded = TaxClass5Limit1
                 UP56()
-                HOCH = Tax + ((TaxRoundedX - TaxClass5Weight1) * 0.42)
+                HOCH = Tax + ((TaxRoundedX - TaxClass5Limit1) * 0.42)
                 HOCH = Int(HOCH)
                 If HOCH < VERGL Then
                     Tax = HOCH
@@ -916,9 +916,9 @@ Public Class cl2015Dezember
 
         ' ************* Sonstige Bezüge (sbB)  ************
         PayPeriod = 1
-        ' PayPeriod stays 1 for the rest of the run. CombinedAssessment 0 is read as 12 months for
+        ' PayPeriod stays 1 for the rest of the run. PensionMonthCount 0 is read as 12 months for
         ' the proration in MRE4.
-        If CombinedAssessment = 0 Then CombinedAssessment = 12
+        If PensionMonthCount = 0 Then PensionMonthCount = 12
 
         ' ************* Lohnsteuer für sonstige Bezüge nach § 39b Absatz 3 EStG *************
 

@@ -108,15 +108,15 @@ Public Class clMain
     Public Shared CompensationPayment As Double
     Public Shared WFUNDF As Object
     Public Shared ChildAllowanceCount As Single
-    Public Shared CombinedAssessment As Integer
+    Public Shared PensionMonthCount As Integer
     Public Shared StatusIndicator As Byte
-    Public Shared AssessmentYear As Integer
+    Public Shared AgeReliefStartYear As Integer
     Public Shared STERBE As Double
-    Public Shared PreviousYear As Integer
+    Public Shared PensionStartYear As Integer
     Public Shared VKAPA As Double
     Public Shared PeriodAllowance As Object
     Public Shared PeriodAddition As Object
-    Public Shared AgeReliefFlag As Byte
+    Public Shared FactorMethodFlag As Byte
     Public Shared AgeReliefYears As Byte
     Public Shared ENTSCH As Double
     Public Shared ScalingFactor As Double
@@ -200,7 +200,7 @@ Public Class clMain
     Public Shared TaxRoundedX As Double
     Public Shared HOCH As Double
     Public Shared VERGL As Double
-    Public Shared HouseholdPensionRelief As Double
+    Public Shared PensionReliefMax As Double
     Public Shared LoopIndexJ As Integer
     Public Shared LoopIndexK As Integer
     Public Shared TaxablePension As Object
@@ -208,8 +208,8 @@ Public Class clMain
     Public Shared PensionReliefSupplementSpecial As Object
     Public Shared PensionReliefSupplementOther As Object
     Public Shared HBALTE As Object
-    Public Shared HouseholdPensionRef As Object
-    Public Shared HouseholdPensionRefSpecial As Object
+    Public Shared PensionReliefSupplementMax As Object
+    Public Shared PensionReliefSupplementMaxSpecial As Object
     Public Shared AnnualWageTaxAllowance As Object
     Public Shared AnnualWageTaxAddition As Object
     Public Shared VmtIndicator As Byte
@@ -243,9 +243,9 @@ Public Class clMain
     Public Shared AnnualChurchTaxA As Double
     Public Shared AnnualChurchTaxN As Double
     Public Shared LoopCount As Integer
-    Public Shared TaxClass5Weight1 As Double
-    Public Shared TaxClass5Weight2 As Double
-    Public Shared TaxClass5Weight3 As Double
+    Public Shared TaxClass5Limit1 As Double
+    Public Shared TaxClass5Limit2 As Double
+    Public Shared TaxClass5Limit3 As Double
     Public Shared TaxableGrossPensionMonth As Double
     Public Shared Dezember2015 As Boolean
 
@@ -335,7 +335,7 @@ Public Class clMain
         PensionRelief = 0
         PensionReliefSupplement = 0
         HouseholdAllowance = 0
-        HouseholdPensionRelief = 0
+        PensionReliefMax = 0
         AnnualAssessmentBase = 0
         AnnualTaxable = 0
         ' StatusIndicator is declared with the inputs but is cleared here, with the intermediates,
@@ -394,8 +394,8 @@ Public Class clMain
         PensionReliefSupplementSpecial = 0
         PensionReliefSupplementOther = 0
         HBALTE = 0
-        HouseholdPensionRef = 0
-        HouseholdPensionRefSpecial = 0
+        PensionReliefSupplementMax = 0
+        PensionReliefSupplementMaxSpecial = 0
         AnnualWageTaxAllowance = 0
         AnnualWageTaxAddition = 0
         VmtIndicator = 0
@@ -434,9 +434,9 @@ Public Class clMain
         AnnualChurchTaxA = 0
         AnnualChurchTaxN = 0
         LoopCount = 0
-        TaxClass5Weight1 = 0
-        TaxClass5Weight2 = 0
-        TaxClass5Weight3 = 0
+        TaxClass5Limit1 = 0
+        TaxClass5Limit2 = 0
+        TaxClass5Limit3 = 0
         TaxableGrossPensionMonth = 0
         PensionFreeAmount = 0
         PensionFreeAmountS1 = 0
@@ -448,7 +448,7 @@ Public Class clMain
     End Sub
 
     ''' <summary>
-    ''' Resets the APEIN inputs. TaxClass, PayPeriod, AssessmentYear, PreviousYear and
+    ''' Resets the APEIN inputs. TaxClass, PayPeriod, AgeReliefStartYear, PensionStartYear and
     ''' AgeReliefYears are not reset, so they keep whatever the form last set.
     ''' </summary>
     Public Shared Sub InputClear()
@@ -474,12 +474,12 @@ Public Class clMain
         CompensationPayment = 0
         WFUNDF = 0
         ChildAllowanceCount = 0
-        CombinedAssessment = 0
+        PensionMonthCount = 0
         STERBE = 0
         VKAPA = 0
         PeriodAllowance = 0
         PeriodAddition = 0
-        AgeReliefFlag = 0
+        FactorMethodFlag = 0
         ENTSCH = 0
         ' Defaults to 1, not 0, so a scaling factor nobody set does not zero the value it
         ' multiplies.

@@ -26,7 +26,7 @@ Partial Public Class frmGratifikation
             If clMain.JAHR <= 2012 Then chkMinijob800.Text = "400-800 €-Gleitzone:" Else chkMinijob800.Text = "450-850 €-Gleitzone:"
 
             If chkAltersEB.Checked Then sbAltersEB2006Jahr.Enabled = True Else sbAltersEB2006Jahr.Enabled = False
-            clMain.AssessmentYear = sbAltersEB2006Jahr.Value
+            clMain.AgeReliefStartYear = sbAltersEB2006Jahr.Value
 
             'Faktor-Box
             If Convert.ToString(cbStKl.SelectedItem) = "IV" Then
@@ -270,10 +270,10 @@ Partial Public Class frmGratifikation
                 If FAKTOR.Length = 2 Then FAKTOR += "0"
 
                 clMain.ScalingFactor = Convert.ToDouble(FAKTOR) / 1000
-                clMain.AgeReliefFlag = 1
+                clMain.FactorMethodFlag = 1
             Else
                 clMain.ScalingFactor = 1
-                clMain.AgeReliefFlag = 0
+                clMain.FactorMethodFlag = 0
             End If
 
             clMain.ChurchTaxFlag = 1

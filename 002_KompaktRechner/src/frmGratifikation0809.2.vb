@@ -51,7 +51,7 @@ Partial Public Class frmGratifikation0809
                 sbAltersEB2006Jahr.Enabled = False
             End If
 
-            AssessmentYear = Me.sbAltersEB2006Jahr.Value
+            AgeReliefStartYear = Me.sbAltersEB2006Jahr.Value
             KVAktuell = Me.sbKV.Value
 
             ' List indexes 1 and 2 share the same ceilings. Index 2 differs only in how the care

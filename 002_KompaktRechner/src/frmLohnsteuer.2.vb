@@ -176,12 +176,12 @@ Partial Public Class frmLohnsteuer
             ChurchTaxFlag = 1 'Evangelische/katholische Kirche
 
             ' These inputs are reset on every run, so a factor or allowance from the previous run
-            ' is never carried over. AgeReliefFlag may be set again further down for class IV.
+            ' is never carried over. FactorMethodFlag may be set again further down for class IV.
             PeriodAllowance = 0 'sollte nichts anderes besagen
             PeriodAddition = 0
             HINZUR = 0 'sollte nichts anderes besagen
             WFUNDF = 0 'sollte nichts anderes besagen
-            AgeReliefFlag = 0 'sollte nichts anderes besagen
+            FactorMethodFlag = 0 'sollte nichts anderes besagen
 
             If rbKiSt8.Checked = True Then
                 lblKiSt.Text = "Kirchensteuer" & CHR(13).ToString & CHR(10).ToString & "8 %"
@@ -274,15 +274,15 @@ Partial Public Class frmLohnsteuer
                     If Faktor.Length = 1 Then Faktor &= "00"
                     If Faktor.Length = 2 Then Faktor &= "0"
 
-                    AgeReliefFlag = 1 'gelesene Daten als Faktor verwenden
+                    FactorMethodFlag = 1 'gelesene Daten als Faktor verwenden
 
                     ScalingFactor = Convert.ToDouble(Faktor) / 1000
                     PeriodAllowance = 0 'löscht Freibetrag
                 Else
-                    AgeReliefFlag = 0 'sollte nichts anderes besagen
+                    FactorMethodFlag = 0 'sollte nichts anderes besagen
                 End If
             Else
-                AgeReliefFlag = 0 'sollte nichts anderes besagen
+                FactorMethodFlag = 0 'sollte nichts anderes besagen
             End If
 
             LStWeiche()

@@ -38,7 +38,7 @@ Partial Public Class frmNettolohn
                 sbAltersEB2006Jahr.Enabled = True
             Else : sbAltersEB2006Jahr.Enabled = False
             End If
-            AssessmentYear = sbAltersEB2006Jahr.Value
+            AgeReliefStartYear = sbAltersEB2006Jahr.Value
             KVAktuell = sbKV.Value
 
             chkSolZ.Text = "Solidaritätszuschlag " & SolidarityRateTable(JAHR) & " %:"
@@ -302,14 +302,14 @@ Partial Public Class frmNettolohn
             If rbVBez.Checked = False Then
                 PensionMonth = 0
                 PensionSpecial = 0
-                CombinedAssessment = 0
-                PreviousYear = 0
+                PensionMonthCount = 0
+                PensionStartYear = 0
             Else
                 ' First-month amount and special payments are passed in cents, like the wage.
                 PensionMonth = BETRAG(itxtBetragErstmonat.Text) * 100
                 PensionSpecial = BETRAG(itxtVBEZS.Text) * 100
-                CombinedAssessment = sbZMVB.Value
-                PreviousYear = sbVFBJahr.Value
+                PensionMonthCount = sbZMVB.Value
+                PensionStartYear = sbVFBJahr.Value
             End If
 
             HINZUR = BETRAG(itxtHinzu.Text)

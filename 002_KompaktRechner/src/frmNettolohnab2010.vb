@@ -71,7 +71,7 @@ Partial Public Class frmNettolohnab2010
             End If
 
             'Zuweisung der Jahreswerte----------------------------------------
-            clMain.AssessmentYear = CInt(sbAltersEB2006Jahr.Value)
+            clMain.AgeReliefStartYear = CInt(sbAltersEB2006Jahr.Value)
             SolidarityTaxCheckBox.Text = "Solidaritätszuschlag " & clMain.SolidarityRateTable(clMain.JAHR) & " %:"
             'Finanzamt an Hand des gewählten Bundeslandes ermitteln--------------------
             clMain.ParameterBundesland(Convert.ToString(cbBundesländer.SelectedItem))
@@ -418,15 +418,15 @@ Partial Public Class frmNettolohnab2010
             If rbVBez.Checked = False Then
                 clMain.PensionMonth = 0
                 clMain.PensionSpecial = 0
-                clMain.CombinedAssessment = 0
-                clMain.PreviousYear = 0
+                clMain.PensionMonthCount = 0
+                clMain.PensionStartYear = 0
             Else
                 ' The first-month amount and the special payments are passed in cents, like the
                 ' other amounts.
                 clMain.PensionMonth = clMain.BETRAG(itxtBetragErstmonat.Text) * 100
                 clMain.PensionSpecial = clMain.BETRAG(itxtVBEZS.Text) * 100
-                clMain.CombinedAssessment = CInt(sbZMVB.Value)
-                clMain.PreviousYear = CInt(sbVFBJahr.Value)
+                clMain.PensionMonthCount = CInt(sbZMVB.Value)
+                clMain.PensionStartYear = CInt(sbVFBJahr.Value)
             End If
 
             clMain.PeriodAddition = clMain.BETRAG(itxtHinzu.Text)
@@ -506,11 +506,11 @@ Partial Public Class frmNettolohnab2010
                 If temp.Length = 1 Then temp += "00"
                 If temp.Length = 2 Then temp += "0"
                 clMain.ScalingFactor = Convert.ToDouble(temp) / 1000
-                clMain.AgeReliefFlag = 1
+                clMain.FactorMethodFlag = 1
                 clMain.PeriodAllowance = 0
             Else
                 clMain.ScalingFactor = 1
-                clMain.AgeReliefFlag = 0
+                clMain.FactorMethodFlag = 0
             End If
             clMain.HealthInsurancePeriod = 0
             clMain.LStWeiche()
