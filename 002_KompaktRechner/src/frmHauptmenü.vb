@@ -133,12 +133,9 @@ Public Class frmHauptmenü
         frmErläuterungen.Activate()
     End Sub
 
-    ''' <summary>
-    ''' The Handles clause wires this to cmdNettolohnab2010; the method name has no effect.
-    ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, _
-                              ByVal e As System.EventArgs) _
-                              Handles cmdNettolohnab2010.Click
+    Private Sub cmdNettolohnab2010_Click(ByVal sender As System.Object, _
+                                         ByVal e As System.EventArgs) _
+                                         Handles cmdNettolohnab2010.Click
         frmNettolohnab2010.Show()
         frmNettolohnab2010.Activate()
     End Sub
@@ -150,22 +147,16 @@ Public Class frmHauptmenü
         frmGratifikation.Activate()
     End Sub
 
-    ''' <summary>
-    ''' Handles cmdMFristen despite the name.
-    ''' </summary>
-    Private Sub Button1_Click_1(ByVal sender As System.Object, _
-                                ByVal e As System.EventArgs) _
-                                Handles cmdMFristen.Click
+    Private Sub cmdMFristen_Click(ByVal sender As System.Object, _
+                                  ByVal e As System.EventArgs) _
+                                  Handles cmdMFristen.Click
         frmMutterschaftsfristen.Show()
         frmMutterschaftsfristen.Activate()
     End Sub
 
-    ''' <summary>
-    ''' Handles cmdMGeld despite the name.
-    ''' </summary>
-    Private Sub Button3_Click(ByVal sender As System.Object, _
-                              ByVal e As System.EventArgs) _
-                              Handles cmdMGeld.Click
+    Private Sub cmdMGeld_Click(ByVal sender As System.Object, _
+                               ByVal e As System.EventArgs) _
+                               Handles cmdMGeld.Click
         frmMutterschaftsgeld.Show()
         frmMutterschaftsgeld.Activate()
     End Sub
