@@ -113,11 +113,11 @@ Partial Public Class frmLStKlassenwahl
     End Sub
     Public Overrides Sub upSpeichernXml()
         Dim xmlPfad As String = PfadMerker
-        Dim xmlSColectorF As StreamWriter
+        Dim xmlStreamSchreiber As StreamWriter
         Dim xmlTextSchreiber As XmlTextWriter
         Try
-            xmlSColectorF = New StreamWriter(xmlPfad)
-            xmlTextSchreiber = New Xml.XmlTextWriter(xmlSColectorF)
+            xmlStreamSchreiber = New StreamWriter(xmlPfad)
+            xmlTextSchreiber = New Xml.XmlTextWriter(xmlStreamSchreiber)
             xmlTextSchreiber.WriteStartDocument()
             xmlTextSchreiber.WriteStartElement(clMain.ProgrammnameSpeichern)
             xmlTextSchreiber.WriteEndElement()
@@ -125,8 +125,8 @@ Partial Public Class frmLStKlassenwahl
             xmlTextSchreiber.Close()
         Catch ex As DirectoryNotFoundException
             Directory.CreateDirectory(Path.GetDirectoryName(xmlPfad))
-            xmlSColectorF = New StreamWriter(xmlPfad)
-            xmlTextSchreiber = New Xml.XmlTextWriter(xmlSColectorF)
+            xmlStreamSchreiber = New StreamWriter(xmlPfad)
+            xmlTextSchreiber = New Xml.XmlTextWriter(xmlStreamSchreiber)
             xmlTextSchreiber.WriteStartDocument()
             xmlTextSchreiber.WriteStartElement(clMain.ProgrammnameSpeichern)
             xmlTextSchreiber.WriteEndElement()
@@ -329,11 +329,11 @@ Partial Public Class frmLStKlassenwahl
     Public Overrides Sub upSpeichernxmlStandard()
         'Allgemeine Einstellungen werden gespeichert
         Dim xmlPfad As String = clMain.root & "\EinstellungenLStKlassenwahl.xml"
-        Dim xmlSColectorF As StreamWriter
+        Dim xmlStreamSchreiber As StreamWriter
         Dim xmlTextSchreiber As XmlTextWriter
         Try
-            xmlSColectorF = New StreamWriter(xmlPfad)
-            xmlTextSchreiber = New Xml.XmlTextWriter(xmlSColectorF)
+            xmlStreamSchreiber = New StreamWriter(xmlPfad)
+            xmlTextSchreiber = New Xml.XmlTextWriter(xmlStreamSchreiber)
             xmlTextSchreiber.WriteStartDocument()
             xmlTextSchreiber.WriteStartElement(clMain.ProgrammnameSpeichern)
             xmlTextSchreiber.WriteEndElement()
@@ -341,8 +341,8 @@ Partial Public Class frmLStKlassenwahl
             xmlTextSchreiber.Close()
         Catch ex As DirectoryNotFoundException
             Directory.CreateDirectory(clMain.root)
-            xmlSColectorF = New StreamWriter(xmlPfad)
-            xmlTextSchreiber = New Xml.XmlTextWriter(xmlSColectorF)
+            xmlStreamSchreiber = New StreamWriter(xmlPfad)
+            xmlTextSchreiber = New Xml.XmlTextWriter(xmlStreamSchreiber)
             xmlTextSchreiber.WriteStartDocument()
             xmlTextSchreiber.WriteStartElement(clMain.ProgrammnameSpeichern)
             xmlTextSchreiber.WriteEndElement()

@@ -191,35 +191,35 @@ Partial Public Class frmMutterschaftslohn
         Finally 'Allgemein für dieses Programm zu ändern:'---------------------
             ' This block runs even when writing failed. Load then reads whatever is on disk, and
             ' any error here propagates to the caller.
-            Dim xmlLmlDoc As New XmlDocument
-            xmlLmlDoc.Load(FILE_NAME)
-            Dim eigenerName As XmlElement = xmlLmlDoc.CreateElement("frmMutterschaftslohn")
+            Dim xmlDoc As New XmlDocument
+            xmlDoc.Load(FILE_NAME)
+            Dim eigenerName As XmlElement = xmlDoc.CreateElement("frmMutterschaftslohn")
             With eigenerName
 '       'Steuerelemente aufzählen:'----------------------------------------------
-                Dim cbBemessungszeitraumspeicher As XmlElement = xmlLmlDoc.CreateElement(cbBemessungszeitraum.Name)
+                Dim cbBemessungszeitraumspeicher As XmlElement = xmlDoc.CreateElement(cbBemessungszeitraum.Name)
                 ' The list index is stored, so restoring depends on the list keeping its order.
                 cbBemessungszeitraumspeicher.InnerText = cbBemessungszeitraum.SelectedIndex
                 .AppendChild(cbBemessungszeitraumspeicher)
-                Dim itxtEntgeltspeicher As XmlElement = xmlLmlDoc.CreateElement(itxtEntgelt.Name)
+                Dim itxtEntgeltspeicher As XmlElement = xmlDoc.CreateElement(itxtEntgelt.Name)
                 itxtEntgeltspeicher.InnerText = itxtEntgelt.Text
                 .AppendChild(itxtEntgeltspeicher)
-                Dim itxtEntgeltVerringertspeicher As XmlElement = xmlLmlDoc.CreateElement(itxtEntgeltVerringert.Name)
+                Dim itxtEntgeltVerringertspeicher As XmlElement = xmlDoc.CreateElement(itxtEntgeltVerringert.Name)
                 itxtEntgeltVerringertspeicher.InnerText = itxtEntgeltVerringert.Text
                 .AppendChild(itxtEntgeltVerringertspeicher)
-                Dim spTageSpeicher As XmlElement = xmlLmlDoc.CreateElement(spTage.Name)
+                Dim spTageSpeicher As XmlElement = xmlDoc.CreateElement(spTage.Name)
                 spTageSpeicher.InnerText = spTage.Value
                 .AppendChild(spTageSpeicher)
-                Dim cbBundesländerspeicher As XmlElement = xmlLmlDoc.CreateElement(cbBundesländer.Name)
+                Dim cbBundesländerspeicher As XmlElement = xmlDoc.CreateElement(cbBundesländer.Name)
                 ' The state is saved by index here but by item text in the settings file.
                 cbBundesländerspeicher.InnerText = cbBundesländer.SelectedIndex
                 .AppendChild(cbBundesländerspeicher)
-                Dim rbMaxjahrspeicher As XmlElement = xmlLmlDoc.CreateElement("Jahr")
+                Dim rbMaxjahrspeicher As XmlElement = xmlDoc.CreateElement("Jahr")
                 ' The value is saved as True or False, which Boolean.Parse reads back.
                 rbMaxjahrspeicher.InnerText = rbMaxjahr.Checked
                 .AppendChild(rbMaxjahrspeicher)
             End With
-            xmlLmlDoc.DocumentElement.AppendChild(eigenerName)
-            xmlLmlDoc.Save(FILE_NAME)
+            xmlDoc.DocumentElement.AppendChild(eigenerName)
+            xmlDoc.Save(FILE_NAME)
         End Try
     End Sub
 
@@ -283,17 +283,17 @@ Partial Public Class frmMutterschaftslohn
             writer.WriteEndDocument()
             writer.Close()
         Finally 'Allgemein für dieses Programm zu ändern:'---------------------
-            Dim xmlLmlDoc As New XmlDocument
-            xmlLmlDoc.Load(FILE_NAME)
-            Dim eigenerName As XmlElement = xmlLmlDoc.CreateElement("frmMutterschaftslohn")
+            Dim xmlDoc As New XmlDocument
+            xmlDoc.Load(FILE_NAME)
+            Dim eigenerName As XmlElement = xmlDoc.CreateElement("frmMutterschaftslohn")
             With eigenerName
-                Dim cbBundeslädernSpeicher As XmlElement = xmlLmlDoc.CreateElement(cbBundesländer.Name)
+                Dim cbBundeslädernSpeicher As XmlElement = xmlDoc.CreateElement(cbBundesländer.Name)
                 ' The item text is stored, so the saved state survives a reordering of the list.
                 cbBundeslädernSpeicher.InnerText = cbBundesländer.SelectedItem
                 .AppendChild(cbBundeslädernSpeicher)
             End With
-            xmlLmlDoc.DocumentElement.AppendChild(eigenerName)
-            xmlLmlDoc.Save(FILE_NAME)
+            xmlDoc.DocumentElement.AppendChild(eigenerName)
+            xmlDoc.Save(FILE_NAME)
         End Try
     End Sub
 

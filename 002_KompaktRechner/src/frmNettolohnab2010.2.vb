@@ -133,7 +133,7 @@ Partial Public Class frmNettolohnab2010
 
     Private Sub upVonNetto()
         Dim i As Integer
-        Dim MWST
+        Dim Differenz
         Ziel = BETRAG(itxtZielbetrag.Text)
         ZielPlus = Ziel + 0.01
         ZielMinus = Ziel - 0.01
@@ -144,8 +144,8 @@ Partial Public Class frmNettolohnab2010
         ' exact hit or when the result is one cent off; after 200 rounds without either, the last
         ' gross stays without cent correction.
         For i = 1 To 200
-            MWST = Ziel - BETRAG(txtNettolohn.Text)
-            itxtBrutto.Text = Format(BETRAG(itxtBrutto.Text) + MWST, "0.00")
+            Differenz = Ziel - BETRAG(txtNettolohn.Text)
+            itxtBrutto.Text = Format(BETRAG(itxtBrutto.Text) + Differenz, "0.00")
             Call NettoAusgabe()
             If BETRAG(txtNettolohn.Text) = Ziel Then Exit Sub
             If BETRAG(txtNettolohn.Text) = ZielPlus Or BETRAG(txtNettolohn.Text) = ZielMinus Then Exit For
@@ -179,15 +179,15 @@ Partial Public Class frmNettolohnab2010
     ''' </summary>
     Private Sub upVonLohnkosten()
         Dim i As Integer
-        Dim MWST
+        Dim Differenz
         Ziel = BETRAG(itxtZielbetrag.Text)
         ZielPlus = Ziel + 0.01
         ZielMinus = Ziel - 0.01
         itxtBrutto.Text = Format(BETRAG(Ziel), "0.00")
         Call NettoAusgabe()
         For i = 1 To 200
-            MWST = Ziel - BETRAG(txtLohnkosten.Text)
-            itxtBrutto.Text = Format(BETRAG(itxtBrutto.Text) + MWST, "0.00")
+            Differenz = Ziel - BETRAG(txtLohnkosten.Text)
+            itxtBrutto.Text = Format(BETRAG(itxtBrutto.Text) + Differenz, "0.00")
             Call NettoAusgabe()
             If BETRAG(txtLohnkosten.Text) = Ziel Then Exit Sub
             If BETRAG(txtLohnkosten.Text) = ZielPlus Or BETRAG(txtLohnkosten.Text) = ZielMinus Then Exit For
@@ -219,15 +219,15 @@ Partial Public Class frmNettolohnab2010
     ''' </summary>
     Private Sub upVonAuszahlung()
         Dim i As Integer
-        Dim MWST
+        Dim Differenz
         Ziel = BETRAG(itxtZielbetrag.Text)
         ZielPlus = Ziel + 0.01
         ZielMinus = Ziel - 0.01
         itxtBrutto.Text = Format(BETRAG(Ziel), "0.00")
         Call NettoAusgabe()
         For i = 1 To 200
-            MWST = Ziel - BETRAG(txtAuszahlung.Text)
-            itxtBrutto.Text = Format(BETRAG(itxtBrutto.Text) + MWST, "0.00")
+            Differenz = Ziel - BETRAG(txtAuszahlung.Text)
+            itxtBrutto.Text = Format(BETRAG(itxtBrutto.Text) + Differenz, "0.00")
             Call NettoAusgabe()
             If BETRAG(txtAuszahlung.Text) = Ziel Then Exit Sub
             If BETRAG(txtAuszahlung.Text) = ZielPlus Or BETRAG(txtAuszahlung.Text) = ZielMinus Then Exit For
