@@ -306,7 +306,7 @@ Public Class clMain
 
     ''' <summary>
     ''' The parameter hides the Shared field counter, so the caller's value decides, not
-    ''' clsMain.counter. The application ends only when it is 0. Main starts the message loop
+    ''' clMain.counter. The application ends only when it is 0. Main starts the message loop
     ''' without a main form, so this call is what ends the process.
     ''' </summary>
     Public Shared Sub ProgrammBeenden(ByVal counter As Int16)
