@@ -192,17 +192,17 @@ Partial Public Class frmNettolohnab2010
             ' The assessment bases below read the ceilings back from these boxes, so the
             ' comparison uses the ceiling rounded to two decimals. These boxes must be filled
             ' before the bases are computed.
-            PensionCeilingTextBox.Text = CStr(Format(BBGRV, "0.00"))
-            UnemploymentCeilingTextBox.Text = CStr(Format(BBGAV, "0.00"))
-            txtBBGKV.Text = CStr(Format(BBGKV, "0.00"))
-            CareCeilingTextBox.Text = CStr(Format(BBGPV, "0.00"))
+            PensionCeilingTextBox.Text = Format(BBGRV, "0.00")
+            UnemploymentCeilingTextBox.Text = Format(BBGAV, "0.00")
+            txtBBGKV.Text = Format(BBGKV, "0.00")
+            CareCeilingTextBox.Text = Format(BBGPV, "0.00")
 
-            txtBSatzRV.Text = CStr(Format(clMain.BeitragssatzRV(clMain.JAHR), "0.00"))
-            txtBSatzAV.Text = CStr(Format(clMain.BeitragssatzAV(clMain.JAHR), "0.00"))
-            txtBSatzKV.Text = CStr(Format(clMain.BeitragssatzKV(clMain.JAHR), "0.00"))
-            txtBSatzPV.Text = CStr(Format(BeitragssatzPVlok, "0.00"))
+            txtBSatzRV.Text = Format(clMain.BeitragssatzRV(clMain.JAHR), "0.00")
+            txtBSatzAV.Text = Format(clMain.BeitragssatzAV(clMain.JAHR), "0.00")
+            txtBSatzKV.Text = Format(clMain.BeitragssatzKV(clMain.JAHR), "0.00")
+            txtBSatzPV.Text = Format(BeitragssatzPVlok, "0.00")
             If rbPVSatz2.Checked Then
-                txtBSatzPV.Text = CStr(Format(BeitragssatzPV2lok, "0.00"))
+                txtBSatzPV.Text = Format(BeitragssatzPV2lok, "0.00")
             End If
 
 
@@ -274,18 +274,18 @@ Partial Public Class frmNettolohnab2010
             End If
             '===========================================================================================================
             'Versicherungssumme Arbeitgeberanteil und Gesamt
-            txtRentenVAGA.Text = CStr(Format(txtBSatzRV.Text * 1 * txtBemGRV.Text * 1 / 200, "0.00"))
-            txtALUAGA.Text = CStr(Format(txtBSatzAV.Text * txtBemGAV.Text / 200, "0.00"))
-            txtKrankenVAGA.Text = CStr(Format(txtBSatzKV.Text * txtBemGKV.Text / 200, "0.00"))
+            txtRentenVAGA.Text = Format(txtBSatzRV.Text * 1 * txtBemGRV.Text * 1 / 200, "0.00")
+            txtALUAGA.Text = Format(txtBSatzAV.Text * txtBemGAV.Text / 200, "0.00")
+            txtKrankenVAGA.Text = Format(txtBSatzKV.Text * txtBemGKV.Text / 200, "0.00")
 
             'Die richtigen PSV-Sätze wählen
             If clMain.CareInsuranceState = 1 Then
                 'Pflegebeitrag Arbeitgeber berechnen, Kinderlose über 23 J. erhöhter Beitrag
-                txtPflegeVAGA.Text = CStr(Format((BeitragssatzPVlok - 1) * clMain.BETRAG(txtBemGPV.Text) / 200, "0.00"))
+                txtPflegeVAGA.Text = Format((BeitragssatzPVlok - 1) * clMain.BETRAG(txtBemGPV.Text) / 200, "0.00")
             Else
                 ' The employer share always uses the base rate (BeitragssatzPVlok), even when the
                 ' second rate is selected.
-                txtPflegeVAGA.Text = CStr(Format(BeitragssatzPVlok * clMain.BETRAG(txtBemGPV.Text) / 200, "0.00"))
+                txtPflegeVAGA.Text = Format(BeitragssatzPVlok * clMain.BETRAG(txtBemGPV.Text) / 200, "0.00")
             End If
             'Gleichsetzung des Arbeitnehmeranteils der Fixkosten mit dem Arbeitnehmeranteil an den Versicherungssummen (wir gehen von kostendeckender Abführung der Arbeitgeberanteile aus!)
             txtRentenV.Text = txtRentenVAGA.Text
@@ -308,10 +308,10 @@ Partial Public Class frmNettolohnab2010
             End If
 
             'Summierung Arbeitnehmer/Arbeitgeberanteile
-            txtRentenVGesamt.Text = CStr(Format(txtRentenV.Text * 1 + txtRentenVAGA.Text * 1, "0.00"))
-            txtALUGesamt.Text = CStr(Format(txtALU.Text * 1 + txtALUAGA.Text * 1, "0.00"))
-            txtKrankenVGesamt.Text = CStr(Format(txtKrankenV.Text * 1 + txtKrankenVAGA.Text * 1, "0.00"))
-            txtPflegeVGesamt.Text = CStr(Format(txtPflegeV.Text * 1 + txtPflegeVAGA.Text * 1, "0.00"))
+            txtRentenVGesamt.Text = Format(txtRentenV.Text * 1 + txtRentenVAGA.Text * 1, "0.00")
+            txtALUGesamt.Text = Format(txtALU.Text * 1 + txtALUAGA.Text * 1, "0.00")
+            txtKrankenVGesamt.Text = Format(txtKrankenV.Text * 1 + txtKrankenVAGA.Text * 1, "0.00")
+            txtPflegeVGesamt.Text = Format(txtPflegeV.Text * 1 + txtPflegeVAGA.Text * 1, "0.00")
 
             'Bei Anspruchberechtigung 0-2005: alles auf die Arbeitnehmerseite werfen
             If rbVBez.Checked Then
@@ -533,8 +533,8 @@ Partial Public Class frmNettolohnab2010
                 clMain.LZALUG = clMain.LZALUG * Tage
             End If
 
-            txtLSt.Text = CStr(Format(clMain.WageTaxPeriod / 100, "0.00"))
-            txtSolZ.Text = CStr(Format(clMain.SolidarityTaxPeriod / 100, "0.00"))
+            txtLSt.Text = Format(clMain.WageTaxPeriod / 100, "0.00")
+            txtSolZ.Text = Format(clMain.SolidarityTaxPeriod / 100, "0.00")
             If ChurchTaxRadio8.Checked Then
                 ' ChurchTax8 and ChurchTax9 are shown without dividing by 100, unlike the other
                 ' tax results.
@@ -664,33 +664,33 @@ Partial Public Class frmNettolohnab2010
                 txtKiSt.Text = Format(0, "0.00")
             End If
 
-            txtSummeSteuer.Text = CStr(Format(txtLSt.Text * 1 + txtSolZ.Text * 1 + txtKiSt.Text * 1, "0.00"))
+            txtSummeSteuer.Text = Format(txtLSt.Text * 1 + txtSolZ.Text * 1 + txtKiSt.Text * 1, "0.00")
 
             'Die Aktionsvariablen setzen wir an dieser Stelle auf 0.00 wenn....
             If chkRentenV.Checked = False Then
-                txtRentenV.Text = CStr(Format(0, "0.00"))
-                txtRentenVAGA.Text = CStr(Format(0, "0.00"))
-                txtRentenVGesamt.Text = CStr(Format(0, "0.00"))
+                txtRentenV.Text = Format(0, "0.00")
+                txtRentenVAGA.Text = Format(0, "0.00")
+                txtRentenVGesamt.Text = Format(0, "0.00")
             End If
 
             If chkKrankenV.Checked = False Then
-                txtKrankenV.Text = CStr(Format(0, "0.00"))
-                txtKrankenVAGA.Text = CStr(Format(0, "0.00"))
-                txtKrankenVGesamt.Text = CStr(Format(0, "0.00"))
-                txtKVSonderbeitrag.Text = CStr(Format(0, "0.00"))
-                txtKVSonderbeitragGesamt.Text = CStr(Format(0, "0.00"))
+                txtKrankenV.Text = Format(0, "0.00")
+                txtKrankenVAGA.Text = Format(0, "0.00")
+                txtKrankenVGesamt.Text = Format(0, "0.00")
+                txtKVSonderbeitrag.Text = Format(0, "0.00")
+                txtKVSonderbeitragGesamt.Text = Format(0, "0.00")
             End If
 
             If chkPflegeV.Checked = False Then
-                txtPflegeV.Text = CStr(Format(0, "0.00"))
-                txtPflegeVAGA.Text = CStr(Format(0, "0.00"))
-                txtPflegeVGesamt.Text = CStr(Format(0, "0.00"))
+                txtPflegeV.Text = Format(0, "0.00")
+                txtPflegeVAGA.Text = Format(0, "0.00")
+                txtPflegeVGesamt.Text = Format(0, "0.00")
             End If
 
             If UnemploymentCheckBox.Checked = False Then
-                txtALU.Text = CStr(Format(0, "0.00"))
-                txtALUAGA.Text = CStr(Format(0, "0.00"))
-                txtALUGesamt.Text = CStr(Format(0, "0.00"))
+                txtALU.Text = Format(0, "0.00")
+                txtALUAGA.Text = Format(0, "0.00")
+                txtALUGesamt.Text = Format(0, "0.00")
             End If
 
             If chkKiGeld.Checked = False Then
@@ -699,41 +699,41 @@ Partial Public Class frmNettolohnab2010
 
             ' The special health contribution counts toward the employee deductions and the
             ' overall total, but not toward the employer sum.
-            txtSummeSV.Text = CStr(Format(
+            txtSummeSV.Text = Format(
                 txtRentenV.Text * 1 +
                 txtKrankenV.Text * 1 +
                 txtPflegeV.Text * 1 +
                 txtALU.Text * 1 +
                 txtKVSonderbeitrag.Text * 1,
-                                         "0.00"))
+                                         "0.00")
 
             'Ausgabe der Arbeitgeberanteile
-            txtSummeAGA.Text = CStr(Format(
+            txtSummeAGA.Text = Format(
                 txtRentenVAGA.Text * 1 +
                 txtALUAGA.Text * 1 +
                 txtKrankenVAGA.Text * 1 +
                 txtPflegeVAGA.Text * 1,
-                                          "0.00"))
+                                          "0.00")
 
-            txtSummeAGAN.Text = CStr(Format(
+            txtSummeAGAN.Text = Format(
                 txtRentenVGesamt.Text * 1 +
                 txtALUGesamt.Text * 1 +
                 txtKrankenVGesamt.Text * 1 +
                 txtKVSonderbeitrag.Text * 1 +
                 txtPflegeVGesamt.Text * 1,
-                                           "0.00"))
+                                           "0.00")
 
-            txtSummeAbzüge.Text = CStr(Format(txtSummeSteuer.Text * 1 + txtSummeSV.Text * 1, "0.00"))
+            txtSummeAbzüge.Text = Format(txtSummeSteuer.Text * 1 + txtSummeSV.Text * 1, "0.00")
 
             ' Net pay is gross pay plus child benefit minus taxes and employee contributions.
-            txtNettolohn.Text = CStr(Format(Bruttolohn * 1 + txtKindergeld.Text * 1 - txtSummeAbzüge.Text * 1, "0.00"))
+            txtNettolohn.Text = Format(Bruttolohn * 1 + txtKindergeld.Text * 1 - txtSummeAbzüge.Text * 1, "0.00")
 
             Dim gettxtnettozuschlagab2010 As Object = clMain.BETRAG(itxtNettozuschlag.Text)
 
             ' A net deduction is entered as a positive amount and subtracted from the payout.
             If rbNettoAbzug.Checked Then gettxtnettozuschlagab2010 = -gettxtnettozuschlagab2010
 
-            txtAuszahlung.Text = CStr(Format(txtNettolohn.Text * 1 + gettxtnettozuschlagab2010, "0.00"))
+            txtAuszahlung.Text = Format(txtNettolohn.Text * 1 + gettxtnettozuschlagab2010, "0.00")
 
             ' Percentages are shown only for a non-zero gross pay and a non-zero result, which
             ' avoids division by 0.
@@ -764,7 +764,7 @@ Partial Public Class frmNettolohnab2010
 
             ' Only a net supplement raises labour cost. A deduction is counted as 0 here.
             If gettxtnettozuschlagab2010 < 0 Then gettxtnettozuschlagab2010 = 0
-            txtLohnkosten.Text = CStr(Format(Bruttolohn * 1 + txtSummeAGA.Text * 1 + gettxtnettozuschlagab2010, "0.00"))
+            txtLohnkosten.Text = Format(Bruttolohn * 1 + txtSummeAGA.Text * 1 + gettxtnettozuschlagab2010, "0.00")
 
             'Vorsorgepauschale je Zeitraum
             If cbZeitraum.SelectedIndex = 0 Then
