@@ -1324,21 +1324,21 @@ Public Class clMain
             ' The nodes are read in order. If one is missing or not a number, the exception skips
             ' the rest, but the values already assigned stay overwritten. CDbl uses the current
             ' culture, so the decimal separator in the file must match it.
-            PensionAssessmentCeiling(MaxJahr, 0) = CDbl(xmlDoc.SelectSingleNode("//BBGRValt").InnerText) * 1
-            PensionAssessmentCeiling(MaxJahr, 1) = CDbl(xmlDoc.SelectSingleNode("//BBGRVneu").InnerText) * 1
-            BeitragssatzRV(MaxJahr) = CDbl(xmlDoc.SelectSingleNode("//RVSatz").InnerText) * 1
-            UnemploymentAssessmentCeiling(MaxJahr, 0) = CDbl(xmlDoc.SelectSingleNode("//BBGAValt").InnerText) * 1
-            UnemploymentAssessmentCeiling(MaxJahr, 1) = CDbl(xmlDoc.SelectSingleNode("//BBGAVneu").InnerText) * 1
-            BeitragssatzAV(MaxJahr) = CDbl(xmlDoc.SelectSingleNode("//AVSatz").InnerText) * 1
-            HealthAssessmentCeiling(MaxJahr, 0) = CDbl(xmlDoc.SelectSingleNode("//BBGKValt").InnerText) * 1
-            HealthAssessmentCeiling(MaxJahr, 1) = CDbl(xmlDoc.SelectSingleNode("//BBGKVneu").InnerText) * 1
-            BeitragssatzKV(MaxJahr) = CDbl(xmlDoc.SelectSingleNode("//KVSatz").InnerText) * 1
-            KVSonderbeitragSatz(MaxJahr) = CDbl(xmlDoc.SelectSingleNode("//KVSonderbeitrag").InnerText) * 1
-            CareAssessmentCeiling(MaxJahr, 0) = CDbl(xmlDoc.SelectSingleNode("//BBGPValt").InnerText) * 1
-            CareAssessmentCeiling(MaxJahr, 1) = CDbl(xmlDoc.SelectSingleNode("//BBGPVneu").InnerText) * 1
-            BeitragssatzPV(MaxJahr) = CDbl(xmlDoc.SelectSingleNode("//PVSatz1").InnerText) * 1
-            BeitragssatzPV2(MaxJahr) = CDbl(xmlDoc.SelectSingleNode("//PVSatz2").InnerText) * 1
-            Faktor(MaxJahr) = CDbl(xmlDoc.SelectSingleNode("//Gleitzonenfaktor").InnerText) * 1
+            PensionAssessmentCeiling(MaxJahr, 0) = CDbl(xmlDoc.SelectSingleNode("//BBGRValt").InnerText)
+            PensionAssessmentCeiling(MaxJahr, 1) = CDbl(xmlDoc.SelectSingleNode("//BBGRVneu").InnerText)
+            BeitragssatzRV(MaxJahr) = CDbl(xmlDoc.SelectSingleNode("//RVSatz").InnerText)
+            UnemploymentAssessmentCeiling(MaxJahr, 0) = CDbl(xmlDoc.SelectSingleNode("//BBGAValt").InnerText)
+            UnemploymentAssessmentCeiling(MaxJahr, 1) = CDbl(xmlDoc.SelectSingleNode("//BBGAVneu").InnerText)
+            BeitragssatzAV(MaxJahr) = CDbl(xmlDoc.SelectSingleNode("//AVSatz").InnerText)
+            HealthAssessmentCeiling(MaxJahr, 0) = CDbl(xmlDoc.SelectSingleNode("//BBGKValt").InnerText)
+            HealthAssessmentCeiling(MaxJahr, 1) = CDbl(xmlDoc.SelectSingleNode("//BBGKVneu").InnerText)
+            BeitragssatzKV(MaxJahr) = CDbl(xmlDoc.SelectSingleNode("//KVSatz").InnerText)
+            KVSonderbeitragSatz(MaxJahr) = CDbl(xmlDoc.SelectSingleNode("//KVSonderbeitrag").InnerText)
+            CareAssessmentCeiling(MaxJahr, 0) = CDbl(xmlDoc.SelectSingleNode("//BBGPValt").InnerText)
+            CareAssessmentCeiling(MaxJahr, 1) = CDbl(xmlDoc.SelectSingleNode("//BBGPVneu").InnerText)
+            BeitragssatzPV(MaxJahr) = CDbl(xmlDoc.SelectSingleNode("//PVSatz1").InnerText)
+            BeitragssatzPV2(MaxJahr) = CDbl(xmlDoc.SelectSingleNode("//PVSatz2").InnerText)
+            Faktor(MaxJahr) = CDbl(xmlDoc.SelectSingleNode("//Gleitzonenfaktor").InnerText)
         Catch e As DirectoryNotFoundException
             CreateDirectory(root)
             Reset = True
