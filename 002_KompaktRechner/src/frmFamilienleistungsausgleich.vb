@@ -21,17 +21,17 @@ Public Class frmFamilienleistungsausgleich
             txtKinderFBMonatH.Text = KinderFB(JAHR) / 2
             ' Annual amounts are parsed back from the monthly text boxes, so those boxes must be
             ' filled first. For example, a monthly amount of 100 over 6 months gives 600.
-            txtKinderFBVZG.Text = CDbl(txtKinderFBMonatG.Text) * 1 * CDbl(sbKinderFBMonateG.Value)
-            txtKinderFBVZH.Text = CDbl(txtKinderFBMonatH.Text) * 1 * CDbl(sbKinderFBMonateH.Value)
+            txtKinderFBVZG.Text = CDbl(txtKinderFBMonatG.Text) * CDbl(sbKinderFBMonateG.Value)
+            txtKinderFBVZH.Text = CDbl(txtKinderFBMonatH.Text) * CDbl(sbKinderFBMonateH.Value)
             ' The total is the full plus the half row. For example, 6 months at 100 plus 6 months
             ' at 50 gives 600 + 300 = 900.
-            txtKinderFBVZGesamt.Text = CDbl(txtKinderFBVZG.Text) * 1 + CDbl(txtKinderFBVZH.Text) * 1
+            txtKinderFBVZGesamt.Text = CDbl(txtKinderFBVZG.Text) + CDbl(txtKinderFBVZH.Text)
 
             txtBetreuFBMonatG.Text = BetreuFB(JAHR)
             txtBetreuFBMonatH.Text = BetreuFB(JAHR) / 2
-            txtBetreuFBVZG.Text = CDbl(txtBetreuFBMonatG.Text) * 1 * CDbl(sbBetreuFBMonateG.Value)
-            txtBetreuFBVZH.Text = CDbl(txtBetreuFBMonatH.Text) * 1 * CDbl(sbBetreuFBMonateH.Value)
-            txtBetreuFBVZGesamt.Text = CDbl(txtBetreuFBVZG.Text) * 1 + CDbl(txtBetreuFBVZH.Text) * 1
+            txtBetreuFBVZG.Text = CDbl(txtBetreuFBMonatG.Text) * CDbl(sbBetreuFBMonateG.Value)
+            txtBetreuFBVZH.Text = CDbl(txtBetreuFBMonatH.Text) * CDbl(sbBetreuFBMonateH.Value)
+            txtBetreuFBVZGesamt.Text = CDbl(txtBetreuFBVZG.Text) + CDbl(txtBetreuFBVZH.Text)
 
             ' This must run after both totals above are set, because it reads their text.
             txtSummeKinderFBBetreuFB.Text = BETRAG(txtKinderFBVZGesamt.Text) + BETRAG(txtBetreuFBVZGesamt.Text)
@@ -40,13 +40,13 @@ Public Class frmFamilienleistungsausgleich
             txtKiGeldMonat3.Text = Kindergeld3(JAHR)
             txtKiGeldMonat4.Text = Kindergeld4(JAHR)
 
-            txtKiGeldVZ1.Text = CDbl(txtKiGeldMonat1.Text) * 1 * CDbl(sbKiGeldMonate1.Value)
-            txtKiGeldVZ2.Text = CDbl(txtKiGeldMonat2.Text) * 1 * CDbl(sbKiGeldMonate2.Value)
-            txtKiGeldVZ3.Text = CDbl(txtKiGeldMonat3.Text) * 1 * CDbl(sbKiGeldMonate3.Value)
-            txtKiGeldVZ4.Text = CDbl(txtKiGeldMonat4.Text) * 1 * CDbl(sbKiGeldMonate4.Value)
+            txtKiGeldVZ1.Text = CDbl(txtKiGeldMonat1.Text) * CDbl(sbKiGeldMonate1.Value)
+            txtKiGeldVZ2.Text = CDbl(txtKiGeldMonat2.Text) * CDbl(sbKiGeldMonate2.Value)
+            txtKiGeldVZ3.Text = CDbl(txtKiGeldMonat3.Text) * CDbl(sbKiGeldMonate3.Value)
+            txtKiGeldVZ4.Text = CDbl(txtKiGeldMonat4.Text) * CDbl(sbKiGeldMonate4.Value)
             ' Row 4 stands for the fourth and any further child. Its month count may go beyond 12
             ' (the designer allows up to 324), while rows 1 to 3 are capped at 12.
-            txtKiGeldVZGesamt.Text = CDbl(txtKiGeldVZ1.Text) * 1 + CDbl(txtKiGeldVZ2.Text) * 1 + CDbl(txtKiGeldVZ3.Text) * 1 + CDbl(txtKiGeldVZ4.Text) * 1
+            txtKiGeldVZGesamt.Text = CDbl(txtKiGeldVZ1.Text) + CDbl(txtKiGeldVZ2.Text) + CDbl(txtKiGeldVZ3.Text) + CDbl(txtKiGeldVZ4.Text)
 
             txtEigenverdienstgrenze.Text = Eigenverdienst(JAHR)
         Catch ex As Exception

@@ -52,11 +52,11 @@ Partial Public Class frmGratifikation
 
         ' The half rate is rounded to cents here and doubled below, so each total is always twice
         ' a rounded half. The special KV rate uses /100, is not doubled and is not split.
-        txtRentenVGesamt.Text = Format(CDbl(txtBemGRV.Text) * 1 * (CDbl(txtBSatzRV.Text) * 1) / 200, "0.00")
-        txtALUGesamt.Text = Format(CDbl(txtBemGAV.Text) * 1 * (CDbl(txtBSatzAV.Text) * 1) / 200, "0.00")
-        txtKrankenVGesamt.Text = Format(CDbl(txtBemGKV.Text) * 1 * (CDbl(txtBSatzKV.Text) * 1) / 200, "0.00")
-        txtPflegeVGesamt.Text = Format(CDbl(txtBemGPV.Text) * 1 * (CDbl(txtBSatzPV.Text) * 1) / 200, "0.00")
-        txtKVSonderbeitragGesamt.Text = Format(CDbl(txtBemGKV.Text) * 1 * CDbl(txtKVSonderbeitragSatz.Text) * 1 / 100, "0.00")
+        txtRentenVGesamt.Text = Format(CDbl(txtBemGRV.Text) * CDbl(txtBSatzRV.Text) / 200, "0.00")
+        txtALUGesamt.Text = Format(CDbl(txtBemGAV.Text) * CDbl(txtBSatzAV.Text) / 200, "0.00")
+        txtKrankenVGesamt.Text = Format(CDbl(txtBemGKV.Text) * CDbl(txtBSatzKV.Text) / 200, "0.00")
+        txtPflegeVGesamt.Text = Format(CDbl(txtBemGPV.Text) * CDbl(txtBSatzPV.Text) / 200, "0.00")
+        txtKVSonderbeitragGesamt.Text = Format(CDbl(txtBemGKV.Text) * CDbl(txtKVSonderbeitragSatz.Text) / 100, "0.00")
 
         txtRentenVGesamt.Text = Format(CDbl(txtRentenVGesamt.Text) * 2, "0.00")
         txtALUGesamt.Text = Format(CDbl(txtALUGesamt.Text) * 2, "0.00")
@@ -104,11 +104,11 @@ Partial Public Class frmGratifikation
         txtBemGKV.Text = Format(lngBmgGleitzone, "0.00")
         txtBemGPV.Text = Format(lngBmgGleitzone, "0.00")
 
-        txtRentenVGesamt.Text = Format(CDbl(txtBemGRV.Text) * 1 * (CDbl(txtBSatzRV.Text) * 1) / 200, "0.00")
-        txtALUGesamt.Text = Format(CDbl(txtBemGAV.Text) * 1 * (CDbl(txtBSatzAV.Text) * 1) / 200, "0.00")
-        txtKrankenVGesamt.Text = Format(CDbl(txtBemGKV.Text) * 1 * (CDbl(txtBSatzKV.Text) * 1) / 200, "0.00")
-        txtPflegeVGesamt.Text = Format(CDbl(txtBemGPV.Text) * 1 * (CDbl(txtBSatzPV.Text) * 1) / 200, "0.00")
-        txtKVSonderbeitragGesamt.Text = Format(CDbl(txtBemGKV.Text) * 1 * CDbl(txtKVSonderbeitragSatz.Text) * 1 / 100, "0.00")
+        txtRentenVGesamt.Text = Format(CDbl(txtBemGRV.Text) * CDbl(txtBSatzRV.Text) / 200, "0.00")
+        txtALUGesamt.Text = Format(CDbl(txtBemGAV.Text) * CDbl(txtBSatzAV.Text) / 200, "0.00")
+        txtKrankenVGesamt.Text = Format(CDbl(txtBemGKV.Text) * CDbl(txtBSatzKV.Text) / 200, "0.00")
+        txtPflegeVGesamt.Text = Format(CDbl(txtBemGPV.Text) * CDbl(txtBSatzPV.Text) / 200, "0.00")
+        txtKVSonderbeitragGesamt.Text = Format(CDbl(txtBemGKV.Text) * CDbl(txtKVSonderbeitragSatz.Text) / 100, "0.00")
 
         txtRentenVGesamt.Text = Format(CDbl(txtRentenVGesamt.Text) * 2, "0.00")
         txtALUGesamt.Text = Format(CDbl(txtALUGesamt.Text) * 2, "0.00")
@@ -130,11 +130,11 @@ Partial Public Class frmGratifikation
         ' The employee share is the total minus the employer share already in the AGA field, so
         ' that field must be filled first. The special KV contribution goes wholly to the
         ' employee.
-        txtRentenV.Text = Format(CDbl(txtRentenVGesamt.Text) * 1 - CDbl(txtRentenVAGA.Text) * 1, "0.00")
-        txtALU.Text = Format(CDbl(txtALUGesamt.Text) * 1 - CDbl(txtALUAGA.Text) * 1, "0.00")
-        txtKrankenV.Text = Format(CDbl(txtKrankenVGesamt.Text) * 1 - CDbl(txtKrankenVAGA.Text) * 1, "0.00")
-        txtPflegeV.Text = Format(CDbl(txtPflegeVGesamt.Text) * 1 - CDbl(txtPflegeVAGA.Text) * 1, "0.00")
-        txtKVSonderbeitrag.Text = Format(CDbl(txtKVSonderbeitragGesamt.Text) * 1, "0.00")
+        txtRentenV.Text = Format(CDbl(txtRentenVGesamt.Text) - CDbl(txtRentenVAGA.Text), "0.00")
+        txtALU.Text = Format(CDbl(txtALUGesamt.Text) - CDbl(txtALUAGA.Text), "0.00")
+        txtKrankenV.Text = Format(CDbl(txtKrankenVGesamt.Text) - CDbl(txtKrankenVAGA.Text), "0.00")
+        txtPflegeV.Text = Format(CDbl(txtPflegeVGesamt.Text) - CDbl(txtPflegeVAGA.Text), "0.00")
+        txtKVSonderbeitrag.Text = Format(CDbl(txtKVSonderbeitragGesamt.Text), "0.00")
     End Sub
 
     Private Sub upGleitzone()
@@ -165,11 +165,11 @@ Partial Public Class frmGratifikation
         txtBemGKV.Text = Format(lngBmgGleitzone, "0.00")
         txtBemGPV.Text = Format(lngBmgGleitzone, "0.00")
 
-        txtRentenVGesamt.Text = Format(CDbl(txtBemGRV.Text) * 1 * (CDbl(txtBSatzRV.Text) * 1) / 200, "0.00")
-        txtALUGesamt.Text = Format(CDbl(txtBemGAV.Text) * 1 * (CDbl(txtBSatzAV.Text) * 1) / 200, "0.00")
-        txtKrankenVGesamt.Text = Format(CDbl(txtBemGKV.Text) * 1 * (CDbl(txtBSatzKV.Text) * 1) / 200, "0.00")
-        txtPflegeVGesamt.Text = Format(CDbl(txtBemGPV.Text) * 1 * (CDbl(txtBSatzPV.Text) * 1) / 200, "0.00")
-        txtKVSonderbeitragGesamt.Text = Format(CDbl(txtBemGKV.Text) * 1 * CDbl(txtKVSonderbeitragSatz.Text) * 1 / 100, "0.00")
+        txtRentenVGesamt.Text = Format(CDbl(txtBemGRV.Text) * CDbl(txtBSatzRV.Text) / 200, "0.00")
+        txtALUGesamt.Text = Format(CDbl(txtBemGAV.Text) * CDbl(txtBSatzAV.Text) / 200, "0.00")
+        txtKrankenVGesamt.Text = Format(CDbl(txtBemGKV.Text) * CDbl(txtBSatzKV.Text) / 200, "0.00")
+        txtPflegeVGesamt.Text = Format(CDbl(txtBemGPV.Text) * CDbl(txtBSatzPV.Text) / 200, "0.00")
+        txtKVSonderbeitragGesamt.Text = Format(CDbl(txtBemGKV.Text) * CDbl(txtKVSonderbeitragSatz.Text) / 100, "0.00")
 
         txtRentenVGesamt.Text = Format(CDbl(txtRentenVGesamt.Text) * 2, "0.00")
         txtALUGesamt.Text = Format(CDbl(txtALUGesamt.Text) * 2, "0.00")
@@ -211,11 +211,11 @@ Partial Public Class frmGratifikation
         txtBemGKV.Text = Format(lngBmgGleitzone, "0.00")
         txtBemGPV.Text = Format(lngBmgGleitzone, "0.00")
 
-        txtRentenVGesamt.Text = Format(CDbl(txtBemGRV.Text) * 1 * (CDbl(txtBSatzRV.Text) * 1) / 200, "0.00")
-        txtALUGesamt.Text = Format(CDbl(txtBemGAV.Text) * 1 * (CDbl(txtBSatzAV.Text) * 1) / 200, "0.00")
-        txtKrankenVGesamt.Text = Format(CDbl(txtBemGKV.Text) * 1 * (CDbl(txtBSatzKV.Text) * 1) / 200, "0.00")
-        txtPflegeVGesamt.Text = Format(CDbl(txtBemGPV.Text) * 1 * (CDbl(txtBSatzPV.Text) * 1) / 200, "0.00")
-        txtKVSonderbeitragGesamt.Text = Format(CDbl(txtBemGKV.Text) * 1 * CDbl(txtKVSonderbeitragSatz.Text) * 1 / 100, "0.00")
+        txtRentenVGesamt.Text = Format(CDbl(txtBemGRV.Text) * CDbl(txtBSatzRV.Text) / 200, "0.00")
+        txtALUGesamt.Text = Format(CDbl(txtBemGAV.Text) * CDbl(txtBSatzAV.Text) / 200, "0.00")
+        txtKrankenVGesamt.Text = Format(CDbl(txtBemGKV.Text) * CDbl(txtBSatzKV.Text) / 200, "0.00")
+        txtPflegeVGesamt.Text = Format(CDbl(txtBemGPV.Text) * CDbl(txtBSatzPV.Text) / 200, "0.00")
+        txtKVSonderbeitragGesamt.Text = Format(CDbl(txtBemGKV.Text) * CDbl(txtKVSonderbeitragSatz.Text) / 100, "0.00")
 
         txtRentenVGesamt.Text = Format(CDbl(txtRentenVGesamt.Text) * 2, "0.00")
         txtALUGesamt.Text = Format(CDbl(txtALUGesamt.Text) * 2, "0.00")
@@ -234,11 +234,11 @@ Partial Public Class frmGratifikation
         txtPflegeVGesamt.Text = Format(lngP2 - lngP1, "0.00")
         txtKVSonderbeitragGesamt.Text = Format(lngKV2 - lngKV1, "0.00")
 
-        txtRentenV.Text = Format(CDbl(txtRentenVGesamt.Text) * 1 - CDbl(txtRentenVAGA.Text) * 1, "0.00")
-        txtALU.Text = Format(CDbl(txtALUGesamt.Text) * 1 - CDbl(txtALUAGA.Text) * 1, "0.00")
-        txtKrankenV.Text = Format(CDbl(txtKrankenVGesamt.Text) * 1 - CDbl(txtKrankenVAGA.Text) * 1, "0.00")
-        txtPflegeV.Text = Format(CDbl(txtPflegeVGesamt.Text) * 1 - CDbl(txtPflegeVAGA.Text) * 1, "0.00")
-        txtKVSonderbeitrag.Text = Format(CDbl(txtKVSonderbeitragGesamt.Text) * 1, "0.00")
+        txtRentenV.Text = Format(CDbl(txtRentenVGesamt.Text) - CDbl(txtRentenVAGA.Text), "0.00")
+        txtALU.Text = Format(CDbl(txtALUGesamt.Text) - CDbl(txtALUAGA.Text), "0.00")
+        txtKrankenV.Text = Format(CDbl(txtKrankenVGesamt.Text) - CDbl(txtKrankenVAGA.Text), "0.00")
+        txtPflegeV.Text = Format(CDbl(txtPflegeVGesamt.Text) - CDbl(txtPflegeVAGA.Text), "0.00")
+        txtKVSonderbeitrag.Text = Format(CDbl(txtKVSonderbeitragGesamt.Text), "0.00")
     End Sub
 
     Private Sub upVonNetto()

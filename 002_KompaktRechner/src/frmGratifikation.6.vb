@@ -159,7 +159,7 @@ Partial Public Class frmGratifikation
             ' The employee figure is health insurance plus the KV special contribution, e.g. 80.00
             ' + 9.00 prints 89.00. CDbl needs both text boxes to hold numbers whenever the box is
             ' checked.
-            e.Graphics.DrawString(Space(55) & pEuro(CStr(CDbl(txtKrankenV.Text) * 1 + CDbl(txtKVSonderbeitrag.Text) * 1)) & Space(15) & pEuro(txtKrankenVAGA.Text) & Space(8) & pEuro(txtKrankenVGesamt.Text), Drucken.Normal, Brushes.Black, rPos, Drucken.Style2)
+            e.Graphics.DrawString(Space(55) & pEuro(CStr(CDbl(txtKrankenV.Text) + CDbl(txtKVSonderbeitrag.Text))) & Space(15) & pEuro(txtKrankenVAGA.Text) & Space(8) & pEuro(txtKrankenVGesamt.Text), Drucken.Normal, Brushes.Black, rPos, Drucken.Style2)
         Else
             e.Graphics.DrawString(Space(70) & "deaktiviert", Drucken.Normal, Brushes.Black, rPos, Drucken.Style2)
         End If

@@ -304,7 +304,7 @@ Partial Public Class frmLohnsteuer
             ' The total is parsed back from the text boxes, so it adds the amounts already rounded
             ' to two decimals. The literal "0,00" and Format output must parse under the current
             ' culture's decimal separator.
-            txtGesamt.Text = Format((CDbl(txtLohnsteuer.Text) * (1)) + (CDbl(txtSolZ.Text) * 1) + (CDbl(txtKiSt.Text) * 1), "0.00")
+            txtGesamt.Text = Format(CDbl(txtLohnsteuer.Text) + CDbl(txtSolZ.Text) + CDbl(txtKiSt.Text), "0.00")
 
             If GrossWage = 0 Then         'Faktor als Absolutzahl
                 txtDurchschnitt.Text = "0,0000"
@@ -319,7 +319,7 @@ Partial Public Class frmLohnsteuer
             Dim STTX = 0 'Pauschalierung intern auf Ganze Zahl
             ' The tax for the entered wage is kept here, before the wage is raised, so the
             ' difference further down measures only the effect of the added amount.
-            Dim MIST As Object = CDbl(txtGesamt.Text) * (1) 'bisherige Steuer
+            Dim MIST As Object = CDbl(txtGesamt.Text) 'bisherige Steuer
             PayPeriod = cbZeitraum.SelectedIndex + 1  'Zeitraum auswerten
 
             If JAHR <= 2001 Then

@@ -41,10 +41,10 @@ Partial Public Class frmNettolohn
         txtBemGKV.Text = Format$(Brutto, "0.00")
         txtBemGPV.Text = Format$(Brutto, "0.00")
         ' Minijob
-        txtRentenVGesamt.Text = Format$(CDbl(txtBemGRV.Text) * 1 * (CDbl(txtBSatzRV.Text) * 1) / 200, "0.00")
-        txtALUGesamt.Text = Format$(CDbl(txtBemGAV.Text) * 1 * (CDbl(txtBSatzAV.Text) * 1) / 200, "0.00")
-        txtKrankenVGesamt.Text = Format$(CDbl(txtBemGKV.Text) * 1 * (CDbl(txtBSatzKV.Text) * 1) / 200, "0.00")
-        txtPflegeVGesamt.Text = Format$(CDbl(txtBemGPV.Text) * 1 * (CDbl(txtBSatzPV.Text) * 1) / 200, "0.00")
+        txtRentenVGesamt.Text = Format$(CDbl(txtBemGRV.Text) * CDbl(txtBSatzRV.Text) / 200, "0.00")
+        txtALUGesamt.Text = Format$(CDbl(txtBemGAV.Text) * CDbl(txtBSatzAV.Text) / 200, "0.00")
+        txtKrankenVGesamt.Text = Format$(CDbl(txtBemGKV.Text) * CDbl(txtBSatzKV.Text) / 200, "0.00")
+        txtPflegeVGesamt.Text = Format$(CDbl(txtBemGPV.Text) * CDbl(txtBSatzPV.Text) / 200, "0.00")
         ' Gesamtbeitrag
         txtRentenVGesamt.Text = Format$(CDbl(txtRentenVGesamt.Text) * 2, "0.00")
         txtALUGesamt.Text = Format$(CDbl(txtALUGesamt.Text) * 2, "0.00")
@@ -53,10 +53,10 @@ Partial Public Class frmNettolohn
         ' The employee share is the total minus the employer share already in the ...AGA fields.
         ' Those fields must be filled before this runs, and each CDbl throws if its text is empty
         ' or not a number.
-        txtRentenV.Text = Format$(CDbl(txtRentenVGesamt.Text) * 1 - CDbl(txtRentenVAGA.Text) * 1, "0.00")
-        txtALU.Text = Format$(CDbl(txtALUGesamt.Text) * 1 - CDbl(txtALUAGA.Text) * 1, "0.00")
-        txtKrankenV.Text = Format$(CDbl(txtKrankenVGesamt.Text) * 1 - CDbl(txtKrankenVAGA.Text) * 1, "0.00")
-        txtPflegeV.Text = Format$(CDbl(txtPflegeVGesamt.Text) * 1 - CDbl(txtPflegeVAGA.Text) * 1, "0.00")
+        txtRentenV.Text = Format$(CDbl(txtRentenVGesamt.Text) - CDbl(txtRentenVAGA.Text), "0.00")
+        txtALU.Text = Format$(CDbl(txtALUGesamt.Text) - CDbl(txtALUAGA.Text), "0.00")
+        txtKrankenV.Text = Format$(CDbl(txtKrankenVGesamt.Text) - CDbl(txtKrankenVAGA.Text), "0.00")
+        txtPflegeV.Text = Format$(CDbl(txtPflegeVGesamt.Text) - CDbl(txtPflegeVAGA.Text), "0.00")
         itxtAndDV.Enabled = False
     End Sub
 
@@ -68,7 +68,7 @@ Partial Public Class frmNettolohn
         If sbJahr.Value = 2005 And cbZeitraum.SelectedIndex = 0 Then txtKVSonderbeitragSatz.Text = 0.45
         ' The percentage applies to the health insurance base, so txtBemGKV must already hold the
         ' current base. Example: base 2000 at 0.90 gives 18.00.
-        txtKVSonderbeitrag.Text = Format$(CDbl(txtBemGKV.Text) * 1 * CDbl(txtKVSonderbeitragSatz.Text) * 1 / 100, "0.00")
+        txtKVSonderbeitrag.Text = Format$(CDbl(txtBemGKV.Text) * CDbl(txtKVSonderbeitragSatz.Text) / 100, "0.00")
         txtKVSonderbeitragGesamt.Text = txtKVSonderbeitrag.Text
     End Sub
     Private Sub BruttoAusgabe()

@@ -338,16 +338,16 @@ Partial Public Class frmPfändung
                    SockelbetragPf(Jahr, _periodIndex) + (_hasDependants * Erhöhungsbetrag1Pf(Jahr, _periodIndex)) + _
                   (_extraDependants * Erhöhungsbetrag2Pf(Jahr, _periodIndex)), "0.00")
 
-            txtAbs1.Text = Format((CDbl(txtFreibetrag1.Text) * 1), "0.00")
+            txtAbs1.Text = Format(CDbl(txtFreibetrag1.Text), "0.00")
             txtNetto.Text = Format(Einkommen, "0.00")
             txtHöchstbetrag.Text = Format(HöchstbetragPf(Jahr * 1, _periodIndex), "0.00")
 
             ' Everything above HöchstbetragPf is seizable in full. Below the cap the difference is
             ' negative and is clamped to 0.
-            txtVoll.Text = Format((CDbl(txtNetto.Text) * 1) - (CDbl(txtHöchstbetrag.Text) * 1), "0.00")
-            If CDbl(txtVoll.Text) * 1 < 0 Then txtVoll.Text = Format(0, "0.00")
+            txtVoll.Text = Format(CDbl(txtNetto.Text) - CDbl(txtHöchstbetrag.Text), "0.00")
+            If CDbl(txtVoll.Text) < 0 Then txtVoll.Text = Format(0, "0.00")
 
-            If CDbl(txtNetto.Text) * 1 <= CDbl(txtHöchstbetrag.Text) * 1 Then
+            If CDbl(txtNetto.Text) <= CDbl(txtHöchstbetrag.Text) Then
                 ' Income up to the cap is rounded down to a whole step of SprungPf. With a step of
                 ' 10, 1234.56 becomes 1230.00 and the 4.56 remainder goes to txtAbrundBetrag,
                 ' which counts as unseizable.
@@ -360,11 +360,11 @@ Partial Public Class frmPfändung
                 txtAbrundBetrag.Text = Format(CDbl(txtHöchstbetrag.Text) - CDbl(txtRund.Text), "0.00")
             End If
 
-            txtFreibetrag1.Text = Format((CDbl(txtFreibetrag1.Text) * 1), "0.00")
-            txtAbs1.Text = Format((CDbl(txtAbs1.Text) * 1), "0.00")
+            txtFreibetrag1.Text = Format(CDbl(txtFreibetrag1.Text), "0.00")
+            txtAbs1.Text = Format(CDbl(txtAbs1.Text), "0.00")
             ' Surplus over the protected base amount. It is never below 0, so a low income yields
             ' no tenths at all.
-            txtÜberbetrag.Text = Format((CDbl(txtRund.Text) * 1) - (CDbl(txtAbs1.Text) * 1), "0.00")
+            txtÜberbetrag.Text = Format(CDbl(txtRund.Text) - CDbl(txtAbs1.Text), "0.00")
             If CDbl(txtÜberbetrag.Text) < 0 Then txtÜberbetrag.Text = Format(0, "0.00")
 
             ' Tenths of the surplus that stay protected: 3 with no dependants, 5 with one, up to 9
@@ -376,11 +376,11 @@ Partial Public Class frmPfändung
 
             upPatch()
 
-            txtZehntelPfändbar.Text = Format(CDbl(txtÜberbetrag.Text) * 1 - CDbl(txtFreibetrag2.Text) * 1, "0.00")
+            txtZehntelPfändbar.Text = Format(CDbl(txtÜberbetrag.Text) - CDbl(txtFreibetrag2.Text), "0.00")
             ' Unseizable is the base amount plus the protected tenths plus the rounding remainder.
             ' Seizable is the part above the cap plus the other tenths.
-            txtSummeUnpfändbar.Text = Format(CDbl(txtFreibetrag1.Text) * 1 + CDbl(txtFreibetrag2.Text) * 1 + CDbl(txtAbrundBetrag.Text) * 1, "0.00")
-            txtSummePfändbar.Text = Format(CDbl(txtVoll.Text) * 1 + CDbl(txtZehntelPfändbar.Text) * 1, "0.00")
+            txtSummeUnpfändbar.Text = Format(CDbl(txtFreibetrag1.Text) + CDbl(txtFreibetrag2.Text) + CDbl(txtAbrundBetrag.Text), "0.00")
+            txtSummePfändbar.Text = Format(CDbl(txtVoll.Text) + CDbl(txtZehntelPfändbar.Text), "0.00")
         Catch ex As Exception
             txtSummePfändbar.Text = String.Empty
         End Try
