@@ -139,19 +139,18 @@ Partial Public Class frmMutterschaftslohn
             txtPVTag.Text = Format((PVB / 30), "0.00")
             txtPVTage.Text = Format((PVB / 30) * tKurzarbeit, "0.00")
             ' Totals re-parse the already formatted figures, so they add the rounded two-decimal
-            ' values as displayed. Format and CDbl both use the current culture. The factor 100 /
-            ' 100 is 1.
-            txtAnteilGesamtMonat.Text = Format((CDbl(txtRVMonat.Text) * (100 / 100) + CDbl(txtAVMonat.Text) * (100 / 100) + CDbl(txtKVMonat.Text) * (100 / 100) + CDbl(txtPVMonat.Text) * (100 / 100)), "0.00")
-            txtAnteilGesamtWoche.Text = Format((CDbl(txtRVWoche.Text) * (100 / 100) + CDbl(txtAVWoche.Text) * (100 / 100) + CDbl(txtKVWoche.Text) * (100 / 100) + CDbl(txtPVWoche.Text) * (100 / 100)), "0.00")
-            txtAnteilGesamtTag.Text = Format((CDbl(txtRVTag.Text) * (100 / 100) + CDbl(txtAVTag.Text) * (100 / 100) + CDbl(txtKVTag.Text) * (100 / 100) + CDbl(txtPVTag.Text) * (100 / 100)), "0.00")
-            txtAnteilGesamtTage.Text = Format((CDbl(txtRVTage.Text) * (100 / 100) + CDbl(txtAVTage.Text) * (100 / 100) + CDbl(txtKVTage.Text) * (100 / 100) + CDbl(txtPVTage.Text) * (100 / 100)), "0.00")
+            ' values as displayed. Format and CDbl both use the current culture.
+            txtAnteilGesamtMonat.Text = Format((CDbl(txtRVMonat.Text) + CDbl(txtAVMonat.Text) + CDbl(txtKVMonat.Text) + CDbl(txtPVMonat.Text)), "0.00")
+            txtAnteilGesamtWoche.Text = Format((CDbl(txtRVWoche.Text) + CDbl(txtAVWoche.Text) + CDbl(txtKVWoche.Text) + CDbl(txtPVWoche.Text)), "0.00")
+            txtAnteilGesamtTag.Text = Format((CDbl(txtRVTag.Text) + CDbl(txtAVTag.Text) + CDbl(txtKVTag.Text) + CDbl(txtPVTag.Text)), "0.00")
+            txtAnteilGesamtTage.Text = Format((CDbl(txtRVTage.Text) + CDbl(txtAVTage.Text) + CDbl(txtKVTage.Text) + CDbl(txtPVTage.Text)), "0.00")
 
             ' The refund is the protected pay plus the employer's total shares, again taken from
             ' the displayed text.
-            txtU2Monat.Text = Format((CDbl(txtMutterschaftslohnMonat.Text) * (100 / 100) + CDbl(txtAnteilGesamtMonat.Text) * (100 / 100)), "0.00")
-            txtU2Woche.Text = Format((CDbl(txtMutterschaftslohnWoche.Text) * (100 / 100) + CDbl(txtAnteilGesamtWoche.Text) * (100 / 100)), "0.00")
-            txtU2Tag.Text = Format((CDbl(txtMutterschaftslohnTag.Text) * (100 / 100) + CDbl(txtAnteilGesamtTag.Text) * (100 / 100)), "0.00")
-            txtU2Tage.Text = Format((CDbl(txtMutterschaftslohnTage.Text) * (100 / 100) + CDbl(txtAnteilGesamtTage.Text) * (100 / 100)), "0.00")
+            txtU2Monat.Text = Format((CDbl(txtMutterschaftslohnMonat.Text) + CDbl(txtAnteilGesamtMonat.Text)), "0.00")
+            txtU2Woche.Text = Format((CDbl(txtMutterschaftslohnWoche.Text) + CDbl(txtAnteilGesamtWoche.Text)), "0.00")
+            txtU2Tag.Text = Format((CDbl(txtMutterschaftslohnTag.Text) + CDbl(txtAnteilGesamtTag.Text)), "0.00")
+            txtU2Tage.Text = Format((CDbl(txtMutterschaftslohnTage.Text) + CDbl(txtAnteilGesamtTage.Text)), "0.00")
 
         Catch ex As Exception
         End Try
