@@ -146,21 +146,21 @@ Partial Public Class frmEinkommensteuervor96
         _income = _income / Splitt
         ERWERB = _income
         ZoneTableValue = 0
-        If sbJahr.Value * 1 = 1993 Then Call ComputeBracket1993()
-        If sbJahr.Value * 1 = 1994 Then Call ApplyTariff1994()
-        If sbJahr.Value * 1 = 1995 Then Call ApplyTariff1995()
+        If sbJahr.Value = 1993 Then Call ComputeBracket1993()
+        If sbJahr.Value = 1994 Then Call ApplyTariff1994()
+        If sbJahr.Value = 1995 Then Call ApplyTariff1995()
         ' The value is set to 0 above, so years outside 1993 to 1995 keep 0 here. For those years
         ' it is doubled like the tax.
         ZoneTableValue = ZoneTableValue * Splitt
-        If sbJahr.Value * 1 >= 1981 And sbJahr.Value * 1 <= 2001 Then Sprung = 54
-        If sbJahr.Value * 1 <= 1980 Then
+        If sbJahr.Value >= 1981 And sbJahr.Value <= 2001 Then Sprung = 54
+        If sbJahr.Value <= 1980 Then
             ' Up to 1980 the step width depends on the halved income: 30 below 48000 and 60 from
             ' 48000 on.
             If _income < 48000 Then Sprung = 30 Else Sprung = 60
         End If
-        If (sbJahr.Value * 1 = 2002) Or (sbJahr.Value * 1 = 2003) Then Sprung = 36
+        If (sbJahr.Value = 2002) Or (sbJahr.Value = 2003) Then Sprung = 36
         ' From 2004 there is no table step. A width of 1 only drops the fractional part.
-        If sbJahr.Value * 1 >= 2004 Then Sprung = 1
+        If sbJahr.Value >= 2004 Then Sprung = 1
 
         ' Rounds the halved income down to the start of its table step, so every income in one
         ' step gets the same tax. Example for 2001, single, 50000: Int(50000 / 54) * 54 = 49950,
@@ -173,9 +173,9 @@ Partial Public Class frmEinkommensteuervor96
         ' For 2001 to 2003 the tax is computed at the middle of the step: 27 is half of the 54
         ' step and 18 is half of the 36 step. Von and Bis are already set, so they still show the
         ' ends of the step.
-        If sbJahr.Value * 1 = 2001 Then _income = _income + 27
-        If sbJahr.Value * 1 = 2002 Then _income = _income + 18
-        If sbJahr.Value * 1 = 2003 Then _income = _income + 18
+        If sbJahr.Value = 2001 Then _income = _income + 27
+        If sbJahr.Value = 2002 Then _income = _income + 18
+        If sbJahr.Value = 2003 Then _income = _income + 18
         Call Weiche()
         _incomeTax = _incomeTax * Splitt
         Dim Einkommen As Object = itxtEinkommen.Text
@@ -188,7 +188,7 @@ Partial Public Class frmEinkommensteuervor96
             Von = 0
             ' With no tax, the range shown runs from 0 to just below the allowance, doubled for
             ' joint assessment.
-            Bis = (Splitt * StartzvEK(sbJahr.Value * 1)) - 1
+            Bis = (Splitt * StartzvEK(sbJahr.Value)) - 1
         End If
     End Sub
     ''' <summary>
@@ -205,29 +205,29 @@ Partial Public Class frmEinkommensteuervor96
         If sbJahr.Value = 2014 Then Call UPTAB2014()
         If sbJahr.Value = 2013 Then Call UPTAB2013()
         If sbJahr.Value = 2012 Then Call UPTAB2010()
-        If sbJahr.Value * 1 = 2011 Then Call UPTAB2010()
-        If sbJahr.Value * 1 = 2010 Then Call UPTAB2010()
-        If sbJahr.Value * 1 = 2009 Then Call UPTAB2009()
-        If sbJahr.Value * 1 = 2008 Then Call UPTAB2007()
-        If sbJahr.Value * 1 = 2007 Then Call UPTAB2007()
-        If sbJahr.Value * 1 = 2006 Then Call UPTAB2005()
-        If sbJahr.Value * 1 = 2005 Then Call UPTAB2005()
-        If sbJahr.Value * 1 = 2004 Then Call UPTAB2004()
-        If sbJahr.Value * 1 = 2002 Or sbJahr.Value * 1 = 2003 Then Call UPTAB2002()
-        If sbJahr.Value * 1 = 2001 Then Call upTAB2001()
-        If sbJahr.Value * 1 = 2000 Then Call UPTAB2000()
-        If sbJahr.Value * 1 = 1999 Then Call UPTAB99()
-        If sbJahr.Value * 1 = 1998 Then Call UPTAB98()
-        If sbJahr.Value * 1 = 1996 Or sbJahr.Value * 1 = 1997 Then Call UPTAB96()
-        If sbJahr.Value * 1 >= 1990 And sbJahr.Value * 1 <= 1995 Then Call UPTAB90()
-        If sbJahr.Value * 1 = 1988 Or sbJahr.Value * 1 = 1989 Then Call UPTAB88()
-        If sbJahr.Value * 1 = 1986 Or sbJahr.Value * 1 = 1987 Then Call UPTAB86()
-        If sbJahr.Value * 1 >= 1981 And sbJahr.Value * 1 <= 1985 Then Call UPTAB81()
-        If sbJahr.Value * 1 = 1979 Or sbJahr.Value * 1 = 1980 Then Call UPTAB79()
-        If sbJahr.Value * 1 = 1978 Then Call UPTAB78()
-        If sbJahr.Value * 1 <= 1977 And sbJahr.Value * 1 >= 1975 Then Call UPTAB75()
-        If sbJahr.Value * 1 <= 1974 And sbJahr.Value * 1 >= 1965 Then Call UPTAB65()
-        If sbJahr.Value * 1 <= 1964 And sbJahr.Value * 1 >= 1958 Then Call UPTAB58()
+        If sbJahr.Value = 2011 Then Call UPTAB2010()
+        If sbJahr.Value = 2010 Then Call UPTAB2010()
+        If sbJahr.Value = 2009 Then Call UPTAB2009()
+        If sbJahr.Value = 2008 Then Call UPTAB2007()
+        If sbJahr.Value = 2007 Then Call UPTAB2007()
+        If sbJahr.Value = 2006 Then Call UPTAB2005()
+        If sbJahr.Value = 2005 Then Call UPTAB2005()
+        If sbJahr.Value = 2004 Then Call UPTAB2004()
+        If sbJahr.Value = 2002 Or sbJahr.Value = 2003 Then Call UPTAB2002()
+        If sbJahr.Value = 2001 Then Call upTAB2001()
+        If sbJahr.Value = 2000 Then Call UPTAB2000()
+        If sbJahr.Value = 1999 Then Call UPTAB99()
+        If sbJahr.Value = 1998 Then Call UPTAB98()
+        If sbJahr.Value = 1996 Or sbJahr.Value = 1997 Then Call UPTAB96()
+        If sbJahr.Value >= 1990 And sbJahr.Value <= 1995 Then Call UPTAB90()
+        If sbJahr.Value = 1988 Or sbJahr.Value = 1989 Then Call UPTAB88()
+        If sbJahr.Value = 1986 Or sbJahr.Value = 1987 Then Call UPTAB86()
+        If sbJahr.Value >= 1981 And sbJahr.Value <= 1985 Then Call UPTAB81()
+        If sbJahr.Value = 1979 Or sbJahr.Value = 1980 Then Call UPTAB79()
+        If sbJahr.Value = 1978 Then Call UPTAB78()
+        If sbJahr.Value <= 1977 And sbJahr.Value >= 1975 Then Call UPTAB75()
+        If sbJahr.Value <= 1974 And sbJahr.Value >= 1965 Then Call UPTAB65()
+        If sbJahr.Value <= 1964 And sbJahr.Value >= 1958 Then Call UPTAB58()
     End Sub
 
 #Region "verschiedene Tarife"

@@ -39,7 +39,7 @@ Partial Public Class frmEinkommensteuervor96
     Private Sub UPTAB2002()
         _lawReference = "Tarif 2002 (erster EURO-Tarif)"
         ' 2003 uses exactly the same formulas as 2002. Only the law label changes.
-        If sbJahr.Value * 1 = 2003 Then _lawReference = "Tarif 2002 (verläng. durch FlutopferSolG)"
+        If sbJahr.Value = 2003 Then _lawReference = "Tarif 2002 (verläng. durch FlutopferSolG)"
 
         If _income < 7236 Then _incomeTax = 0 : _marginalRate = 0
         If _income >= 7236 And _income < 9252 Then

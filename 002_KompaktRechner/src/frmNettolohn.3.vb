@@ -14,8 +14,8 @@ Partial Public Class frmNettolohn
             cmdKasse.Visible = False
 
 
-            BeitragssatzPVlok = BeitragssatzPV(sbJahr.Value * 1)
-            BeitragssatzPV2lok = BeitragssatzPV2(sbJahr.Value * 1)
+            BeitragssatzPVlok = BeitragssatzPV(sbJahr.Value)
+            BeitragssatzPV2lok = BeitragssatzPV2(sbJahr.Value)
 
             ' In the second half of 2008 both care rates rise by 0.25 points. The half-year choice
             ' is shown only for 2008 and 2009.
@@ -411,7 +411,7 @@ Partial Public Class frmNettolohn
                 rbMinijob20062.Enabled = False
             End If
 
-            If sbJahr.Value * 1 = 2006 Then
+            If sbJahr.Value = 2006 Then
                 pMinijob2006.Visible = True
             Else
                 pMinijob2006.Visible = False

@@ -31,13 +31,13 @@ Public Class frmVersorgungsfreibetrag
         ' All amounts in this routine are in cents, while the table values are in euros and are
         ' scaled by 100 at each use. The table index is the year minus 2005, so index 0 is 2005
         ' and the filled indexes 0 to 36 reach 2041.
-        VFBZme = VFBZuschlag(sbJahr.Value * 1 - 2005)
-        VFBme = VBEZBme * VFBSatz(sbJahr.Value * 1 - 2005)
+        VFBZme = VFBZuschlag(sbJahr.Value - 2005)
+        VFBme = VBEZBme * VFBSatz(sbJahr.Value - 2005)
         ' Adding 0.9 before Floor rounds the allowance up to a whole cent unless the fraction is
         ' below 0.1. For example, 1234.56 becomes 1235 and 1234.05 stays 1234.
         VFBme = VFBme + 0.9 : VFBme = Math.Floor(VFBme)
-        If VFBme > VFBHöchstbetrag(sbJahr.Value * 1 - 2005) * 100 Then
-            VFBme = VFBHöchstbetrag(sbJahr.Value * 1 - 2005) * 100
+        If VFBme > VFBHöchstbetrag(sbJahr.Value - 2005) * 100 Then
+            VFBme = VFBHöchstbetrag(sbJahr.Value - 2005) * 100
         End If
         ' The supplement is limited to whatever pay is left after the capped allowance, so
         ' allowance plus supplement never exceed the yearly pay. This step must run before the
@@ -59,9 +59,9 @@ Public Class frmVersorgungsfreibetrag
             VBEZSme = itxtVBezSonderzahlungen.Text : If VBEZSme = "" Then VBEZSme = 0
             VBEZSme = VBEZSme * 100 'Versorgungsbezug Sonderzahlungen
             ZMVBme = sbMonate.Value
-            txtVFBProzentsatz.Text = Format(VFBSatz(sbJahr.Value * 1 - 2005) * 100, "0.0") 'VFBProzentsatz
-            txtVFBHöchstbetrag.Text = Format(VFBHöchstbetrag(sbJahr.Value * 1 - 2005), "0.00") 'VFBHöchstbetrag
-            txtZuschlagHöchstbetrag.Text = Format(VFBZuschlag(sbJahr.Value * 1 - 2005), "0.00") 'VFBZuschlagHöchstbetrag
+            txtVFBProzentsatz.Text = Format(VFBSatz(sbJahr.Value - 2005) * 100, "0.0") 'VFBProzentsatz
+            txtVFBHöchstbetrag.Text = Format(VFBHöchstbetrag(sbJahr.Value - 2005), "0.00") 'VFBHöchstbetrag
+            txtZuschlagHöchstbetrag.Text = Format(VFBZuschlag(sbJahr.Value - 2005), "0.00") 'VFBZuschlagHöchstbetrag
             txtGesamtHöchstbetrag.Text = Format(txtVFBHöchstbetrag.Text * 1 + txtZuschlagHöchstbetrag.Text * 1, "0.00") 'VFBGesamtHöchstbetrag
             LZZme = 1 : Call MRE4LZZ()
             txtVFBJahr.Text = Format(VFBme / 100, "0.00") 'VFBJahr
