@@ -20,9 +20,7 @@ Public Class frmErläuterungen
     ''' "lst/index.htm" give "C:\App/Hilfe/lst/index.htm", which Uri turns into a file URI.
     ''' </summary>
     Private Sub NeueSeite(ByVal X As String)
-        Dim TempPath As String = Application.StartupPath + "/Hilfe/" + X
-        Dim TempUrl As Uri = New Uri(TempPath)
-        WebBrowser1.Url = TempUrl
+        WebBrowser1.Url = New Uri(Application.StartupPath + "/Hilfe/" + X)
     End Sub
 
     ''' <summary>

@@ -320,8 +320,7 @@ Public Class frmFamilienleistungsausgleich
         Dim boundsFull As System.Drawing.Rectangle = e.MarginBounds
         ' This is the line height of the bold print font. Every vertical step below is a multiple
         ' of it: 2 between rows and 3 before a new section.
-        Dim tbreite As Single = e.Graphics.MeasureString("Wg", Drucken.Fettg, 0, Drucken.Style1).Height
-        teiler = tbreite
+        teiler = e.Graphics.MeasureString("Wg", Drucken.Fettg, 0, Drucken.Style1).Height
         Dim pTabSetups(0) As Single
         pTabSetups(0) = 125
         Drucken.Style1.Alignment = StringAlignment.Far

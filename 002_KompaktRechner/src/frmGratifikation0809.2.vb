@@ -323,9 +323,7 @@ Partial Public Class frmGratifikation0809
             ' division by zero. A net of 1800.00 on 3000.00 shows 60.00 %.
             If BETRAG(itxtBrutto.Text) <> 0 Then
                 If BETRAG(txtNettogratifikation.Text) <> 0 Then
-                    Dim Hulp As Object
-                    Hulp = 100 * BETRAG(txtNettogratifikation.Text) / BETRAG(itxtBrutto.Text)
-                    txtGesamtAnteil.Text = "(= " & Format(Hulp, "0.00") & " % der Bruttogratifikation)"
+                    txtGesamtAnteil.Text = "(= " & Format(100 * BETRAG(txtNettogratifikation.Text) / BETRAG(itxtBrutto.Text), "0.00") & " % der Bruttogratifikation)"
                 Else
                     txtGesamtAnteil.Text = ""
                 End If

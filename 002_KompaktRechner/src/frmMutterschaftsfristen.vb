@@ -332,7 +332,6 @@ Public Class frmMutterschaftsfristen
 
 #Region "Drucken"
     Public Overrides Sub Seite_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
-        Dim sizf As SizeF 'Die Höhe der Schrift von Fonts
         'MarginBounds ist ein Bereich der zum Ausdrucken verwendet werden kann
         'MarginBounds ist der Bereich in dem eingetragen werden kann!
         Dim rect As Rectangle
@@ -350,8 +349,7 @@ Public Class frmMutterschaftsfristen
 
         rect = e.MarginBounds
         'Ermittelt die Höhe der Schrift
-        sizf = e.Graphics.MeasureString("Wg", Fett, 0, Style1)
-        höheFont = sizf.Height
+        höheFont = e.Graphics.MeasureString("Wg", Fett, 0, Style1).Height
 
         'Zuweisung der Variablen für die X-Koordinaten
         'xWert===="Anfang des ersten X-Eintrag"

@@ -264,13 +264,9 @@ Public Class frmMutterschaftsgeld
         Dim rechtsAußen As Single
 
 
-        Dim size As SizeF
-
-
         ' "Wg" covers both ascender and descender, so its height serves as the line step for the
         ' whole page.
-        size = e.Graphics.MeasureString("Wg", Fett, 0, Style1)
-        ySpace = size.Height
+        ySpace = e.Graphics.MeasureString("Wg", Fett, 0, Style1).Height
 
 
         linksRechts = PrintArea.X

@@ -19,9 +19,7 @@ Partial Public Class frmNettolohnab2010
 
         ' "Wg" has both an ascender and a descender, so its bold height is one full line step.
         ' Every vertical move on the page is a multiple of y.
-        Dim mesSize As SizeF = e.Graphics.MeasureString("Wg", Fett, 0, Style1)
-
-        y = mesSize.Height
+        y = e.Graphics.MeasureString("Wg", Fett, 0, Style1).Height
 
         'Kopf aufllisten
         Dim linem As Single = e.MarginBounds.X
