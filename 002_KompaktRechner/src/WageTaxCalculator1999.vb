@@ -27,17 +27,17 @@ Public Class WageTaxCalculator1999
 
 
     Public Shared Sub ConvertEuroToDm()
-        ' The fixed rate 1.95583 converts euro cents to pfennig. The result is added to any amount
+        ' The fixed rate KURS (1.95583) converts euro cents to pfennig. The result is added to any amount
         ' already entered in marks, then rounded half up to a whole pfennig.
-        clMain.GrossWage = Int(clMain.GrossWage + clMain.GrossWageEu * 1.95583 + 0.5)
-        clMain.Pension = Int(clMain.Pension + clMain.PensionEu * 1.95583 + 0.5)
+        clMain.GrossWage = Int(clMain.GrossWage + clMain.GrossWageEu * clMain.KURS + 0.5)
+        clMain.Pension = Int(clMain.Pension + clMain.PensionEu * clMain.KURS + 0.5)
     End Sub
 
     Sub ConvertDmToEuro()
         ' Each period result is divided by the fixed rate and rounded half up to a whole cent.
-        clMain.ChurchTaxBaseEu = Int(clMain.ChurchTaxBase / 1.95583 + 0.5)
-        clMain.LSTEU = Int(clMain.WageTaxPeriod / 1.95583 + 0.5)
-        clMain.SolidarityTaxEu = Int(clMain.SolidarityTaxPeriod / 1.95583 + 0.5)
+        clMain.ChurchTaxBaseEu = Int(clMain.ChurchTaxBase / clMain.KURS + 0.5)
+        clMain.LSTEU = Int(clMain.WageTaxPeriod / clMain.KURS + 0.5)
+        clMain.SolidarityTaxEu = Int(clMain.SolidarityTaxPeriod / clMain.KURS + 0.5)
     End Sub
 
     Private Shared Sub MLSTJAHR99()

@@ -35,8 +35,8 @@ Public Class frmMutterschaftsgeld
             ' The statutory benefit is capped at 13 € per day, and everything above becomes the
             ' employer top-up. In the example, 30 € gives 13 € benefit and 17 € top-up. At or
             ' below 13 € the top-up stays 0.
-            If d > 13 Then
-                d = 13
+            If d > MUTTERSCHAFTSGELD_MAX Then
+                d = MUTTERSCHAFTSGELD_MAX
                 dblDifferenz = dblMutterschaftsgeld - d
             End If
 
