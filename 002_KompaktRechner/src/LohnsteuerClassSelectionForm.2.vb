@@ -9,7 +9,7 @@ Partial Class frmLStKlassenwahl
         Try
             ' Fixed here, so every JAHR >= 2015 test below is true and only the insurance
             ' selection decides the surcharge boxes.
-            JAHR = 2016
+            JAHR = MaxJahr
 
             '1. Klassen
             '1. Klasse

@@ -27,11 +27,11 @@ Partial Public Class frmEinkommensteuer
       IO.Directory.CreateDirectory(clMain.root)
       ' Setting sbJahr raises ValueChanged, which recalculates, but only if the value actually
       ' differs.
-      sbJahr.Value = 2016
+      sbJahr.Value = MaxJahr
     Catch ex As IO.FileNotFoundException
-      sbJahr.Value = 2016
+      sbJahr.Value = MaxJahr
     Catch ex As Exception
-      sbJahr.Value = 2016
+      sbJahr.Value = MaxJahr
     End Try
   End Sub ' uplesenxmlStandard
 
@@ -205,8 +205,8 @@ Partial Public Class frmEinkommensteuer
     Me.Text = "Einkommensteuertabellen - " & clMain.Programmname & " - " & clMain.Verlagsname
     ' Maximum is set before Value because a NumericUpDown rejects a Value above its Maximum with
     ' an ArgumentOutOfRangeException; both take the same year, so the newest table is preselected.
-    sbJahr.Maximum = 2016
-    sbJahr.Value = 2016
+    sbJahr.Maximum = MaxJahr
+    sbJahr.Value = MaxJahr
   End Sub
 
 

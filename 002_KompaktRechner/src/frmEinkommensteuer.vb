@@ -275,7 +275,7 @@ Partial Public Class frmEinkommensteuer
         rbKinderzahlKinderFB.Checked = True
         rbKinderzahlBetreuFB.Checked = True
         rbKinderzahlKiGeld.Checked = True
-        sbJahr.Value = 2016
+        sbJahr.Value = MaxJahr
 
         lblStatus.Text = ""
 
@@ -360,11 +360,11 @@ Partial Public Class frmEinkommensteuer
 
         Catch ex As System.IO.DirectoryNotFoundException
             IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(dateiname))
-            sbJahr.Value = 2016
+            sbJahr.Value = MaxJahr
         Catch ex As System.IO.FileNotFoundException
-            sbJahr.Value = 2016
+            sbJahr.Value = MaxJahr
         Catch ex As Exception
-            sbJahr.Value = 2016
+            sbJahr.Value = MaxJahr
         End Try
     End Sub
 

@@ -83,7 +83,7 @@ Public Class frmFamilienleistungsausgleich
         sbKiGeldMonate4.Value = 0
         ' 2016 must not exceed sbJahr.Maximum, which Load and Activated set to 2016. Each counter
         ' reset fires ValueChanged, so the form is recalculated several times.
-        sbJahr.Value = 2016
+        sbJahr.Value = MaxJahr
 
         lblStatus.Text = ""
         sbJahr.Focus()
@@ -116,14 +116,14 @@ Public Class frmFamilienleistungsausgleich
 
         Catch ex As System.IO.DirectoryNotFoundException
             System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(pfad))
-            sbJahr.Value = 2016
+            sbJahr.Value = MaxJahr
         Catch ex As System.IO.FileNotFoundException
-            sbJahr.Value = 2016
+            sbJahr.Value = MaxJahr
         Catch ex As Exception
             ' This also catches a missing element, whose InnerText fails on Nothing, and a value
             ' outside a counter's Minimum or Maximum. In every failure case the year falls back to
             ' 2016, while counters that were read before the failure keep their loaded values.
-            sbJahr.Value = 2016
+            sbJahr.Value = MaxJahr
         End Try
     End Sub
 #End Region
@@ -280,7 +280,7 @@ Public Class frmFamilienleistungsausgleich
     Private Sub frmFamilienleistungsausgleich_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' The maximum is reapplied on every activation before recalculating. Lowering it clamps a
         ' higher year down to 2016.
-        sbJahr.Maximum = 2016
+        sbJahr.Maximum = MaxJahr
         Kinderausgabe()
     End Sub
     Private Sub frmFamilienleistungsausgleich_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
@@ -305,8 +305,8 @@ Public Class frmFamilienleistungsausgleich
         Me.Text = "Familienleistungsausgleich - " & Programmname & " - " & Verlagsname
         ' The maximum is set before the value. Setting the value fires sbJahr_ValueChanged, which
         ' performs the first calculation.
-        sbJahr.Maximum = 2016
-        sbJahr.Value = 2016
+        sbJahr.Maximum = MaxJahr
+        sbJahr.Value = MaxJahr
     End Sub
 #End Region
 

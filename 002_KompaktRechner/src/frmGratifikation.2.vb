@@ -12,7 +12,7 @@ Partial Public Class frmGratifikation
 
             ' The year chosen here feeds every rate and ceiling lookup below, so it must be set
             ' before any of them.
-            If rbMaxjahr.Checked Then clMain.JAHR = 2016
+            If rbMaxjahr.Checked Then clMain.JAHR = MaxJahr
             If rbMaxjahrkleiner1.Checked Then clMain.JAHR = 2015
 
             BeitragssatzPVlok = clMain.BeitragssatzPV(clMain.JAHR)

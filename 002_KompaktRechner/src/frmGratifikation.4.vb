@@ -105,7 +105,7 @@ Partial Public Class frmGratifikation
         itxtBruttoSonst.Text = ""
         ' 2016 matches the Maximum set in frmGratifikation_Load. A larger value would be rejected
         ' by the control.
-        sbAltersEB2006Jahr.Value = 2016
+        sbAltersEB2006Jahr.Value = MaxJahr
         itxtZielbetrag.Text = ""
         sbMonate.Value = 12
         cbStKl.SelectedItem = "I"
@@ -156,7 +156,7 @@ Partial Public Class frmGratifikation
             itxtBrutto.Text = Dokument.SelectSingleNode("//Bruttolohn").InnerText
             ' Only the two year texts set in frmGratifikation_Load are recognised. Any other year
             ' leaves the current choice unchanged.
-            If BETRAG(Dokument.SelectSingleNode("//Jahr").InnerText) = 2016 Then
+            If BETRAG(Dokument.SelectSingleNode("//Jahr").InnerText) = MaxJahr Then
                 rbMaxjahr.Checked = True
             End If
             If BETRAG(Dokument.SelectSingleNode("//Jahr").InnerText) = 2015 Then
@@ -652,15 +652,15 @@ Partial Public Class frmGratifikation
         Menü(Me)
 
         ' These captions are the year values written to and compared in the XML files.
-        rbMaxjahr.Text = 2016
+        rbMaxjahr.Text = MaxJahr
         rbMaxjahr.Checked = True
 
         rbMaxjahrkleiner1.Text = 2015
 
         ' The Maximum must be raised before the Value is set, because a Value above the current
         ' Maximum would be rejected.
-        sbAltersEB2006Jahr.Maximum = 2016
-        sbAltersEB2006Jahr.Value = 2016
+        sbAltersEB2006Jahr.Maximum = MaxJahr
+        sbAltersEB2006Jahr.Value = MaxJahr
 
         itxtBrutto.Focus()
 

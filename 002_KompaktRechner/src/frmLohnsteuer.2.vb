@@ -411,7 +411,7 @@ Partial Public Class frmLohnsteuer
         End If
 
         itxtBrutto.Text = ""
-        sbJahr.Value = 2016
+        sbJahr.Value = MaxJahr
         rbAllgemeine.Checked = True
         cbStKl.SelectedItem = "I"
         cbZeitraum.SelectedItem = "Monat"
@@ -459,7 +459,7 @@ Partial Public Class frmLohnsteuer
 #Region "Formular"
     Private Sub frmLohnsteuer_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Activated
         ' The maximum is set again and everything is recomputed on every activation.
-        sbJahr.Maximum = 2016
+        sbJahr.Maximum = MaxJahr
         lstAusgabe()
     End Sub
     Private Sub frmLohnsteuer_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
@@ -481,7 +481,7 @@ Partial Public Class frmLohnsteuer
     Private Sub frmLohnsteuer_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Menü(Me)
         Text = "Lohnsteuertabellen - " & Programmname & " - " & Verlagsname
-        sbJahr.Maximum = 2016
+        sbJahr.Maximum = MaxJahr
         sbJahr.Value = sbJahr.Maximum
     End Sub
 #End Region
@@ -555,17 +555,17 @@ Partial Public Class frmLohnsteuer
             chkDezember.Checked = CBool(xmlDok.SelectSingleNode("//Dezember").InnerText)
         Catch ex As DirectoryNotFoundException
             Directory.CreateDirectory(Path.GetDirectoryName(xmlpfad))
-            sbJahr.Value = 2016
+            sbJahr.Value = MaxJahr
             cbStKl.SelectedItem = "I"
             cbZeitraum.SelectedItem = "Monat"
         Catch ex As FileNotFoundException
 
-            sbJahr.Value = 2016
+            sbJahr.Value = MaxJahr
             cbStKl.SelectedItem = "I"
             cbZeitraum.SelectedItem = "Monat"
         Catch ex As Exception
 
-            sbJahr.Value = 2016
+            sbJahr.Value = MaxJahr
             cbStKl.SelectedItem = "I"
             cbZeitraum.SelectedItem = "Monat"
         End Try

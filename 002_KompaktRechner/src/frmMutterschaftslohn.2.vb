@@ -20,7 +20,7 @@ Partial Public Class frmMutterschaftslohn
             If rbMaxjahrkleiner1.Checked = True Then
                 Jahr = 2015
             Else
-                Jahr = 2016
+                Jahr = MaxJahr
             End If
             Dim tBe As Double 'Monatsentgelt
             If itxtEntgelt.Text = String.Empty Then

@@ -43,7 +43,7 @@ Partial Public Class frmMutterschaftslohn
 
         ' The year in the title follows the radio buttons. It must match the captions assigned in
         ' frmMutterschaftslohn_Load, or the printout names a different year than the form shows.
-        Dim max As Integer = 2016
+        Dim max As Integer = MaxJahr
         If rbMaxjahrkleiner1.Checked Then
             max = 2015
         End If
@@ -208,7 +208,7 @@ Partial Public Class frmMutterschaftslohn
 
         ' These captions are the integer years converted to text. They must stay the same as the
         ' years used in Seite_PrintPage.
-        rbMaxjahr.Text = 2016
+        rbMaxjahr.Text = MaxJahr
         rbMaxjahrkleiner1.Text = 2015
     End Sub
 

@@ -271,9 +271,9 @@ Partial Public Class frmNettolohnab2010
         itxtHinzu.Text = ""
         sbZMVB.Value = 12
         ' The year controls reset to the fixed value 2016.
-        sbVFBJahr.Value = 2016
-        sbJahr.Value = 2016
-        sbAltersEB2006Jahr.Value = 2016
+        sbVFBJahr.Value = MaxJahr
+        sbJahr.Value = MaxJahr
+        sbAltersEB2006Jahr.Value = MaxJahr
         itxtAndDV.Text = ""
         itxtAbweichEntgelt.Text = ""
         itxtNettozuschlag.Text = ""

@@ -331,20 +331,20 @@ Partial Public Class frmNettolohnab2010
     Private Sub frmNettolohnab2010_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         Me.Text = "Nettolohn - " & clMain.Programmname & " - " & clMain.Verlagsname
         Call clMain.Menü(Me)
-        sbAltersEB2006Jahr.Maximum = 2016
-        sbVFBJahr.Maximum = 2016
+        sbAltersEB2006Jahr.Maximum = MaxJahr
+        sbVFBJahr.Maximum = MaxJahr
 
-        sbAltersEB2006Jahr.Maximum = 2016
-        sbVFBJahr.Maximum = 2016
+        sbAltersEB2006Jahr.Maximum = MaxJahr
+        sbVFBJahr.Maximum = MaxJahr
 
-        sbAltersEB2006Jahr.Value = 2016
-        sbVFBJahr.Value = 2016
+        sbAltersEB2006Jahr.Value = MaxJahr
+        sbVFBJahr.Value = MaxJahr
 
         ' Selectable years run from 2010 to 2016. Assigning Value raises sbJahr_ValueChanged, so
         ' the first calculation already uses 2016.
-        sbJahr.Maximum = 2016
+        sbJahr.Maximum = MaxJahr
         sbJahr.Minimum = 2010
-        sbJahr.Value = 2016
+        sbJahr.Value = MaxJahr
 
         itxtBrutto.Focus()
     End Sub
