@@ -13,36 +13,36 @@ Public Class WageTaxCalculator2011
         If clMain.Amount >= 8005 And clMain.Amount < 13470 Then
             ' y is truncated to six decimals. Example: Amount 10004 gives y = 0.2 and Tax = (0.2 *
             ' 912.17 + 1400) * 0.2 = 316.49, stored as 316.
-            clMain.AuxiliaryValue = CDbl((clMain.Amount - 8004) / 10000)
+            clMain.AuxiliaryValue = (clMain.Amount - 8004) / 10000
             clMain.AuxiliaryValue *= 1000000
             clMain.AuxiliaryValue = Int(clMain.AuxiliaryValue) / 1000000
-            clMain.ComputedValue = CDbl(clMain.AuxiliaryValue * 912.17)
+            clMain.ComputedValue = clMain.AuxiliaryValue * 912.17
             clMain.ComputedValue += 1400
             clMain.Tax = CDbl(clMain.ComputedValue * clMain.AuxiliaryValue)
             clMain.Tax = Int(clMain.Tax)
             ' EStGrenz is the marginal rate in percent, the derivative of the zone formula. At y =
             ' 0.2 it is (1824.34 * 0.2 + 1400) / 100 = 17.65.
-            clMain.EStGrenz = CDbl(1824.34 * clMain.AuxiliaryValue + 1400) / 100
+            clMain.EStGrenz = (1824.34 * clMain.AuxiliaryValue + 1400) / 100
         End If
         If clMain.Amount >= 13470 And clMain.Amount < 52882 Then
-            clMain.AuxiliaryValue = CDbl((clMain.Amount - 13469) / 10000)
+            clMain.AuxiliaryValue = (clMain.Amount - 13469) / 10000
             clMain.AuxiliaryValue *= 1000000
             clMain.AuxiliaryValue = Int(clMain.AuxiliaryValue)
             clMain.AuxiliaryValue /= 1000000
-            clMain.ComputedValue = CDbl(clMain.AuxiliaryValue * 228.74)
+            clMain.ComputedValue = clMain.AuxiliaryValue * 228.74
             clMain.ComputedValue += 2397
             clMain.ComputedValue *= clMain.AuxiliaryValue
             clMain.Tax = CDbl(clMain.ComputedValue + 1038)
             clMain.Tax = Int(clMain.Tax)
-            clMain.EStGrenz = CDbl(457.48 * clMain.AuxiliaryValue + 2397) / 100
+            clMain.EStGrenz = (457.48 * clMain.AuxiliaryValue + 2397) / 100
         End If
         If clMain.Amount >= 52882 And clMain.Amount < 250731 Then
-            clMain.Tax = CDbl(clMain.Amount * 0.42 - 8172)
+            clMain.Tax = clMain.Amount * 0.42 - 8172
             clMain.Tax = Int(clMain.Tax)
             clMain.EStGrenz = 42
         End If
         If clMain.Amount >= 250731 Then
-            clMain.Tax = CDbl(clMain.Amount * 0.45 - 15694)
+            clMain.Tax = clMain.Amount * 0.45 - 15694
             clMain.Tax = Int(clMain.Tax)
             clMain.EStGrenz = 45
             clMain.Spitzensteuersatz = 45
@@ -110,8 +110,8 @@ Public Class WageTaxCalculator2011
     End Sub
 
     Private Shared Sub MOSONST()
-        clMain.AnnualTaxableGross = CDbl(clMain.AnnualGrossWage / 100)
-        clMain.AnnualTaxablePension = CDbl(clMain.AnnualPension / 100)
+        clMain.AnnualTaxableGross = clMain.AnnualGrossWage / 100
+        clMain.AnnualTaxablePension = clMain.AnnualPension / 100
         clMain.AnnualWageTaxAllowance = clMain.JFREIB / 100
         clMain.AnnualWageTaxAddition = clMain.AnnualAddition / 100
         MRE4()
@@ -373,11 +373,11 @@ Public Class WageTaxCalculator2011
             clMain.TaxableIncome = clMain.TaxableGrossWage - clMain.TariffAllowance - clMain.InsuranceLumpSum
             UPMLST()
         Else
-            clMain.TaxableIncome = clMain.TaxableGrossWage - clMain.TariffAllowance - clMain.InsuranceLumpSum - CDbl(clMain.CompensationPayment / 100) - CDbl(clMain.VKAPA / 100)
+            clMain.TaxableIncome = clMain.TaxableGrossWage - clMain.TariffAllowance - clMain.InsuranceLumpSum - clMain.CompensationPayment / 100 - clMain.VKAPA / 100
             If clMain.TaxableIncome < 0 Then
                 ' When the income without the payments is negative, a fifth of the combined total
                 ' is taxed and that tax is multiplied by five.
-                clMain.TaxableIncome = (clMain.TaxableIncome + CDbl(clMain.CompensationPayment / 100) + CDbl(clMain.VKAPA / 100)) / 5
+                clMain.TaxableIncome = (clMain.TaxableIncome + clMain.CompensationPayment / 100 + clMain.VKAPA / 100) / 5
                 clMain.TaxableIncome *= 100
                 clMain.TaxableIncome = Math.Floor(clMain.TaxableIncome) / 100
                 UPMLST()
@@ -385,7 +385,7 @@ Public Class WageTaxCalculator2011
             Else
                 UPMLST()
                 clMain.STOVMT = clMain.Tax
-                clMain.TaxableIncome = clMain.TaxableIncome + (CDbl(clMain.CompensationPayment) + CDbl(clMain.VKAPA)) / 500
+                clMain.TaxableIncome = clMain.TaxableIncome + (clMain.CompensationPayment + clMain.VKAPA) / 500
                 clMain.TaxableIncome *= 100
                 clMain.TaxableIncome = Math.Floor(clMain.TaxableIncome) / 100
                 UPMLST()
@@ -402,7 +402,7 @@ Public Class WageTaxCalculator2011
         Else
             ' The income is halved when TariffCode is 2 and truncated to whole euros. ZVEFAKTOR
             ' keeps the unrounded value.
-            clMain.Amount = CDbl(clMain.TaxableIncome / clMain.TariffCode)
+            clMain.Amount = clMain.TaxableIncome / clMain.TariffCode
             clMain.Amount = Math.Floor(clMain.Amount)
         End If
         If clMain.TaxClass < 5 Then
