@@ -167,7 +167,6 @@ Partial Public Class WageTaxCalculator2010
                 ' non-pension wage. Example: 500 of non-pension wage adds 500.
                 If clMain.TaxablePension - clMain.PensionReliefSupplement < 102 Then
                     clMain.EmployeeLumpSum = Math.Ceiling(clMain.TaxablePension - clMain.PensionReliefSupplement)
-                    clMain.EmployeeLumpSum = Math.Ceiling(clMain.EmployeeLumpSum)
 
                 Else
                     clMain.EmployeeLumpSum = 102

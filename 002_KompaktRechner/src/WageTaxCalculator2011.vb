@@ -324,7 +324,6 @@ Public Class WageTaxCalculator2011
                 ' part.
                 If clMain.TaxablePension - clMain.PensionReliefSupplement < 102 Then
                     clMain.EmployeeLumpSum = Math.Ceiling(clMain.TaxablePension - clMain.PensionReliefSupplement)
-                    clMain.EmployeeLumpSum = Math.Ceiling(clMain.EmployeeLumpSum)
                 Else
                     clMain.EmployeeLumpSum = 102
                 End If

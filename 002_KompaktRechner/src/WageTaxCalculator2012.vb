@@ -310,7 +310,6 @@ Public Class WageTaxCalculator2012
                 ' Pension lump sum: the pension left after the supplement, up to 102, rounded up.
                 If clMain.TaxablePension - clMain.PensionReliefSupplement < 102 Then
                     clMain.EmployeeLumpSum = Math.Ceiling(clMain.TaxablePension - clMain.PensionReliefSupplement)
-                    clMain.EmployeeLumpSum = Math.Ceiling(CDec(clMain.EmployeeLumpSum))
                 Else
                     clMain.EmployeeLumpSum = 102
                 End If

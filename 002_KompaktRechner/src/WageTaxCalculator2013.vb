@@ -354,8 +354,6 @@ Public Class WageTaxCalculator2013
 			If TaxablePension > 0 Then
 				If TaxablePension - PensionReliefSupplement < 102 Then
 					EmployeeLumpSum = Math.Ceiling(TaxablePension - PensionReliefSupplement)
-					''''''' Aufrunden
-					EmployeeLumpSum = System.Math.Ceiling(EmployeeLumpSum)
 				Else
 					EmployeeLumpSum = 102
 				End If

@@ -356,7 +356,6 @@ Public Class WageTaxCalculator2014
             If clMain.TaxablePension > 0.0 Then
                 If clMain.TaxablePension - clMain.PensionReliefSupplement < 102.0 Then
                     clMain.EmployeeLumpSum = Math.Ceiling(clMain.TaxablePension - clMain.PensionReliefSupplement)
-                    clMain.EmployeeLumpSum = Math.Ceiling(clMain.EmployeeLumpSum)
                 Else
                     clMain.EmployeeLumpSum = 102
                 End If

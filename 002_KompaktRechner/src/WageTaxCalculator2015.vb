@@ -321,7 +321,6 @@ m30:
                 ' supplement and rounded up.
                 If clMain.TaxablePension - clMain.PensionReliefSupplement < 102 Then
                     clMain.EmployeeLumpSum = Math.Ceiling(clMain.TaxablePension - clMain.PensionReliefSupplement)
-                    clMain.EmployeeLumpSum = Math.Ceiling(clMain.EmployeeLumpSum)
                 Else
                     clMain.EmployeeLumpSum = 102
                 End If

@@ -446,7 +446,6 @@ Public Class WageTaxCalculator2016
                 ' supplement gives 50 instead of 102.
                 If TaxablePension - PensionReliefSupplement < 102 Then
                     EmployeeLumpSum = Math.Ceiling(TaxablePension - PensionReliefSupplement)
-                    EmployeeLumpSum = Math.Ceiling(EmployeeLumpSum)
                 Else
                     EmployeeLumpSum = 102
                 End If

@@ -413,7 +413,6 @@ Public Class cl2011Dezember
                 ' after the supplement.
                 If clMain.TaxablePension - clMain.PensionReliefSupplement < 102 Then
                     clMain.EmployeeLumpSum = Math.Ceiling(clMain.TaxablePension - clMain.PensionReliefSupplement)
-                    clMain.EmployeeLumpSum = System.Convert.ToInt32(Math.Ceiling(New Decimal(clMain.EmployeeLumpSum)))
                 Else
                     clMain.EmployeeLumpSum = 102
                 End If

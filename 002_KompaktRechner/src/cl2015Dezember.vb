@@ -462,7 +462,6 @@ Public Class cl2015Dezember
                 ' rounded up. Class 6 gets neither the lump sum nor the supplement.
                 If TaxablePension - PensionReliefSupplement < 102 Then
                     EmployeeLumpSum = Math.Ceiling(TaxablePension - PensionReliefSupplement)
-                    EmployeeLumpSum = Math.Ceiling(EmployeeLumpSum)
                 Else
                     EmployeeLumpSum = 102
                 End If
@@ -521,7 +520,6 @@ Public Class cl2015Dezember
             If TaxablePension > 0 Then
                 If TaxablePension - PensionReliefSupplement < 102 Then
                     EmployeeLumpSum = Math.Ceiling(TaxablePension - PensionReliefSupplement)
-                    EmployeeLumpSum = Math.Ceiling(EmployeeLumpSum)
                 Else
                     EmployeeLumpSum = 102
                 End If
