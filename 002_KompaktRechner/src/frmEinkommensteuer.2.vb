@@ -438,14 +438,14 @@ Partial Public Class frmEinkommensteuer
     Zeilenumbruch = ""
     ' Multiplying by 1 converts the text to a number. A text that is empty or not numeric raises
     ' an InvalidCastException and stops the page from printing.
-    If CDbl(txtKindergeld.Text * 1) > CDbl(txtDifferenz.Text * 1) Then
+    If txtKindergeld.Text * 1 > txtDifferenz.Text * 1 Then
       Zeilenumbruch = "Der Kindergeldbetrag ist größer als die Steuerminderung durch Berücksichtigung von Kinderfreibetrag"
       Zeilenumbruch &= " und Freibetrag für Betreuung und Erziehung oder Ausbildung. Die Einkommensteuer berechnet sich"
       Zeilenumbruch &= " daher nach dem unverminderten zu versteuernden Einkommen."
     End If
     ' When the child benefit equals the reduction, neither branch applies and Zeilenumbruch stays
     ' empty.
-    If CDbl(txtKindergeld.Text * 1) < CDbl(txtDifferenz.Text * 1) Then
+    If txtKindergeld.Text * 1 < txtDifferenz.Text * 1 Then
       Zeilenumbruch &= "Der Kindergeldbetrag ist geringer als die Steuerminderung"
       Zeilenumbruch &= " durch Berücksichtigung von Kinderfreibetrag und"
       Zeilenumbruch &= " Freibetrag für Betreuung und Erziehung oder Ausbildung."
