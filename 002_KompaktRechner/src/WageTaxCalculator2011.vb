@@ -13,36 +13,36 @@ Public Class WageTaxCalculator2011
         If clMain.Amount >= 8005 And clMain.Amount < 13470 Then
             ' y is truncated to six decimals. Example: Amount 10004 gives y = 0.2 and Tax = (0.2 *
             ' 912.17 + 1400) * 0.2 = 316.49, stored as 316.
-            clMain.AuxiliaryValue = CDbl((clMain.Amount - 8004) / 10000)
+            clMain.AuxiliaryValue = (clMain.Amount - 8004) / 10000
             clMain.AuxiliaryValue *= 1000000
             clMain.AuxiliaryValue = Int(clMain.AuxiliaryValue) / 1000000
-            clMain.ComputedValue = CDbl(clMain.AuxiliaryValue * 912.17)
+            clMain.ComputedValue = clMain.AuxiliaryValue * 912.17
             clMain.ComputedValue += 1400
             clMain.Tax = CDbl(clMain.ComputedValue * clMain.AuxiliaryValue)
             clMain.Tax = Int(clMain.Tax)
             ' EStGrenz is the marginal rate in percent, the derivative of the zone formula. At y =
             ' 0.2 it is (1824.34 * 0.2 + 1400) / 100 = 17.65.
-            clMain.EStGrenz = CDbl(1824.34 * clMain.AuxiliaryValue + 1400) / 100
+            clMain.EStGrenz = (1824.34 * clMain.AuxiliaryValue + 1400) / 100
         End If
         If clMain.Amount >= 13470 And clMain.Amount < 52882 Then
-            clMain.AuxiliaryValue = CDbl((clMain.Amount - 13469) / 10000)
+            clMain.AuxiliaryValue = (clMain.Amount - 13469) / 10000
             clMain.AuxiliaryValue *= 1000000
             clMain.AuxiliaryValue = Int(clMain.AuxiliaryValue)
             clMain.AuxiliaryValue /= 1000000
-            clMain.ComputedValue = CDbl(clMain.AuxiliaryValue * 228.74)
+            clMain.ComputedValue = clMain.AuxiliaryValue * 228.74
             clMain.ComputedValue += 2397
             clMain.ComputedValue *= clMain.AuxiliaryValue
             clMain.Tax = CDbl(clMain.ComputedValue + 1038)
             clMain.Tax = Int(clMain.Tax)
-            clMain.EStGrenz = CDbl(457.48 * clMain.AuxiliaryValue + 2397) / 100
+            clMain.EStGrenz = (457.48 * clMain.AuxiliaryValue + 2397) / 100
         End If
         If clMain.Amount >= 52882 And clMain.Amount < 250731 Then
-            clMain.Tax = CDbl(clMain.Amount * 0.42 - 8172)
+            clMain.Tax = clMain.Amount * 0.42 - 8172
             clMain.Tax = Int(clMain.Tax)
             clMain.EStGrenz = 42
         End If
         If clMain.Amount >= 250731 Then
-            clMain.Tax = CDbl(clMain.Amount * 0.45 - 15694)
+            clMain.Tax = clMain.Amount * 0.45 - 15694
             clMain.Tax = Int(clMain.Tax)
             clMain.EStGrenz = 45
             clMain.Spitzensteuersatz = 45
@@ -110,8 +110,8 @@ Public Class WageTaxCalculator2011
     End Sub
 
     Private Shared Sub MOSONST()
-        clMain.AnnualTaxableGross = CDbl(clMain.AnnualGrossWage / 100)
-        clMain.AnnualTaxablePension = CDbl(clMain.AnnualPension / 100)
+        clMain.AnnualTaxableGross = clMain.AnnualGrossWage / 100
+        clMain.AnnualTaxablePension = clMain.AnnualPension / 100
         clMain.AnnualWageTaxAllowance = clMain.JFREIB / 100
         clMain.AnnualWageTaxAddition = clMain.AnnualAddition / 100
         MRE4()
@@ -218,8 +218,8 @@ Public Class WageTaxCalculator2011
             clMain.AnnualWageTaxAddition = (clMain.PeriodAddition * 360) / 100
 
         End If
-        ' A nonzero AgeReliefFlag keeps the supplied ScalingFactor.
-        If clMain.AgeReliefFlag = 0 Then clMain.ScalingFactor = 1
+        ' A nonzero FactorMethodFlag keeps the supplied ScalingFactor.
+        If clMain.FactorMethodFlag = 0 Then clMain.ScalingFactor = 1
     End Sub
 
     Private Shared Sub MRE4()
@@ -231,23 +231,23 @@ Public Class WageTaxCalculator2011
         Else
             ' From 2006 the index is year - 2004, so 2006 gives 2. Earlier years use 1, and 2040
             ' or later use the last entry, 36.
-            If clMain.PreviousYear < 2006 Then
+            If clMain.PensionStartYear < 2006 Then
                 clMain.LoopIndexJ = 1
-            ElseIf clMain.PreviousYear < 2040 Then
-                clMain.LoopIndexJ = clMain.PreviousYear - 2004
+            ElseIf clMain.PensionStartYear < 2040 Then
+                clMain.LoopIndexJ = clMain.PensionStartYear - 2004
             Else
                 clMain.LoopIndexJ = 36
             End If
             If clMain.PayPeriod = 1 Then
-                clMain.PensionBase = clMain.PensionMonth * clMain.CombinedAssessment + clMain.PensionSpecial
-                ' For annual runs the cap and the supplement are scaled by CombinedAssessment /
+                clMain.PensionBase = clMain.PensionMonth * clMain.PensionMonthCount + clMain.PensionSpecial
+                ' For annual runs the cap and the supplement are scaled by PensionMonthCount /
                 ' 12, and the supplement is rounded up to whole euros.
-                clMain.HouseholdPensionRelief = clMain.TAB2(clMain.LoopIndexJ) / 12 * clMain.CombinedAssessment
-                clMain.PensionReliefSupplement = clMain.TAB3(clMain.LoopIndexJ) / 12 * clMain.CombinedAssessment
+                clMain.PensionReliefMax = clMain.TAB2(clMain.LoopIndexJ) / 12 * clMain.PensionMonthCount
+                clMain.PensionReliefSupplement = clMain.TAB3(clMain.LoopIndexJ) / 12 * clMain.PensionMonthCount
                 clMain.PensionReliefSupplement = Math.Ceiling(clMain.PensionReliefSupplement)
             Else
                 clMain.PensionBase = clMain.PensionMonth * 12 + clMain.PensionSpecial
-                clMain.HouseholdPensionRelief = clMain.TAB2(clMain.LoopIndexJ)
+                clMain.PensionReliefMax = clMain.TAB2(clMain.LoopIndexJ)
                 clMain.PensionReliefSupplement = clMain.TAB3(clMain.LoopIndexJ)
             End If
             ' PensionBase is in cents. The relief is rounded up to whole cents and then converted
@@ -255,22 +255,22 @@ Public Class WageTaxCalculator2011
             clMain.PensionRelief = clMain.PensionBase * clMain.TAB1(clMain.LoopIndexJ)
             clMain.PensionRelief = Math.Ceiling(clMain.PensionRelief)
             clMain.PensionRelief /= 100
-            If clMain.PensionRelief > clMain.HouseholdPensionRelief Then clMain.PensionRelief = clMain.HouseholdPensionRelief
+            If clMain.PensionRelief > clMain.PensionReliefMax Then clMain.PensionRelief = clMain.PensionReliefMax
             clMain.PensionReliefSpecial = clMain.PensionRelief + clMain.PensionBaseSpecial * clMain.TAB1(clMain.LoopIndexJ) / 100
             clMain.PensionReliefSpecial *= 100
             clMain.PensionReliefSpecial = Math.Ceiling(clMain.PensionReliefSpecial)
             clMain.PensionReliefSpecial = clMain.PensionReliefSpecial / 100
             ' The special relief is capped by the full TAB2 amount, not the prorated one.
             If clMain.PensionReliefSpecial > clMain.TAB2(clMain.LoopIndexJ) Then clMain.PensionReliefSpecial = clMain.TAB2(clMain.LoopIndexJ)
-            clMain.HouseholdPensionRefSpecial = (clMain.PensionBase + clMain.PensionBaseSpecial) / 100 - clMain.PensionReliefSpecial
+            clMain.PensionReliefSupplementMaxSpecial = (clMain.PensionBase + clMain.PensionBaseSpecial) / 100 - clMain.PensionReliefSpecial
             clMain.PensionReliefSupplementSpecial = clMain.PensionReliefSupplement + clMain.PensionBaseSpecial / 100
             clMain.PensionReliefSupplementSpecial = Math.Ceiling(clMain.PensionReliefSupplementSpecial)
-            If clMain.PensionReliefSupplementSpecial > clMain.HouseholdPensionRefSpecial Then clMain.PensionReliefSupplementSpecial = clMain.HouseholdPensionRefSpecial
+            If clMain.PensionReliefSupplementSpecial > clMain.PensionReliefSupplementMaxSpecial Then clMain.PensionReliefSupplementSpecial = clMain.PensionReliefSupplementMaxSpecial
             If clMain.PensionReliefSupplementSpecial > clMain.TAB3(clMain.LoopIndexJ) Then clMain.PensionReliefSupplementSpecial = clMain.TAB3(clMain.LoopIndexJ)
-            clMain.HouseholdPensionRef = clMain.PensionBase / 100 - clMain.PensionRelief
+            clMain.PensionReliefSupplementMax = clMain.PensionBase / 100 - clMain.PensionRelief
             ' The supplement may not exceed the pension left after the relief.
-            If clMain.PensionReliefSupplement > clMain.HouseholdPensionRef Then
-                clMain.PensionReliefSupplement = clMain.HouseholdPensionRef
+            If clMain.PensionReliefSupplement > clMain.PensionReliefSupplementMax Then
+                clMain.PensionReliefSupplement = clMain.PensionReliefSupplementMax
                 clMain.PensionReliefSupplement = Math.Ceiling(clMain.PensionReliefSupplement)
             End If
         End If
@@ -283,10 +283,10 @@ Public Class WageTaxCalculator2011
         If clMain.ALTER1 = 0 Then
             clMain.ALTE = 0
         Else
-            If clMain.AssessmentYear < 2006 Then
+            If clMain.AgeReliefStartYear < 2006 Then
                 clMain.LoopIndexK = 1
-            ElseIf clMain.AssessmentYear < 2040 Then
-                clMain.LoopIndexK = clMain.AssessmentYear - 2004
+            ElseIf clMain.AgeReliefStartYear < 2040 Then
+                clMain.LoopIndexK = clMain.AgeReliefStartYear - 2004
             Else
                 clMain.LoopIndexK = 36
             End If
@@ -324,7 +324,6 @@ Public Class WageTaxCalculator2011
                 ' part.
                 If clMain.TaxablePension - clMain.PensionReliefSupplement < 102 Then
                     clMain.EmployeeLumpSum = Math.Ceiling(clMain.TaxablePension - clMain.PensionReliefSupplement)
-                    clMain.EmployeeLumpSum = Math.Ceiling(clMain.EmployeeLumpSum)
                 Else
                     clMain.EmployeeLumpSum = 102
                 End If
@@ -373,11 +372,11 @@ Public Class WageTaxCalculator2011
             clMain.TaxableIncome = clMain.TaxableGrossWage - clMain.TariffAllowance - clMain.InsuranceLumpSum
             UPMLST()
         Else
-            clMain.TaxableIncome = clMain.TaxableGrossWage - clMain.TariffAllowance - clMain.InsuranceLumpSum - CDbl(clMain.CompensationPayment / 100) - CDbl(clMain.VKAPA / 100)
+            clMain.TaxableIncome = clMain.TaxableGrossWage - clMain.TariffAllowance - clMain.InsuranceLumpSum - clMain.CompensationPayment / 100 - clMain.VKAPA / 100
             If clMain.TaxableIncome < 0 Then
                 ' When the income without the payments is negative, a fifth of the combined total
                 ' is taxed and that tax is multiplied by five.
-                clMain.TaxableIncome = (clMain.TaxableIncome + CDbl(clMain.CompensationPayment / 100) + CDbl(clMain.VKAPA / 100)) / 5
+                clMain.TaxableIncome = (clMain.TaxableIncome + clMain.CompensationPayment / 100 + clMain.VKAPA / 100) / 5
                 clMain.TaxableIncome *= 100
                 clMain.TaxableIncome = Math.Floor(clMain.TaxableIncome) / 100
                 UPMLST()
@@ -385,7 +384,7 @@ Public Class WageTaxCalculator2011
             Else
                 UPMLST()
                 clMain.STOVMT = clMain.Tax
-                clMain.TaxableIncome = clMain.TaxableIncome + (CDbl(clMain.CompensationPayment) + CDbl(clMain.VKAPA)) / 500
+                clMain.TaxableIncome = clMain.TaxableIncome + (clMain.CompensationPayment + clMain.VKAPA) / 500
                 clMain.TaxableIncome *= 100
                 clMain.TaxableIncome = Math.Floor(clMain.TaxableIncome) / 100
                 UPMLST()
@@ -402,7 +401,7 @@ Public Class WageTaxCalculator2011
         Else
             ' The income is halved when TariffCode is 2 and truncated to whole euros. ZVEFAKTOR
             ' keeps the unrounded value.
-            clMain.Amount = CDbl(clMain.TaxableIncome / clMain.TariffCode)
+            clMain.Amount = clMain.TaxableIncome / clMain.TariffCode
             clMain.Amount = Math.Floor(clMain.Amount)
         End If
         If clMain.TaxClass < 5 Then
@@ -601,10 +600,10 @@ Public Class WageTaxCalculator2011
         End If
     End Sub
     Private Shared Sub MSONST()
-        ' With PayPeriod 1, MRE4 prorates the pension relief caps by CombinedAssessment months. A
+        ' With PayPeriod 1, MRE4 prorates the pension relief caps by PensionMonthCount months. A
         ' zero month count would make those caps zero, so it is treated as 12.
         clMain.PayPeriod = 1
-        If clMain.CombinedAssessment = 0 Then clMain.CombinedAssessment = 12
+        If clMain.PensionMonthCount = 0 Then clMain.PensionMonthCount = 12
 
         If clMain.SONSTB = 0 Then
             clMain.LSTSO = 0

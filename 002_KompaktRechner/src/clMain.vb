@@ -108,15 +108,15 @@ Public Class clMain
     Public Shared CompensationPayment As Double
     Public Shared WFUNDF As Object
     Public Shared ChildAllowanceCount As Single
-    Public Shared CombinedAssessment As Integer
+    Public Shared PensionMonthCount As Integer
     Public Shared StatusIndicator As Byte
-    Public Shared AssessmentYear As Integer
+    Public Shared AgeReliefStartYear As Integer
     Public Shared STERBE As Double
-    Public Shared PreviousYear As Integer
+    Public Shared PensionStartYear As Integer
     Public Shared VKAPA As Double
     Public Shared PeriodAllowance As Object
     Public Shared PeriodAddition As Object
-    Public Shared AgeReliefFlag As Byte
+    Public Shared FactorMethodFlag As Byte
     Public Shared AgeReliefYears As Byte
     Public Shared ENTSCH As Double
     Public Shared ScalingFactor As Double
@@ -200,7 +200,7 @@ Public Class clMain
     Public Shared TaxRoundedX As Double
     Public Shared HOCH As Double
     Public Shared VERGL As Double
-    Public Shared HouseholdPensionRelief As Double
+    Public Shared PensionReliefMax As Double
     Public Shared LoopIndexJ As Integer
     Public Shared LoopIndexK As Integer
     Public Shared TaxablePension As Object
@@ -208,8 +208,8 @@ Public Class clMain
     Public Shared PensionReliefSupplementSpecial As Object
     Public Shared PensionReliefSupplementOther As Object
     Public Shared HBALTE As Object
-    Public Shared HouseholdPensionRef As Object
-    Public Shared HouseholdPensionRefSpecial As Object
+    Public Shared PensionReliefSupplementMax As Object
+    Public Shared PensionReliefSupplementMaxSpecial As Object
     Public Shared AnnualWageTaxAllowance As Object
     Public Shared AnnualWageTaxAddition As Object
     Public Shared VmtIndicator As Byte
@@ -243,9 +243,9 @@ Public Class clMain
     Public Shared AnnualChurchTaxA As Double
     Public Shared AnnualChurchTaxN As Double
     Public Shared LoopCount As Integer
-    Public Shared TaxClass5Weight1 As Double
-    Public Shared TaxClass5Weight2 As Double
-    Public Shared TaxClass5Weight3 As Double
+    Public Shared TaxClass5Limit1 As Double
+    Public Shared TaxClass5Limit2 As Double
+    Public Shared TaxClass5Limit3 As Double
     Public Shared TaxableGrossPensionMonth As Double
     Public Shared Dezember2015 As Boolean
 
@@ -306,7 +306,7 @@ Public Class clMain
 
     ''' <summary>
     ''' The parameter hides the Shared field counter, so the caller's value decides, not
-    ''' clsMain.counter. The application ends only when it is 0. Main starts the message loop
+    ''' clMain.counter. The application ends only when it is 0. Main starts the message loop
     ''' without a main form, so this call is what ends the process.
     ''' </summary>
     Public Shared Sub ProgrammBeenden(ByVal counter As Int16)
@@ -335,7 +335,7 @@ Public Class clMain
         PensionRelief = 0
         PensionReliefSupplement = 0
         HouseholdAllowance = 0
-        HouseholdPensionRelief = 0
+        PensionReliefMax = 0
         AnnualAssessmentBase = 0
         AnnualTaxable = 0
         ' StatusIndicator is declared with the inputs but is cleared here, with the intermediates,
@@ -394,8 +394,8 @@ Public Class clMain
         PensionReliefSupplementSpecial = 0
         PensionReliefSupplementOther = 0
         HBALTE = 0
-        HouseholdPensionRef = 0
-        HouseholdPensionRefSpecial = 0
+        PensionReliefSupplementMax = 0
+        PensionReliefSupplementMaxSpecial = 0
         AnnualWageTaxAllowance = 0
         AnnualWageTaxAddition = 0
         VmtIndicator = 0
@@ -434,9 +434,9 @@ Public Class clMain
         AnnualChurchTaxA = 0
         AnnualChurchTaxN = 0
         LoopCount = 0
-        TaxClass5Weight1 = 0
-        TaxClass5Weight2 = 0
-        TaxClass5Weight3 = 0
+        TaxClass5Limit1 = 0
+        TaxClass5Limit2 = 0
+        TaxClass5Limit3 = 0
         TaxableGrossPensionMonth = 0
         PensionFreeAmount = 0
         PensionFreeAmountS1 = 0
@@ -448,7 +448,7 @@ Public Class clMain
     End Sub
 
     ''' <summary>
-    ''' Resets the APEIN inputs. TaxClass, PayPeriod, AssessmentYear, PreviousYear and
+    ''' Resets the APEIN inputs. TaxClass, PayPeriod, AgeReliefStartYear, PensionStartYear and
     ''' AgeReliefYears are not reset, so they keep whatever the form last set.
     ''' </summary>
     Public Shared Sub InputClear()
@@ -474,12 +474,12 @@ Public Class clMain
         CompensationPayment = 0
         WFUNDF = 0
         ChildAllowanceCount = 0
-        CombinedAssessment = 0
+        PensionMonthCount = 0
         STERBE = 0
         VKAPA = 0
         PeriodAllowance = 0
         PeriodAddition = 0
-        AgeReliefFlag = 0
+        FactorMethodFlag = 0
         ENTSCH = 0
         ' Defaults to 1, not 0, so a scaling factor nobody set does not zero the value it
         ' multiplies.
@@ -718,16 +718,16 @@ Public Class clMain
             ' For 2002 and 2003 the tariff is evaluated 18 above the lower end of the 36-wide
             ' step: 39996 goes in as 40014. The 18 is taken off again after the call.
             Amount = Amount + 18
-            WageTaxCalculator2.UPTAB02()
+            WageTaxCalculator2002.UPTAB02()
         End If
         If JAHR = 2004 Then
             WageTaxCalculator2004.UPTAB04()
         End If
         If JAHR = 2005 Then
-            PayrollTaxCalculator.UPTAB05()
+            WageTaxCalculator2005.UPTAB05()
         End If
         If JAHR = 2006 Then
-            PayrollTaxCalculator.UPTAB05()
+            WageTaxCalculator2005.UPTAB05()
         End If
         If JAHR = 2007 Then
             WageTax2007.UPTAB07()
@@ -736,22 +736,22 @@ Public Class clMain
             WageTax2007.UPTAB07()
         End If
         If JAHR = 2009 Then
-            WithholdingTaxCalculator.UPTAB09()
+            WageTaxCalculator2009.UPTAB09()
         End If
         If JAHR = 2010 Then
-            WageTaxCalculator4.UPTAB10()
+            WageTaxCalculator2010.UPTAB10()
         End If
         If JAHR = 2011 Then
-            WageTaxCalculator4.UPTAB10()
+            WageTaxCalculator2010.UPTAB10()
         End If
         If JAHR = 2012 Then
-            WageTaxCalculator4.UPTAB10()
+            WageTaxCalculator2010.UPTAB10()
         End If
         If JAHR = 2013 Then
-            WageTaxCalculator5.UPTAB13()
+            WageTaxCalculator2013.UPTAB13()
         End If
         If JAHR = 2014 Then
-            WageTaxCalculator6.UPTAB14()
+            WageTaxCalculator2014.UPTAB14()
         End If
         If JAHR = 2015 Then
             ' 2015 always uses the cl2015Dezember tariff, whatever Dezember2015 holds.
@@ -891,10 +891,10 @@ Public Class clMain
             WageTaxCalculator1997.CalculateWageTax()
         End If
         If JAHR = 1998 Then
-            IncomeTaxCalculator1998.CalculateIncomeTax1998()
+            WageTaxCalculator1998.CalculateWageTax1998()
         End If
         If JAHR = 1999 Then
-            WageTaxCalculator.ComputeWageTax()
+            WageTaxCalculator1999.ComputeWageTax()
         End If
         If JAHR = 2000 Then
             WageTax2000.CalculateWageTax2000()
@@ -903,16 +903,16 @@ Public Class clMain
             WageTax2001.CalculateWageTax2001()
         End If
         If JAHR = 2002 Then
-            WageTaxCalculator2.CalculateWageTax()
+            WageTaxCalculator2002.CalculateWageTax()
         End If
         If JAHR = 2003 Then
-            WageTaxCalculator2.CalculateWageTax()
+            WageTaxCalculator2002.CalculateWageTax()
         End If
         If JAHR = 2004 Then
             WageTaxCalculator2004.CalculateAnnualWageTax()
         End If
         If JAHR = 2005 Then
-            PayrollTaxCalculator.ComputeWageTax2005()
+            WageTaxCalculator2005.ComputeWageTax2005()
         End If
         If JAHR = 2006 Then
             WageTax2006Calculator.CalculateWageTax2006()
@@ -921,13 +921,13 @@ Public Class clMain
             WageTax2007.CalculateWageTax2007()
         End If
         If JAHR = 2008 Then
-            WageTaxCalculator3.CalculateWageTax()
+            WageTaxCalculator2008.CalculateWageTax()
         End If
         If JAHR = 2009 Then
-            WithholdingTaxCalculator.CalculateAnnualWageTax()
+            WageTaxCalculator2009.CalculateAnnualWageTax()
         End If
         If JAHR = 2010 Then
-            WageTaxCalculator4.ComputeWageTax()
+            WageTaxCalculator2010.ComputeWageTax()
         End If
         If JAHR = 2011 Then
             ' 2011 has two calculators; ZuflussImDezember2011 picks between them.
@@ -938,13 +938,13 @@ Public Class clMain
             End If
         End If
         If JAHR = 2012 Then
-            WithholdingTaxCalculator2.CalculateWageTax()
+            WageTaxCalculator2012.CalculateWageTax()
         End If
         If JAHR = 2013 Then
-            WageTaxCalculator5.CalcWageTax2013()
+            WageTaxCalculator2013.CalcWageTax2013()
         End If
         If JAHR = 2014 Then
-            WageTaxCalculator6.CalculateWageTax2014()
+            WageTaxCalculator2014.CalculateWageTax2014()
         End If
         If JAHR = 2015 Then
             ' PayPeriod 1, or Dezember2015 set, sends 2015 to the cl2015Dezember routine. All
@@ -976,20 +976,20 @@ Public Class clMain
             WageTaxCalculator1997.CalculateSolidarity1997()
         End If
         If JAHR = 1998 Then
-            IncomeTaxCalculator1998.ComputeSolidarityTax1998()
+            WageTaxCalculator1998.ComputeSolidarityTax1998()
         End If
         If JAHR = 1999 Then
-            WageTaxCalculator.ComputeSolidarityTax()
+            WageTaxCalculator1999.ComputeSolidarityTax()
         End If
         ' 2000 and 2001 reuse the 1999 routine.
         If JAHR = 2000 Then
-            WageTaxCalculator.ComputeSolidarityTax()
+            WageTaxCalculator1999.ComputeSolidarityTax()
         End If
         If JAHR = 2001 Then
-            WageTaxCalculator.ComputeSolidarityTax()
+            WageTaxCalculator1999.ComputeSolidarityTax()
         End If
         If JAHR >= 2002 Then
-            WageTaxCalculator2.CalculateSolidaritySurcharge()
+            WageTaxCalculator2002.CalculateSolidaritySurcharge()
         End If
     End Sub
 
@@ -1324,21 +1324,21 @@ Public Class clMain
             ' The nodes are read in order. If one is missing or not a number, the exception skips
             ' the rest, but the values already assigned stay overwritten. CDbl uses the current
             ' culture, so the decimal separator in the file must match it.
-            PensionAssessmentCeiling(MaxJahr, 0) = CDbl(xmlDoc.SelectSingleNode("//BBGRValt").InnerText) * 1
-            PensionAssessmentCeiling(MaxJahr, 1) = CDbl(xmlDoc.SelectSingleNode("//BBGRVneu").InnerText) * 1
-            BeitragssatzRV(MaxJahr) = CDbl(xmlDoc.SelectSingleNode("//RVSatz").InnerText) * 1
-            UnemploymentAssessmentCeiling(MaxJahr, 0) = CDbl(xmlDoc.SelectSingleNode("//BBGAValt").InnerText) * 1
-            UnemploymentAssessmentCeiling(MaxJahr, 1) = CDbl(xmlDoc.SelectSingleNode("//BBGAVneu").InnerText) * 1
-            BeitragssatzAV(MaxJahr) = CDbl(xmlDoc.SelectSingleNode("//AVSatz").InnerText) * 1
-            HealthAssessmentCeiling(MaxJahr, 0) = CDbl(xmlDoc.SelectSingleNode("//BBGKValt").InnerText) * 1
-            HealthAssessmentCeiling(MaxJahr, 1) = CDbl(xmlDoc.SelectSingleNode("//BBGKVneu").InnerText) * 1
-            BeitragssatzKV(MaxJahr) = CDbl(xmlDoc.SelectSingleNode("//KVSatz").InnerText) * 1
-            KVSonderbeitragSatz(MaxJahr) = CDbl(xmlDoc.SelectSingleNode("//KVSonderbeitrag").InnerText) * 1
-            CareAssessmentCeiling(MaxJahr, 0) = CDbl(xmlDoc.SelectSingleNode("//BBGPValt").InnerText) * 1
-            CareAssessmentCeiling(MaxJahr, 1) = CDbl(xmlDoc.SelectSingleNode("//BBGPVneu").InnerText) * 1
-            BeitragssatzPV(MaxJahr) = CDbl(xmlDoc.SelectSingleNode("//PVSatz1").InnerText) * 1
-            BeitragssatzPV2(MaxJahr) = CDbl(xmlDoc.SelectSingleNode("//PVSatz2").InnerText) * 1
-            Faktor(MaxJahr) = CDbl(xmlDoc.SelectSingleNode("//Gleitzonenfaktor").InnerText) * 1
+            PensionAssessmentCeiling(MaxJahr, 0) = CDbl(xmlDoc.SelectSingleNode("//BBGRValt").InnerText)
+            PensionAssessmentCeiling(MaxJahr, 1) = CDbl(xmlDoc.SelectSingleNode("//BBGRVneu").InnerText)
+            BeitragssatzRV(MaxJahr) = CDbl(xmlDoc.SelectSingleNode("//RVSatz").InnerText)
+            UnemploymentAssessmentCeiling(MaxJahr, 0) = CDbl(xmlDoc.SelectSingleNode("//BBGAValt").InnerText)
+            UnemploymentAssessmentCeiling(MaxJahr, 1) = CDbl(xmlDoc.SelectSingleNode("//BBGAVneu").InnerText)
+            BeitragssatzAV(MaxJahr) = CDbl(xmlDoc.SelectSingleNode("//AVSatz").InnerText)
+            HealthAssessmentCeiling(MaxJahr, 0) = CDbl(xmlDoc.SelectSingleNode("//BBGKValt").InnerText)
+            HealthAssessmentCeiling(MaxJahr, 1) = CDbl(xmlDoc.SelectSingleNode("//BBGKVneu").InnerText)
+            BeitragssatzKV(MaxJahr) = CDbl(xmlDoc.SelectSingleNode("//KVSatz").InnerText)
+            KVSonderbeitragSatz(MaxJahr) = CDbl(xmlDoc.SelectSingleNode("//KVSonderbeitrag").InnerText)
+            CareAssessmentCeiling(MaxJahr, 0) = CDbl(xmlDoc.SelectSingleNode("//BBGPValt").InnerText)
+            CareAssessmentCeiling(MaxJahr, 1) = CDbl(xmlDoc.SelectSingleNode("//BBGPVneu").InnerText)
+            BeitragssatzPV(MaxJahr) = CDbl(xmlDoc.SelectSingleNode("//PVSatz1").InnerText)
+            BeitragssatzPV2(MaxJahr) = CDbl(xmlDoc.SelectSingleNode("//PVSatz2").InnerText)
+            Faktor(MaxJahr) = CDbl(xmlDoc.SelectSingleNode("//Gleitzonenfaktor").InnerText)
         Catch e As DirectoryNotFoundException
             CreateDirectory(root)
             Reset = True

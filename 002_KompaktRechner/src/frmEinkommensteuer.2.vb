@@ -27,11 +27,11 @@ Partial Public Class frmEinkommensteuer
       IO.Directory.CreateDirectory(clMain.root)
       ' Setting sbJahr raises ValueChanged, which recalculates, but only if the value actually
       ' differs.
-      sbJahr.Value = 2016
+      sbJahr.Value = MaxJahr
     Catch ex As IO.FileNotFoundException
-      sbJahr.Value = 2016
+      sbJahr.Value = MaxJahr
     Catch ex As Exception
-      sbJahr.Value = 2016
+      sbJahr.Value = MaxJahr
     End Try
   End Sub ' uplesenxmlStandard
 
@@ -205,8 +205,8 @@ Partial Public Class frmEinkommensteuer
     Me.Text = "Einkommensteuertabellen - " & clMain.Programmname & " - " & clMain.Verlagsname
     ' Maximum is set before Value because a NumericUpDown rejects a Value above its Maximum with
     ' an ArgumentOutOfRangeException; both take the same year, so the newest table is preselected.
-    sbJahr.Maximum = 2016
-    sbJahr.Value = 2016
+    sbJahr.Maximum = MaxJahr
+    sbJahr.Value = MaxJahr
   End Sub
 
 
@@ -438,14 +438,14 @@ Partial Public Class frmEinkommensteuer
     Zeilenumbruch = ""
     ' Multiplying by 1 converts the text to a number. A text that is empty or not numeric raises
     ' an InvalidCastException and stops the page from printing.
-    If CDbl(txtKindergeld.Text * 1) > CDbl(txtDifferenz.Text * 1) Then
+    If txtKindergeld.Text * 1 > txtDifferenz.Text * 1 Then
       Zeilenumbruch = "Der Kindergeldbetrag ist größer als die Steuerminderung durch Berücksichtigung von Kinderfreibetrag"
       Zeilenumbruch &= " und Freibetrag für Betreuung und Erziehung oder Ausbildung. Die Einkommensteuer berechnet sich"
       Zeilenumbruch &= " daher nach dem unverminderten zu versteuernden Einkommen."
     End If
     ' When the child benefit equals the reduction, neither branch applies and Zeilenumbruch stays
     ' empty.
-    If CDbl(txtKindergeld.Text * 1) < CDbl(txtDifferenz.Text * 1) Then
+    If txtKindergeld.Text * 1 < txtDifferenz.Text * 1 Then
       Zeilenumbruch &= "Der Kindergeldbetrag ist geringer als die Steuerminderung"
       Zeilenumbruch &= " durch Berücksichtigung von Kinderfreibetrag und"
       Zeilenumbruch &= " Freibetrag für Betreuung und Erziehung oder Ausbildung."

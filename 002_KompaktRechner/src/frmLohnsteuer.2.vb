@@ -176,12 +176,12 @@ Partial Public Class frmLohnsteuer
             ChurchTaxFlag = 1 'Evangelische/katholische Kirche
 
             ' These inputs are reset on every run, so a factor or allowance from the previous run
-            ' is never carried over. AgeReliefFlag may be set again further down for class IV.
+            ' is never carried over. FactorMethodFlag may be set again further down for class IV.
             PeriodAllowance = 0 'sollte nichts anderes besagen
             PeriodAddition = 0
             HINZUR = 0 'sollte nichts anderes besagen
             WFUNDF = 0 'sollte nichts anderes besagen
-            AgeReliefFlag = 0 'sollte nichts anderes besagen
+            FactorMethodFlag = 0 'sollte nichts anderes besagen
 
             If rbKiSt8.Checked = True Then
                 lblKiSt.Text = "Kirchensteuer" & CHR(13).ToString & CHR(10).ToString & "8 %"
@@ -274,15 +274,15 @@ Partial Public Class frmLohnsteuer
                     If Faktor.Length = 1 Then Faktor &= "00"
                     If Faktor.Length = 2 Then Faktor &= "0"
 
-                    AgeReliefFlag = 1 'gelesene Daten als Faktor verwenden
+                    FactorMethodFlag = 1 'gelesene Daten als Faktor verwenden
 
                     ScalingFactor = Convert.ToDouble(Faktor) / 1000
                     PeriodAllowance = 0 'löscht Freibetrag
                 Else
-                    AgeReliefFlag = 0 'sollte nichts anderes besagen
+                    FactorMethodFlag = 0 'sollte nichts anderes besagen
                 End If
             Else
-                AgeReliefFlag = 0 'sollte nichts anderes besagen
+                FactorMethodFlag = 0 'sollte nichts anderes besagen
             End If
 
             LStWeiche()
@@ -304,7 +304,7 @@ Partial Public Class frmLohnsteuer
             ' The total is parsed back from the text boxes, so it adds the amounts already rounded
             ' to two decimals. The literal "0,00" and Format output must parse under the current
             ' culture's decimal separator.
-            txtGesamt.Text = Format((CDbl(txtLohnsteuer.Text) * (1)) + (CDbl(txtSolZ.Text) * 1) + (CDbl(txtKiSt.Text) * 1), "0.00")
+            txtGesamt.Text = Format(CDbl(txtLohnsteuer.Text) + CDbl(txtSolZ.Text) + CDbl(txtKiSt.Text), "0.00")
 
             If GrossWage = 0 Then         'Faktor als Absolutzahl
                 txtDurchschnitt.Text = "0,0000"
@@ -319,7 +319,7 @@ Partial Public Class frmLohnsteuer
             Dim STTX = 0 'Pauschalierung intern auf Ganze Zahl
             ' The tax for the entered wage is kept here, before the wage is raised, so the
             ' difference further down measures only the effect of the added amount.
-            Dim MIST As Object = CDbl(txtGesamt.Text) * (1) 'bisherige Steuer
+            Dim MIST As Object = CDbl(txtGesamt.Text) 'bisherige Steuer
             PayPeriod = cbZeitraum.SelectedIndex + 1  'Zeitraum auswerten
 
             If JAHR <= 2001 Then
@@ -411,7 +411,7 @@ Partial Public Class frmLohnsteuer
         End If
 
         itxtBrutto.Text = ""
-        sbJahr.Value = 2016
+        sbJahr.Value = MaxJahr
         rbAllgemeine.Checked = True
         cbStKl.SelectedItem = "I"
         cbZeitraum.SelectedItem = "Monat"
@@ -459,7 +459,7 @@ Partial Public Class frmLohnsteuer
 #Region "Formular"
     Private Sub frmLohnsteuer_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Activated
         ' The maximum is set again and everything is recomputed on every activation.
-        sbJahr.Maximum = 2016
+        sbJahr.Maximum = MaxJahr
         lstAusgabe()
     End Sub
     Private Sub frmLohnsteuer_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
@@ -481,7 +481,7 @@ Partial Public Class frmLohnsteuer
     Private Sub frmLohnsteuer_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Menü(Me)
         Text = "Lohnsteuertabellen - " & Programmname & " - " & Verlagsname
-        sbJahr.Maximum = 2016
+        sbJahr.Maximum = MaxJahr
         sbJahr.Value = sbJahr.Maximum
     End Sub
 #End Region
@@ -555,17 +555,17 @@ Partial Public Class frmLohnsteuer
             chkDezember.Checked = CBool(xmlDok.SelectSingleNode("//Dezember").InnerText)
         Catch ex As DirectoryNotFoundException
             Directory.CreateDirectory(Path.GetDirectoryName(xmlpfad))
-            sbJahr.Value = 2016
+            sbJahr.Value = MaxJahr
             cbStKl.SelectedItem = "I"
             cbZeitraum.SelectedItem = "Monat"
         Catch ex As FileNotFoundException
 
-            sbJahr.Value = 2016
+            sbJahr.Value = MaxJahr
             cbStKl.SelectedItem = "I"
             cbZeitraum.SelectedItem = "Monat"
         Catch ex As Exception
 
-            sbJahr.Value = 2016
+            sbJahr.Value = MaxJahr
             cbStKl.SelectedItem = "I"
             cbZeitraum.SelectedItem = "Monat"
         End Try

@@ -35,8 +35,8 @@ Public Class frmMutterschaftsgeld
             ' The statutory benefit is capped at 13 € per day, and everything above becomes the
             ' employer top-up. In the example, 30 € gives 13 € benefit and 17 € top-up. At or
             ' below 13 € the top-up stays 0.
-            If d > 13 Then
-                d = 13
+            If d > MUTTERSCHAFTSGELD_MAX Then
+                d = MUTTERSCHAFTSGELD_MAX
                 dblDifferenz = dblMutterschaftsgeld - d
             End If
 
@@ -264,13 +264,9 @@ Public Class frmMutterschaftsgeld
         Dim rechtsAußen As Single
 
 
-        Dim size As SizeF
-
-
         ' "Wg" covers both ascender and descender, so its height serves as the line step for the
         ' whole page.
-        size = e.Graphics.MeasureString("Wg", Fett, 0, Style1)
-        ySpace = size.Height
+        ySpace = e.Graphics.MeasureString("Wg", Fett, 0, Style1).Height
 
 
         linksRechts = PrintArea.X

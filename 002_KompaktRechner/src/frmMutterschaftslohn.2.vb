@@ -20,7 +20,7 @@ Partial Public Class frmMutterschaftslohn
             If rbMaxjahrkleiner1.Checked = True Then
                 Jahr = 2015
             Else
-                Jahr = 2016
+                Jahr = MaxJahr
             End If
             Dim tBe As Double 'Monatsentgelt
             If itxtEntgelt.Text = String.Empty Then
@@ -139,19 +139,18 @@ Partial Public Class frmMutterschaftslohn
             txtPVTag.Text = Format((PVB / 30), "0.00")
             txtPVTage.Text = Format((PVB / 30) * tKurzarbeit, "0.00")
             ' Totals re-parse the already formatted figures, so they add the rounded two-decimal
-            ' values as displayed. Format and CDbl both use the current culture. The factor 100 /
-            ' 100 is 1.
-            txtAnteilGesamtMonat.Text = Format((CDbl(txtRVMonat.Text) * (100 / 100) + CDbl(txtAVMonat.Text) * (100 / 100) + CDbl(txtKVMonat.Text) * (100 / 100) + CDbl(txtPVMonat.Text) * (100 / 100)), "0.00")
-            txtAnteilGesamtWoche.Text = Format((CDbl(txtRVWoche.Text) * (100 / 100) + CDbl(txtAVWoche.Text) * (100 / 100) + CDbl(txtKVWoche.Text) * (100 / 100) + CDbl(txtPVWoche.Text) * (100 / 100)), "0.00")
-            txtAnteilGesamtTag.Text = Format((CDbl(txtRVTag.Text) * (100 / 100) + CDbl(txtAVTag.Text) * (100 / 100) + CDbl(txtKVTag.Text) * (100 / 100) + CDbl(txtPVTag.Text) * (100 / 100)), "0.00")
-            txtAnteilGesamtTage.Text = Format((CDbl(txtRVTage.Text) * (100 / 100) + CDbl(txtAVTage.Text) * (100 / 100) + CDbl(txtKVTage.Text) * (100 / 100) + CDbl(txtPVTage.Text) * (100 / 100)), "0.00")
+            ' values as displayed. Format and CDbl both use the current culture.
+            txtAnteilGesamtMonat.Text = Format((CDbl(txtRVMonat.Text) + CDbl(txtAVMonat.Text) + CDbl(txtKVMonat.Text) + CDbl(txtPVMonat.Text)), "0.00")
+            txtAnteilGesamtWoche.Text = Format((CDbl(txtRVWoche.Text) + CDbl(txtAVWoche.Text) + CDbl(txtKVWoche.Text) + CDbl(txtPVWoche.Text)), "0.00")
+            txtAnteilGesamtTag.Text = Format((CDbl(txtRVTag.Text) + CDbl(txtAVTag.Text) + CDbl(txtKVTag.Text) + CDbl(txtPVTag.Text)), "0.00")
+            txtAnteilGesamtTage.Text = Format((CDbl(txtRVTage.Text) + CDbl(txtAVTage.Text) + CDbl(txtKVTage.Text) + CDbl(txtPVTage.Text)), "0.00")
 
             ' The refund is the protected pay plus the employer's total shares, again taken from
             ' the displayed text.
-            txtU2Monat.Text = Format((CDbl(txtMutterschaftslohnMonat.Text) * (100 / 100) + CDbl(txtAnteilGesamtMonat.Text) * (100 / 100)), "0.00")
-            txtU2Woche.Text = Format((CDbl(txtMutterschaftslohnWoche.Text) * (100 / 100) + CDbl(txtAnteilGesamtWoche.Text) * (100 / 100)), "0.00")
-            txtU2Tag.Text = Format((CDbl(txtMutterschaftslohnTag.Text) * (100 / 100) + CDbl(txtAnteilGesamtTag.Text) * (100 / 100)), "0.00")
-            txtU2Tage.Text = Format((CDbl(txtMutterschaftslohnTage.Text) * (100 / 100) + CDbl(txtAnteilGesamtTage.Text) * (100 / 100)), "0.00")
+            txtU2Monat.Text = Format((CDbl(txtMutterschaftslohnMonat.Text) + CDbl(txtAnteilGesamtMonat.Text)), "0.00")
+            txtU2Woche.Text = Format((CDbl(txtMutterschaftslohnWoche.Text) + CDbl(txtAnteilGesamtWoche.Text)), "0.00")
+            txtU2Tag.Text = Format((CDbl(txtMutterschaftslohnTag.Text) + CDbl(txtAnteilGesamtTag.Text)), "0.00")
+            txtU2Tage.Text = Format((CDbl(txtMutterschaftslohnTage.Text) + CDbl(txtAnteilGesamtTage.Text)), "0.00")
 
         Catch ex As Exception
         End Try
@@ -191,35 +190,35 @@ Partial Public Class frmMutterschaftslohn
         Finally 'Allgemein für dieses Programm zu ändern:'---------------------
             ' This block runs even when writing failed. Load then reads whatever is on disk, and
             ' any error here propagates to the caller.
-            Dim xmlLmlDoc As New XmlDocument
-            xmlLmlDoc.Load(FILE_NAME)
-            Dim eigenerName As XmlElement = xmlLmlDoc.CreateElement("frmMutterschaftslohn")
+            Dim xmlDoc As New XmlDocument
+            xmlDoc.Load(FILE_NAME)
+            Dim eigenerName As XmlElement = xmlDoc.CreateElement("frmMutterschaftslohn")
             With eigenerName
 '       'Steuerelemente aufzählen:'----------------------------------------------
-                Dim cbBemessungszeitraumspeicher As XmlElement = xmlLmlDoc.CreateElement(cbBemessungszeitraum.Name)
+                Dim cbBemessungszeitraumspeicher As XmlElement = xmlDoc.CreateElement(cbBemessungszeitraum.Name)
                 ' The list index is stored, so restoring depends on the list keeping its order.
                 cbBemessungszeitraumspeicher.InnerText = cbBemessungszeitraum.SelectedIndex
                 .AppendChild(cbBemessungszeitraumspeicher)
-                Dim itxtEntgeltspeicher As XmlElement = xmlLmlDoc.CreateElement(itxtEntgelt.Name)
+                Dim itxtEntgeltspeicher As XmlElement = xmlDoc.CreateElement(itxtEntgelt.Name)
                 itxtEntgeltspeicher.InnerText = itxtEntgelt.Text
                 .AppendChild(itxtEntgeltspeicher)
-                Dim itxtEntgeltVerringertspeicher As XmlElement = xmlLmlDoc.CreateElement(itxtEntgeltVerringert.Name)
+                Dim itxtEntgeltVerringertspeicher As XmlElement = xmlDoc.CreateElement(itxtEntgeltVerringert.Name)
                 itxtEntgeltVerringertspeicher.InnerText = itxtEntgeltVerringert.Text
                 .AppendChild(itxtEntgeltVerringertspeicher)
-                Dim spTageSpeicher As XmlElement = xmlLmlDoc.CreateElement(spTage.Name)
+                Dim spTageSpeicher As XmlElement = xmlDoc.CreateElement(spTage.Name)
                 spTageSpeicher.InnerText = spTage.Value
                 .AppendChild(spTageSpeicher)
-                Dim cbBundesländerspeicher As XmlElement = xmlLmlDoc.CreateElement(cbBundesländer.Name)
+                Dim cbBundesländerspeicher As XmlElement = xmlDoc.CreateElement(cbBundesländer.Name)
                 ' The state is saved by index here but by item text in the settings file.
                 cbBundesländerspeicher.InnerText = cbBundesländer.SelectedIndex
                 .AppendChild(cbBundesländerspeicher)
-                Dim rbMaxjahrspeicher As XmlElement = xmlLmlDoc.CreateElement("Jahr")
+                Dim rbMaxjahrspeicher As XmlElement = xmlDoc.CreateElement("Jahr")
                 ' The value is saved as True or False, which Boolean.Parse reads back.
                 rbMaxjahrspeicher.InnerText = rbMaxjahr.Checked
                 .AppendChild(rbMaxjahrspeicher)
             End With
-            xmlLmlDoc.DocumentElement.AppendChild(eigenerName)
-            xmlLmlDoc.Save(FILE_NAME)
+            xmlDoc.DocumentElement.AppendChild(eigenerName)
+            xmlDoc.Save(FILE_NAME)
         End Try
     End Sub
 
@@ -283,17 +282,17 @@ Partial Public Class frmMutterschaftslohn
             writer.WriteEndDocument()
             writer.Close()
         Finally 'Allgemein für dieses Programm zu ändern:'---------------------
-            Dim xmlLmlDoc As New XmlDocument
-            xmlLmlDoc.Load(FILE_NAME)
-            Dim eigenerName As XmlElement = xmlLmlDoc.CreateElement("frmMutterschaftslohn")
+            Dim xmlDoc As New XmlDocument
+            xmlDoc.Load(FILE_NAME)
+            Dim eigenerName As XmlElement = xmlDoc.CreateElement("frmMutterschaftslohn")
             With eigenerName
-                Dim cbBundeslädernSpeicher As XmlElement = xmlLmlDoc.CreateElement(cbBundesländer.Name)
+                Dim cbBundeslädernSpeicher As XmlElement = xmlDoc.CreateElement(cbBundesländer.Name)
                 ' The item text is stored, so the saved state survives a reordering of the list.
                 cbBundeslädernSpeicher.InnerText = cbBundesländer.SelectedItem
                 .AppendChild(cbBundeslädernSpeicher)
             End With
-            xmlLmlDoc.DocumentElement.AppendChild(eigenerName)
-            xmlLmlDoc.Save(FILE_NAME)
+            xmlDoc.DocumentElement.AppendChild(eigenerName)
+            xmlDoc.Save(FILE_NAME)
         End Try
     End Sub
 

@@ -14,8 +14,8 @@ Partial Public Class frmNettolohn
             cmdKasse.Visible = False
 
 
-            BeitragssatzPVlok = BeitragssatzPV(sbJahr.Value * 1)
-            BeitragssatzPV2lok = BeitragssatzPV2(sbJahr.Value * 1)
+            BeitragssatzPVlok = BeitragssatzPV(sbJahr.Value)
+            BeitragssatzPV2lok = BeitragssatzPV2(sbJahr.Value)
 
             ' In the second half of 2008 both care rates rise by 0.25 points. The half-year choice
             ' is shown only for 2008 and 2009.
@@ -38,7 +38,7 @@ Partial Public Class frmNettolohn
                 sbAltersEB2006Jahr.Enabled = True
             Else : sbAltersEB2006Jahr.Enabled = False
             End If
-            AssessmentYear = sbAltersEB2006Jahr.Value
+            AgeReliefStartYear = sbAltersEB2006Jahr.Value
             KVAktuell = sbKV.Value
 
             chkSolZ.Text = "Solidaritätszuschlag " & SolidarityRateTable(JAHR) & " %:"
@@ -302,14 +302,14 @@ Partial Public Class frmNettolohn
             If rbVBez.Checked = False Then
                 PensionMonth = 0
                 PensionSpecial = 0
-                CombinedAssessment = 0
-                PreviousYear = 0
+                PensionMonthCount = 0
+                PensionStartYear = 0
             Else
                 ' First-month amount and special payments are passed in cents, like the wage.
                 PensionMonth = BETRAG(itxtBetragErstmonat.Text) * 100
                 PensionSpecial = BETRAG(itxtVBEZS.Text) * 100
-                CombinedAssessment = sbZMVB.Value
-                PreviousYear = sbVFBJahr.Value
+                PensionMonthCount = sbZMVB.Value
+                PensionStartYear = sbVFBJahr.Value
             End If
 
             HINZUR = BETRAG(itxtHinzu.Text)
@@ -411,7 +411,7 @@ Partial Public Class frmNettolohn
                 rbMinijob20062.Enabled = False
             End If
 
-            If sbJahr.Value * 1 = 2006 Then
+            If sbJahr.Value = 2006 Then
                 pMinijob2006.Visible = True
             Else
                 pMinijob2006.Visible = False

@@ -1,4 +1,4 @@
-Public Class PayrollTaxCalculator
+Public Class WageTaxCalculator2005
 
     Public Shared Sub UPTAB05()
 
@@ -126,8 +126,8 @@ Public Class PayrollTaxCalculator
             PensionRelief = 0
         Else
             If PayPeriod = 1 Then
-                PensionBase = PensionMonth * CombinedAssessment + PensionSpecial
-                PensionReliefSupplement = 75 * CombinedAssessment
+                PensionBase = PensionMonth * PensionMonthCount + PensionSpecial
+                PensionReliefSupplement = 75 * PensionMonthCount
             Else
                 PensionBase = PensionMonth * 12 + PensionSpecial
                 PensionReliefSupplement = 900
