@@ -387,15 +387,6 @@ Partial Public Class frmLStKlassenwahl
     Private Sub frmLStKlassenwahl_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         itxtBrutto1.Focus()
     End Sub
-    Private Sub frmLStKlassenwahl_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Try
-            upSpeichernxmlStandard()
-        Catch ex As IOException
-            MsgBox(ex.Message, MsgBoxStyle.Exclamation, clMain.Programmname)
-        Catch ex As UnauthorizedAccessException
-            MsgBox(ex.Message, MsgBoxStyle.Exclamation, clMain.Programmname)
-        End Try
-    End Sub
     Private Sub frmLStKlassenwahl_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.Alt And e.KeyCode = Keys.Space Then
             upZurücksetzen()
